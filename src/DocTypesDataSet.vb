@@ -1,0 +1,2 @@
+Partial Class DocTypesDataSet
+End Class

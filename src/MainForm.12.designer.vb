@@ -1,0 +1,67 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SetLoanTypeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents StartingLoanAppDocNoComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents TransDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents UseTransDateColCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TransDateColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents SetMOPComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents ServiceFeeAmortColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents IntAmortAmtColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents PrincipalAmortAmtColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents SetIntTermComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents SetupIntTermsButton As System.Windows.Forms.Button
+    Friend WithEvents IntTermColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents SetCompMethodComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CompMethodColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents SetInterestTypeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents NewAccountNosColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NewAccountNumberCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents InterestBalanceColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents PrincipalBalanceColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UseFullNameFindClientCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents OccupationCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents OccupationColTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LoanDocTypeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents LoanDocTypeDataSet As CitrusExcelTransactionImporter.LoanDocTypeDataSet
+    Friend WithEvents Doc_typeBindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents Doc_typeTableAdapter1 As CitrusExcelTransactionImporter.LoanDocTypeDataSetTableAdapters.doc_typeTableAdapter
+    Friend WithEvents TableAdapterManager11 As CitrusExcelTransactionImporter.LoanDocTypeDataSetTableAdapters.TableAdapterManager
+    Friend WithEvents LoanDocNumDataSet As CitrusExcelTransactionImporter.LoanDocNumDataSet
+    Friend WithEvents Doc_numBindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents Doc_numTableAdapter1 As CitrusExcelTransactionImporter.LoanDocNumDataSetTableAdapters.doc_numTableAdapter1
+    Friend WithEvents TableAdapterManager12 As CitrusExcelTransactionImporter.LoanDocNumDataSetTableAdapters.TableAdapterManager
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Gl4BindingSource4 As System.Windows.Forms.BindingSource
+    Friend WithEvents ModePaymentDataSet As CitrusExcelTransactionImporter.ModePaymentDataSet
+    Friend WithEvents ModepaymentBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ModepaymentTableAdapter As CitrusExcelTransactionImporter.ModePaymentDataSetTableAdapters.modepaymentTableAdapter
+    Friend WithEvents TableAdapterManager13 As CitrusExcelTransactionImporter.ModePaymentDataSetTableAdapters.TableAdapterManager
+    Friend WithEvents LoanTypesValuesComboBox As System.Windows.Forms.ComboBox
+
+End Class

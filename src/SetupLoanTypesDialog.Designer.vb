@@ -1,0 +1,177 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SetupLoanTypesDialog
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SetValueButton = New System.Windows.Forms.Button()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.ValueTextBox = New System.Windows.Forms.TextBox()
+        Me.ListBox2 = New System.Windows.Forms.ListBox()
+        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.ResetValuesButton = New System.Windows.Forms.Button()
+        Me.CloseButton = New System.Windows.Forms.Button()
+        Me.SetAsCodesOnlyButton = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'SetValueButton
+        '
+        Me.SetValueButton.Location = New System.Drawing.Point(718, 429)
+        Me.SetValueButton.Name = "SetValueButton"
+        Me.SetValueButton.Size = New System.Drawing.Size(103, 27)
+        Me.SetValueButton.TabIndex = 14
+        Me.SetValueButton.TabStop = False
+        Me.SetValueButton.Text = "Set Value As"
+        Me.SetValueButton.UseVisualStyleBackColor = True
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(505, 206)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(27, 29)
+        Me.Label3.TabIndex = 13
+        Me.Label3.Text = "="
+        '
+        'ValueTextBox
+        '
+        Me.ValueTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ValueTextBox.Location = New System.Drawing.Point(538, 399)
+        Me.ValueTextBox.Name = "ValueTextBox"
+        Me.ValueTextBox.Size = New System.Drawing.Size(283, 24)
+        Me.ValueTextBox.TabIndex = 12
+        '
+        'ListBox2
+        '
+        Me.ListBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListBox2.FormattingEnabled = True
+        Me.ListBox2.ItemHeight = 18
+        Me.ListBox2.Location = New System.Drawing.Point(538, 72)
+        Me.ListBox2.Name = "ListBox2"
+        Me.ListBox2.Size = New System.Drawing.Size(283, 310)
+        Me.ListBox2.TabIndex = 11
+        '
+        'ListBox1
+        '
+        Me.ListBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListBox1.FormattingEnabled = True
+        Me.ListBox1.ItemHeight = 18
+        Me.ListBox1.Location = New System.Drawing.Point(35, 72)
+        Me.ListBox1.Name = "ListBox1"
+        Me.ListBox1.Size = New System.Drawing.Size(464, 310)
+        Me.ListBox1.TabIndex = 10
+        Me.ListBox1.TabStop = False
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.Label2.Location = New System.Drawing.Point(32, 33)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(114, 24)
+        Me.Label2.TabIndex = 9
+        Me.Label2.Text = "Loan Types:"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.Label1.Location = New System.Drawing.Point(534, 33)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(171, 24)
+        Me.Label1.TabIndex = 8
+        Me.Label1.Text = "Your Excel Values:"
+        '
+        'ResetValuesButton
+        '
+        Me.ResetValuesButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ResetValuesButton.Location = New System.Drawing.Point(36, 478)
+        Me.ResetValuesButton.Name = "ResetValuesButton"
+        Me.ResetValuesButton.Size = New System.Drawing.Size(104, 27)
+        Me.ResetValuesButton.TabIndex = 15
+        Me.ResetValuesButton.TabStop = False
+        Me.ResetValuesButton.Text = "&Reset Values"
+        Me.ResetValuesButton.UseVisualStyleBackColor = True
+        '
+        'CloseButton
+        '
+        Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CloseButton.Location = New System.Drawing.Point(718, 478)
+        Me.CloseButton.Name = "CloseButton"
+        Me.CloseButton.Size = New System.Drawing.Size(103, 27)
+        Me.CloseButton.TabIndex = 16
+        Me.CloseButton.TabStop = False
+        Me.CloseButton.Text = "Close"
+        '
+        'SetAsCodesOnlyButton
+        '
+        Me.SetAsCodesOnlyButton.Location = New System.Drawing.Point(538, 478)
+        Me.SetAsCodesOnlyButton.Name = "SetAsCodesOnlyButton"
+        Me.SetAsCodesOnlyButton.Size = New System.Drawing.Size(128, 27)
+        Me.SetAsCodesOnlyButton.TabIndex = 17
+        Me.SetAsCodesOnlyButton.Text = "Set as Codes Only"
+        Me.SetAsCodesOnlyButton.UseVisualStyleBackColor = True
+        '
+        'SetupLoanTypesDialog
+        '
+        Me.AcceptButton = Me.SetValueButton
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.CloseButton
+        Me.ClientSize = New System.Drawing.Size(852, 517)
+        Me.Controls.Add(Me.SetAsCodesOnlyButton)
+        Me.Controls.Add(Me.CloseButton)
+        Me.Controls.Add(Me.ResetValuesButton)
+        Me.Controls.Add(Me.SetValueButton)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.ValueTextBox)
+        Me.Controls.Add(Me.ListBox2)
+        Me.Controls.Add(Me.ListBox1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "SetupLoanTypesDialog"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Setup Loan Types"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents SetValueButton As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ValueTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ResetValuesButton As System.Windows.Forms.Button
+    Friend WithEvents CloseButton As System.Windows.Forms.Button
+    Friend WithEvents SetAsCodesOnlyButton As System.Windows.Forms.Button
+End Class
