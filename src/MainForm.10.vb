@@ -1919,5 +1919,124 @@ Partial Public Class MainForm
 
     End Sub
 
+    ' Changes each found client's account number (client_code) to the one in the
+    ' New Account Nos. column, finding the client by the Member Code column.
+    Private Sub sbUpdateAccountNumbers()
+        Dim conn As MySqlConnection
+        Dim cmdUpdate As MySqlCommand
+        Dim ExcelApp As excel.Application
+        Dim ExcelWB As excel.Workbook
+        Dim ExcelWS As excel.Worksheet
+        Dim myWtClientRow As MemberLookupDataSet.clientRow
+        Dim lsClientCode As String
+        Dim lsNewCode As String
+        Dim liProject As Integer
+        Dim liTotalRecs As Integer
+        Dim liTotalUpdatedCtr As Integer
+        Dim iExcelValues As Integer
+
+        If Trim(ExcelFileTextBox.Text) = "" Then
+            MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
+            BrowseButton.Focus()
+            Exit Sub
+        End If
+
+        If Trim(MemberCodeTextBox.Text) = "" Then
+            MsgBox("Please enter Member Code column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            MemberCodeTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Not IsNumeric(StartDataRowTextBox.Text) Or Not IsNumeric(EndDataRowTextBox.Text) Then
+            MsgBox("Please enter a valid Number as Starting and Ending Data Row!", MsgBoxStyle.Exclamation)
+            StartDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        AppStatusLabel.Text = "Updating Account Numbers..."
+        AppProgressBar.Visible = True
+        AppProgressBar.Value = 0
+        mbProcessing = True
+        mbCancel = False
+        CancelButton.Visible = True
+        CloseButton.Enabled = False
+        ImportClientsInfoButton.Enabled = False
+        My.Application.DoEvents()
+
+        ExcelApp = New excel.ApplicationClass
+        ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
+        Try
+            ExcelWS = ExcelWB.Worksheets(WorksheetNameTextBox.Text)
+            ExcelWS.Activate()
+        Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            ExcelApp.Application.ActiveWorkbook.Close(False)
+            ExcelApp.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            CloseButton.Enabled = True
+            ImportClientsInfoButton.Enabled = True
+            AppStatusLabel.Text = "Ready"
+            Exit Sub
+        End Try
+
+        liProject = SelProjectComboBox.SelectedValue
+        conn = New MySqlConnection
+        conn.ConnectionString = My.Settings.citrussldbConnectionString
+        conn.Open()
+        cmdUpdate = New MySqlCommand("UPDATE client SET client_code = @client_code, idusers = @idusers WHERE idclient = @idclient", conn)
+        cmdUpdate.Parameters.Add("@client_code", MySqlDbType.VarChar)
+        cmdUpdate.Parameters.Add("@idusers", MySqlDbType.Int32)
+        cmdUpdate.Parameters.Add("@idclient", MySqlDbType.Int32)
+
+        For i As Integer = Val(StartDataRowTextBox.Text) To Val(EndDataRowTextBox.Text)
+            liTotalRecs = liTotalRecs + 1
+            TotalRecClientsLabel.Text = Format(liTotalRecs, "N0")
+            iExcelValues = Int(i / Val(EndDataRowTextBox.Text) * 100)
+            AppStatusLabel.Text = "Updating Account Numbers...  " & iExcelValues & "%"
+            AppProgressBar.Step = iExcelValues - AppProgressBar.Value
+            AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+            If mbCancel = True Then Exit For
+
+            lsClientCode = Trim(ExcelWS.Range(MemberCodeTextBox.Text & i).Text)
+            lsNewCode = Trim(ExcelWS.Range(NewAccountNosColTextBox.Text & i).Text)
+            If lsClientCode <> "" And lsNewCode <> "" Then
+                ClientTableAdapter.FillByMemCode(Me.MemberLookupDataSet.client, lsClientCode, liProject)
+                If ClientBindingSource.Count > 0 Then
+                    myWtClientRow = CType(ClientBindingSource.Current, DataRowView).Row
+                    cmdUpdate.Parameters("@client_code").Value = Mid(lsNewCode, 1, 20)
+                    cmdUpdate.Parameters("@idusers").Value = giUserID
+                    cmdUpdate.Parameters("@idclient").Value = myWtClientRow.idclient
+                    Try
+                        cmdUpdate.ExecuteNonQuery()
+                        liTotalUpdatedCtr = liTotalUpdatedCtr + 1
+                        TotalRecUpdatedLabel.Text = Format(liTotalUpdatedCtr, "N0")
+                    Catch exU As MySqlException
+                        MsgBox(exU.Message)
+                    End Try
+                End If
+            End If
+        Next
+
+        conn.Close()
+        ExcelApp.Application.ActiveWorkbook.Close(False)
+        ExcelApp.Quit()
+        ExcelApp = Nothing
+
+        If mbCancel = False Then
+            MsgBox("Update Account Numbers completed successfully!", MsgBoxStyle.Information)
+        End If
+        AppStatusLabel.Text = "Ready"
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = False
+        mbProcessing = False
+        mbCancel = False
+        CancelButton.Visible = False
+        CloseButton.Enabled = True
+        ImportClientsInfoButton.Enabled = True
+        My.Application.DoEvents()
+    End Sub
 
 End Class

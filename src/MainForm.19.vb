@@ -12,7 +12,7 @@ Partial Public Class MainForm
     ''' inserts one comaker row linking them. Records with a blank doc_no are skipped. The loan
     ''' lookup runs only when doc_no differs from the record before.
     ''' </summary>
-    Private Sub SELVAFENImportComakersButton_Click(sender As System.Object, e As System.EventArgs) Handles SELVAFENImportComakersButton.Click
+    Private Sub SELVAFENImportComakersButton_Click(sender As System.Object, e As System.EventArgs) Handles SJCImportComakersButton.Click
 
         Dim idloan As Integer
         Dim loancmd As MySqlCommand
@@ -270,13 +270,13 @@ EndImport:
 
     End Sub
 
-    Private Sub JALROTORSelectMemberButton_Click(sender As System.Object, e As System.EventArgs) Handles JALROTORSelectMemberButton.Click
+    Private Sub JALROTORSelectMemberButton_Click(sender As System.Object, e As System.EventArgs) Handles IBLSelectMemberButton.Click
 
         SelectMemberDialog.ShowDialog(Me)
 
     End Sub
 
-    Private Sub JALROTORSelectAccountButton_Click(sender As System.Object, e As System.EventArgs) Handles JALROTORSelectAccountButton.Click
+    Private Sub JALROTORSelectAccountButton_Click(sender As System.Object, e As System.EventArgs) Handles IBLSelectAccountButton.Click
 
         SelectAccountDialog.ShowDialog(Me)
 

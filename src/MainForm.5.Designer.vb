@@ -944,8 +944,8 @@ Partial Class MainForm
         '
         'TabPage6
         '
-        Me.TabPage6.Controls.Add(Me.SELVAFENImportComakersButton)
-        Me.TabPage6.Controls.Add(Me.SELVAFENImportAmortButton)
+        Me.TabPage6.Controls.Add(Me.SJCImportComakersButton)
+        Me.TabPage6.Controls.Add(Me.SJCImportAmortButton)
         Me.TabPage6.Controls.Add(Me.txtColValueRestLoan)
         Me.TabPage6.Controls.Add(Me.Label166)
         Me.TabPage6.Controls.Add(Me.txtColRestLoan)
@@ -1038,23 +1038,23 @@ Partial Class MainForm
         '
         'SELVAFENImportComakersButton
         '
-        Me.SELVAFENImportComakersButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SELVAFENImportComakersButton.Location = New System.Drawing.Point(790, 434)
-        Me.SELVAFENImportComakersButton.Name = "SELVAFENImportComakersButton"
-        Me.SELVAFENImportComakersButton.Size = New System.Drawing.Size(236, 36)
-        Me.SELVAFENImportComakersButton.TabIndex = 215
-        Me.SELVAFENImportComakersButton.Text = "LANNELIO Import Loan Co-Makers"
-        Me.SELVAFENImportComakersButton.UseVisualStyleBackColor = True
+        Me.SJCImportComakersButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SJCImportComakersButton.Location = New System.Drawing.Point(790, 434)
+        Me.SJCImportComakersButton.Name = "SELVAFENImportComakersButton"
+        Me.SJCImportComakersButton.Size = New System.Drawing.Size(236, 36)
+        Me.SJCImportComakersButton.TabIndex = 215
+        Me.SJCImportComakersButton.Text = "LANNELIO Import Loan Co-Makers"
+        Me.SJCImportComakersButton.UseVisualStyleBackColor = True
         '
         'SELVAFENImportAmortButton
         '
-        Me.SELVAFENImportAmortButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SELVAFENImportAmortButton.Location = New System.Drawing.Point(790, 387)
-        Me.SELVAFENImportAmortButton.Name = "SELVAFENImportAmortButton"
-        Me.SELVAFENImportAmortButton.Size = New System.Drawing.Size(236, 36)
-        Me.SELVAFENImportAmortButton.TabIndex = 214
-        Me.SELVAFENImportAmortButton.Text = "LANNELIO Import Loan Amortizations"
-        Me.SELVAFENImportAmortButton.UseVisualStyleBackColor = True
+        Me.SJCImportAmortButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SJCImportAmortButton.Location = New System.Drawing.Point(790, 387)
+        Me.SJCImportAmortButton.Name = "SELVAFENImportAmortButton"
+        Me.SJCImportAmortButton.Size = New System.Drawing.Size(236, 36)
+        Me.SJCImportAmortButton.TabIndex = 214
+        Me.SJCImportAmortButton.Text = "LANNELIO Import Loan Amortizations"
+        Me.SJCImportAmortButton.UseVisualStyleBackColor = True
         '
         'txtColValueRestLoan
         '

@@ -450,6 +450,7 @@ ReInitLogin:
         My.Settings.RunTimeSDAccountsDBConnectionString = My.Settings.UserSDAccountsDBConnectionString
         ' As with the login, the connection takes its string from a settings value rather than
         ' from the local variable.
+        Me.SDCN = New System.Data.SQLite.SQLiteConnection
         Me.SDCN.ConnectionString = My.Settings.CitrusImporterSalDedSettingsDBConnectionString
 
         My.Application.DoEvents()
