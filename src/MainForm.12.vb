@@ -9,7 +9,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub AddSDAccountButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSDAccountButton.Click
+    Private Sub AddSDAccountButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSDAccountButton.Click, AddSDAccountToolStripMenuItem.Click
 
         ' Saves pending grid edits first; otherwise the Fill would discard them.
         SDAccountsTableAdapter.Update(SDAccountsDataSet.SDAccounts)
@@ -78,7 +78,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SaveSDAccountButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveSDAccountButton.Click
+    Private Sub SaveSDAccountButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveSDAccountButton.Click, SaveSDAccountsToolStripMenuItem.Click
 
         SDAccountsTableAdapter.Update(SDAccountsDataSet.SDAccounts)
 

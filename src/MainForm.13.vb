@@ -462,4 +462,56 @@ GetNextRow:
 
     End Sub
 
+    ''' <summary>
+    ''' Hides or shows the amortization grid; its rows stay as they are.
+    ''' </summary>
+    Private Sub ShowGridCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowGridCheckBox.CheckedChanged
+        AmortDataGridView.Visible = ShowGridCheckBox.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Finding clients by full name reads the Last, First and Middle Name columns, so their boxes
+    ''' are ticked with it.
+    ''' </summary>
+    Private Sub UseFullNameFindClientCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UseFullNameFindClientCheckBox.CheckedChanged
+        If UseFullNameFindClientCheckBox.Checked Then
+            LastNameCheckBox.Checked = True
+            FirstNameCheckBox.Checked = True
+            MiddleNameCheckBox.Checked = True
+        End If
+    End Sub
+
+    ' The Setup button and column box beside each "Set ... as" combo serve only when no default
+    ' is chosen.
+    Private Sub SetLoanTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetLoanTypeComboBox.SelectedIndexChanged
+        SetupLoanTypesButton.Enabled = (SetLoanTypeComboBox.SelectedIndex = -1)
+        LoanTypeColTextBox.Enabled = (SetLoanTypeComboBox.SelectedIndex = -1)
+        ' Update Loan Acct No. sets loans to the chosen loan type's account.
+        UpdateLoanAcctNoButton.Enabled = (SetLoanTypeComboBox.SelectedIndex <> -1)
+    End Sub
+
+    Private Sub SetTermsTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetTermsTypeComboBox.SelectedIndexChanged
+        SetupTermsTypeButton.Enabled = (SetTermsTypeComboBox.SelectedIndex = -1)
+        TermsTypeColTextBox.Enabled = (SetTermsTypeComboBox.SelectedIndex = -1)
+    End Sub
+
+    Private Sub SetMOPComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetMOPComboBox.SelectedIndexChanged
+        SetupMOPTypesButton.Enabled = (SetMOPComboBox.SelectedIndex = -1)
+        MOPColTextBox.Enabled = (SetMOPComboBox.SelectedIndex = -1)
+    End Sub
+
+    Private Sub SetIntTermComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetIntTermComboBox.SelectedIndexChanged
+        SetupIntTermsButton.Enabled = (SetIntTermComboBox.SelectedIndex = -1)
+        IntTermColTextBox.Enabled = (SetIntTermComboBox.SelectedIndex = -1)
+    End Sub
+
+    Private Sub SetCompMethodComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetCompMethodComboBox.SelectedIndexChanged
+        CompMethodColTextBox.Enabled = (SetCompMethodComboBox.SelectedIndex = -1)
+        ValueDimYesTextBox.Enabled = (SetCompMethodComboBox.SelectedIndex = -1)
+        ValueDimNoTextBox.Enabled = (SetCompMethodComboBox.SelectedIndex = -1)
+    End Sub
+
+    Private Sub SetInterestTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetInterestTypeComboBox.SelectedIndexChanged
+    End Sub
+
 End Class

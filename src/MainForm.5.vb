@@ -28,6 +28,7 @@ Partial Public Class MainForm
         Dim sUserName As String
         Dim sLicenseStatus As String
 
+        mbFormLoading = True
         dblRow = 0
         dblCount = 0
 

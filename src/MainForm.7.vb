@@ -304,4 +304,31 @@ Partial Public Class MainForm
 
     End Sub
 
+    Private Sub LoanDocTypeComboBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoanDocTypeComboBox.Click
+    End Sub
+
+    ''' <summary>
+    ''' Lists the unused loan document numbers of the chosen type and project, as STEP 2 does for
+    ''' its document type.
+    ''' </summary>
+    Private Sub LoanDocTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoanDocTypeComboBox.SelectedIndexChanged
+        Dim lProjectID As Integer, lDocTypeID As Integer
+
+        If mbFormLoading Or LoanDocTypeComboBox.SelectedIndex = -1 Then Exit Sub
+
+        lProjectID = SelProjectComboBox.SelectedValue
+        lDocTypeID = LoanDocTypeComboBox.SelectedValue
+        Me.Doc_numTableAdapter1.Fill(Me.LoanDocNumDataSet.doc_num, lProjectID, lDocTypeID, 0)
+        StartingLoanAppDocNoComboBox.SelectedIndex = -1
+    End Sub
+
+    Private Sub StartingLoanAppDocNoComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartingLoanAppDocNoComboBox.SelectedIndexChanged
+    End Sub
+
+    Private Sub SelDebitAcct1ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelDebitAcct1ComboBox.SelectedIndexChanged
+    End Sub
+
+    Private Sub TabPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage2.Click, TabPage3.Click, TabPage3.Enter, TabPage3.GotFocus, TabPage4.Click
+    End Sub
+
 End Class

@@ -520,4 +520,15 @@ EndAdding:
         SetupCivilStatusDialog.ShowDialog(Me)
     End Sub
 
+    Private Sub SetupLoanTypesButton_Click(sender As Object, e As EventArgs) Handles SetupLoanTypesButton.Click
+        ' The loan accounts are those that start-up or the last project change filled.
+        If Me.Gl4BindingSource5.List.Count = 0 Then
+            MsgBox("There are no Loan Types to setup!" & vbCrLf & vbCrLf & _
+                   "Please define Loan Accounts in Citrus System Chart of Accounts.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        SetupLoanTypesDialog.ShowDialog(Me)
+    End Sub
+
 End Class
