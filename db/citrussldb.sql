@@ -180,7 +180,8 @@ CREATE TABLE IF NOT EXISTS modepayment (
 ) ENGINE=InnoDB;
 
 -- Document types. The program looks up 'AR' (member accounts), 'LA' (loans) and reads the
--- kind of a voucher from the first two letters of 'doc_type - description' (OR, CV, JV ...).
+-- kind of a voucher from the first two letters of its display, CONCAT(doc_type, ' - ',
+-- description), e.g. 'JV - JOURNAL VOUCHER' (OR, CV, JV, WD, FL, DM).
 -- It takes iddoc_type 7 for AR and 8 for LA in the Excel import (MainForm.6.vb).
 CREATE TABLE IF NOT EXISTS doc_type (
   iddoc_type TINYINT UNSIGNED NOT NULL AUTO_INCREMENT,
