@@ -10,7 +10,7 @@ Public Class ProductActivationDialog
         '----------------------------------------------------------------------------------
         Dim coopname As String = Nothing
         Dim strURL As String = Nothing
-        strURL = "https://licensing.example/addonlic/activate_coopname.php?key=" & InstallationDateTextBox.Text
+        strURL = My.Settings.LicenseServerAddress & "activate_coopname.php?key=" & InstallationDateTextBox.Text
 
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
@@ -41,7 +41,7 @@ Public Class ProductActivationDialog
         '----------------------------------------------------------------------------------
         Dim username As String = Nothing
         strURL = Nothing
-        strURL = "https://licensing.example/addonlic/activate_username.php?key=" & InstallationDateTextBox.Text
+        strURL = My.Settings.LicenseServerAddress & "activate_username.php?key=" & InstallationDateTextBox.Text
 
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
@@ -72,7 +72,7 @@ Public Class ProductActivationDialog
         '----------------------------------------------------------------------------------
         Dim acctno As String = Nothing
         strURL = Nothing
-        strURL = "https://licensing.example/addonlic/activate_acctno.php?key=" & InstallationDateTextBox.Text
+        strURL = My.Settings.LicenseServerAddress & "activate_acctno.php?key=" & InstallationDateTextBox.Text
 
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
@@ -106,7 +106,7 @@ Public Class ProductActivationDialog
             StatusLabel.Text = "STATUS:  "
             Dim kword As String = Nothing
             strURL = Nothing
-            strURL = "https://licensing.example/addonlic/activate_app.php?key=" & InstallationDateTextBox.Text
+            strURL = My.Settings.LicenseServerAddress & "activate_app.php?key=" & InstallationDateTextBox.Text
 
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
@@ -133,7 +133,7 @@ Public Class ProductActivationDialog
                 If LicenseStatusTextBox.Text = "EXPIRED" Then
                     Dim appstring As String = Nothing
                     strURL = Nothing
-                    strURL = "https://licensing.example/addonlic/app_setexpired.php?key=" & InstallationDateTextBox.Text
+                    strURL = My.Settings.LicenseServerAddress & "app_setexpired.php?key=" & InstallationDateTextBox.Text
 
                     ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
@@ -162,7 +162,7 @@ Public Class ProductActivationDialog
 
                 Dim appstring As String = Nothing
                 strURL = Nothing
-                strURL = "https://licensing.example/addonlic/app_setactivated.php?key=" & InstallationDateTextBox.Text
+                strURL = My.Settings.LicenseServerAddress & "app_setactivated.php?key=" & InstallationDateTextBox.Text
 
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
@@ -222,7 +222,7 @@ Public Class ProductActivationDialog
 
             Dim kword As String = Nothing
             Dim strURL As String = Nothing
-            strURL = "https://licensing.example/addonlic/register.php?key=" & InstallationDateTextBox.Text
+            strURL = My.Settings.LicenseServerAddress & "register.php?key=" & InstallationDateTextBox.Text
             strURL = strURL & "&coopname=" & Uri.EscapeDataString(CoopNameTextBox.Text)
             strURL = strURL & "&username=" & Uri.EscapeDataString(UserNameTextBox.Text)
             strURL = strURL & "&pcname=" & Uri.EscapeDataString(ComputerNameTextBox.Text)
