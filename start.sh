@@ -24,7 +24,9 @@ for i in $(seq 50); do
     kill -0 $! 2>/dev/null || { echo "licence stand-in did not start (port $port taken? set LICENSE_PORT)"; exit 1; }
     sleep 0.2
 done
-rm -rf src/bin/Run && cp -r src/bin/Release src/bin/Run
+# The run folder keeps its own data files (the SD accounts file) across starts.
+mkdir -p src/bin/Run && cp -ru src/bin/Release/. src/bin/Run/
+cp src/bin/Release/CitrusExcelTransactionImporter.exe.config src/bin/Run/
 sed -i "s|<value>https://licensing.example/addonlic/</value>|<value>http://127.0.0.1:$port/addonlic/</value>|" \
     src/bin/Run/CitrusExcelTransactionImporter.exe.config
 mono src/bin/Run/CitrusExcelTransactionImporter.exe "$@"
