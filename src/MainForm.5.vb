@@ -28,6 +28,7 @@ Partial Public Class MainForm
         Dim sUserName As String
         Dim sLicenseStatus As String
 
+        mbFormLoading = True
         dblRow = 0
         dblCount = 0
 
@@ -450,6 +451,7 @@ ReInitLogin:
         My.Settings.RunTimeSDAccountsDBConnectionString = My.Settings.UserSDAccountsDBConnectionString
         ' As with the login, the connection takes its string from a settings value rather than
         ' from the local variable.
+        Me.SDCN = New System.Data.SQLite.SQLiteConnection
         Me.SDCN.ConnectionString = My.Settings.CitrusImporterSalDedSettingsDBConnectionString
 
         My.Application.DoEvents()
