@@ -382,7 +382,6 @@ Public Class ClientClustersDataSet
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnidcluster}, true))
             Me.columnidcluster.AllowDBNull = false
             Me.columnidcluster.Unique = true
-            Me.columnidgroup_area.AllowDBNull = false
             Me.columncluster.AllowDBNull = false
             Me.columncluster.MaxLength = 25
         End Sub
@@ -533,7 +532,11 @@ Public Class ClientClustersDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property idgroup_area() As UInteger
             Get
-                Return CType(Me(Me.tablecluster.idgroup_areaColumn),UInteger)
+                Try 
+                    Return CType(Me(Me.tablecluster.idgroup_areaColumn),UInteger)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'idgroup_area' in table 'cluster' is DBNull.", e)
+                End Try
             End Get
             Set
                 Me(Me.tablecluster.idgroup_areaColumn) = value
@@ -549,6 +552,16 @@ Public Class ClientClustersDataSet
                 Me(Me.tablecluster.clusterColumn) = value
             End Set
         End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Function Isidgroup_areaNull() As Boolean
+            Return Me.IsNull(Me.tablecluster.idgroup_areaColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub Setidgroup_areaNull()
+            Me(Me.tablecluster.idgroup_areaColumn) = Global.System.Convert.DBNull
+        End Sub
     End Class
     
     '''<summary>

@@ -409,7 +409,7 @@ Public Class UserLookupDataSet
             Me.columnidusers.Unique = true
             Me.columnlogin_id.AllowDBNull = false
             Me.columnlogin_id.Unique = true
-            Me.columnlogin_id.MaxLength = 20
+            Me.columnlogin_id.MaxLength = 32
             Me.columnclosed.AllowDBNull = false
             Me.columnblocked.AllowDBNull = false
             Me.columnadmin.AllowDBNull = false

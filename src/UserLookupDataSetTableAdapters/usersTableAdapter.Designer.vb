@@ -109,7 +109,7 @@ Namespace UserLookupDataSetTableAdapters
             param.ParameterName = "@login_id"
             param.DbType = Global.System.Data.DbType.[String]
             param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.VarChar
-            param.Size = 20
+            param.Size = 32
             param.IsNullable = true
             param.SourceColumn = "login_id"
             Me._commandCollection(0).Parameters.Add(param)
