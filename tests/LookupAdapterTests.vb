@@ -95,6 +95,10 @@ Public Class LookupAdapterTests
         Assert.Equal("AR-0004|AR-0005", Column(ds.doc_num, "doc_num"))
         ta.Fill(ds.doc_num, 2, 7, 0)
         Assert.Equal("23", Column(ds.doc_num, "iddoc_num"))
+        ' The loan application numbers list the same way (LoanDocTypeComboBox).
+        Dim loanNums As New LoanDocNumDataSet
+        Call New LoanDocNumDataSetTableAdapters.doc_numTableAdapter1().Fill(loanNums.doc_num, 1, 8, 0)
+        Assert.Equal("LA-0002|LA-0003|LA-0004", Column(loanNums.doc_num, "doc_num"))
     End Sub
 
     <Fact>

@@ -13,6 +13,12 @@ Namespace LoanDocNumDataSetTableAdapters
     Public Class doc_numTableAdapter1
         Inherits Global.System.ComponentModel.Component
         
+        Private WithEvents _adapter As Global.MySql.Data.MySqlClient.MySqlDataAdapter
+        
+        Private _connection As Global.MySql.Data.MySqlClient.MySqlConnection
+        
+        Private _commandCollection() As Global.MySql.Data.MySqlClient.MySqlCommand
+        
         Private _clearBeforeFill As Boolean
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -20,6 +26,46 @@ Namespace LoanDocNumDataSetTableAdapters
             MyBase.New
             Me.ClearBeforeFill = true
         End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Friend ReadOnly Property Adapter() As Global.MySql.Data.MySqlClient.MySqlDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Property Connection() As Global.MySql.Data.MySqlClient.MySqlConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                        CType(Me.CommandCollection(i),Global.MySql.Data.MySqlClient.MySqlCommand).Connection = value
+                    End If
+                    i = (i + 1)
+                Loop
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected ReadOnly Property CommandCollection() As Global.MySql.Data.MySqlClient.MySqlCommand()
+            Get
+                If (Me._commandCollection Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me._commandCollection
+            End Get
+        End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property ClearBeforeFill() As Boolean
@@ -30,6 +76,88 @@ Namespace LoanDocNumDataSetTableAdapters
                 Me._clearBeforeFill = value
             End Set
         End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.MySql.Data.MySqlClient.MySqlDataAdapter()
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+            tableMapping.SourceTable = "Table"
+            tableMapping.DataSetTable = "doc_num"
+            tableMapping.ColumnMappings.Add("iddoc_num", "iddoc_num")
+            tableMapping.ColumnMappings.Add("idproject", "idproject")
+            tableMapping.ColumnMappings.Add("iddoc_type", "iddoc_type")
+            tableMapping.ColumnMappings.Add("doc_num", "doc_num")
+            tableMapping.ColumnMappings.Add("used", "used")
+            Me._adapter.TableMappings.Add(tableMapping)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.MySql.Data.MySqlClient.MySqlConnection()
+            Me._connection.ConnectionString = Global.CitrusExcelTransactionImporter.My.MySettings.Default.citrussldbConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.MySql.Data.MySqlClient.MySqlCommand(0) {}
+            Me._commandCollection(0) = New Global.MySql.Data.MySqlClient.MySqlCommand()
+            Me._commandCollection(0).Connection = Me.Connection
+            Me._commandCollection(0).CommandText = "SELECT iddoc_num, idproject, iddoc_type, doc_num, used FROM doc_num WHERE (idpro"& _ 
+                "ject = @idproject) AND (iddoc_type = @iddoc_type) AND (used = 0) AND (iddoc_num "& _ 
+                "> @iddoc_num) ORDER BY iddoc_num"
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Dim param As Global.MySql.Data.MySqlClient.MySqlParameter = New Global.MySql.Data.MySqlClient.MySqlParameter()
+            param.ParameterName = "@idproject"
+            param.DbType = Global.System.Data.DbType.[Object]
+            param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.Byte
+            param.Size = 1024
+            param.IsNullable = true
+            param.SourceColumn = "idproject"
+            Me._commandCollection(0).Parameters.Add(param)
+            param = New Global.MySql.Data.MySqlClient.MySqlParameter()
+            param.ParameterName = "@iddoc_type"
+            param.DbType = Global.System.Data.DbType.[Object]
+            param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.Byte
+            param.Size = 1024
+            param.IsNullable = true
+            param.SourceColumn = "iddoc_type"
+            Me._commandCollection(0).Parameters.Add(param)
+            param = New Global.MySql.Data.MySqlClient.MySqlParameter()
+            param.ParameterName = "@iddoc_num"
+            param.DbType = Global.System.Data.DbType.[Object]
+            param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.UInt32
+            param.Size = 1024
+            param.IsNullable = true
+            param.SourceColumn = "iddoc_num"
+            Me._commandCollection(0).Parameters.Add(param)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As LoanDocNumDataSet.doc_numDataTable, ByVal idproject As Object, ByVal iddoc_type As Object, ByVal iddoc_num As Object) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (idproject Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("idproject")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(idproject,Object)
+            End If
+            If (iddoc_type Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("iddoc_type")
+            Else
+                Me.Adapter.SelectCommand.Parameters(1).Value = CType(iddoc_type,Object)
+            End If
+            If (iddoc_num Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("iddoc_num")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(iddoc_num,Object)
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
     End Class
     
 End Namespace
