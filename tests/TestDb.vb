@@ -14,11 +14,15 @@ Public Module TestDb
         Return s
     End Function
 
-    ''' <summary>The connection string MainForm_Shown builds when citrustest is typed.</summary>
-    Public Function Login(ByVal sDatabase As String) As String
+    Public Function Server() As String
         Dim sServer As String = Environment.GetEnvironmentVariable("CITRUS_TEST_DB_SERVER")
         If String.IsNullOrEmpty(sServer) Then sServer = "localhost"
-        Return "server=" & sServer & ";User Id=citrustest;password=citrustest" & "DB_PASSWORD_SUFFIX;Persist Security Info=True;database=" & sDatabase
+        Return sServer
+    End Function
+
+    ''' <summary>The connection string MainForm_Shown builds when citrustest is typed.</summary>
+    Public Function Login(ByVal sDatabase As String) As String
+        Return "server=" & Server() & ";User Id=citrustest;password=citrustest" & "DB_PASSWORD_SUFFIX;Persist Security Info=True;database=" & sDatabase
     End Function
 
     ''' <summary>A file of the repository, found upwards from the test assembly.</summary>
