@@ -34,7 +34,7 @@ fi
 dotnet build tests/CitrusExcelTransactionImporter.Tests.vbproj -c Release -v q -nologo || { echo "0 passed, 1 failed"; exit 1; }
 runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 mkdir -p tests/results/home
-HOME="$PWD/tests/results/home" mono "$runner" tests/bin/Release/CitrusExcelTransactionImporter.Tests.dll -noshadow -parallel none -xml tests/results/results.xml
+HOME="$PWD/tests/results/home" mono "$runner" tests/bin/Release/CitrusExcelTransactionImporter.Tests.dll -noshadow -parallel none -xml tests/results/results.xml "$@"
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
