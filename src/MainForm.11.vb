@@ -80,6 +80,11 @@ Partial Public Class MainForm
             EndDataRowTextBox.Focus()
             Exit Sub
         End If
+        If LIBLoanAcctComboBox.SelectedIndex < 1 Then
+            MsgBox("Please select a Loan Account first!", MsgBoxStyle.Exclamation)
+            LIBLoanAcctComboBox.Focus()
+            Exit Sub
+        End If
 
         Dim response = MsgBox("You are now ready to Import your Excel File." + vbCrLf + vbCrLf + _
                       "Import Loan and Interest Balances now?", _
@@ -169,7 +174,8 @@ Partial Public Class MainForm
         Catch ex As Exception
             MsgBox(ex.Message + vbCrLf + _
                   "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            Exit Sub
+            mbCancel = True
+            GoTo ImportExit
         End Try
 
 

@@ -357,7 +357,8 @@ Partial Public Class MainForm
             MsgBox(ex.Message & vbNewLine & _
                    "Please check the Worksheet Name you entered.", _
                    MsgBoxStyle.Exclamation)
-            Exit Sub
+            mbCancel = True
+            GoTo ImportEnd
         End Try
 
         intStartRow = StartDataRowTextBox.Text
@@ -500,10 +501,6 @@ Partial Public Class MainForm
                     ProcStatusLabel.Text = "Reading..."
                     My.Application.DoEvents()
 
-                    ' strPayDateData and strAcctCode hold the member code and loan account of the
-                    ' loaded loan. Empty values mean no loan is loaded.
-                    strPayDateData = strMemCodeCitrus
-                    strAcctCode = strLoanAccountCodeCitrus
                     ' dtDateBal keeps the grant date of the loaded loan as the third part of the
                     ' key.
                     dtDateBal = dtDateGranted
@@ -575,6 +572,10 @@ Partial Public Class MainForm
 
                     End If
 
+                    ' strPayDateData and strAcctCode hold the member code and loan account of the
+                    ' loaded loan. Empty values mean no loan is loaded.
+                    strPayDateData = strMemCodeCitrus
+                    strAcctCode = strLoanAccountCodeCitrus
                     'GET LOAN INFORMATION
                     'Lookup information on current loan
                     LoanAppTableAdapter.Fill(Me.LoanAppDataSet.loan, intLoanID, intIDProject)
@@ -823,8 +824,14 @@ Partial Public Class MainForm
                 strAcctCode = ""
             Loop
 
+' Every GoTo NextRow1 lands here: the row in error is skipped. A row whose member, loan account or
+' loan is not found loads no loan, so each row of that loan is reported and skipped.
+NextRow1:
             My.Application.DoEvents()
         Next
+
+ImportEnd:
+        If strPayDateData <> "" Or strAcctCode <> "" Then
 
         ' The last loan in the range is saved here, because the save inside the loop only happens
         ' when a later row has a different key. This also runs after Cancel, so the loan being
@@ -908,11 +915,9 @@ Partial Public Class MainForm
         Catch mySQLErr As MySqlException
             MsgBox(mySQLErr.Message, MsgBoxStyle.OkOnly)
         End Try
+        End If
 
-' Every GoTo NextRow1 lands here. A missing member, loan account or loan, or an invalid date,
-' therefore ends the whole import rather than skipping one row, and loans saved earlier stay
-' saved. Close(False) closes the workbook without saving it.
-NextRow1:
+        ' Close(False) closes the workbook without saving it.
         myExcel.Application.ActiveWorkbook.Close(False)
         myExcel.Quit()
         myExcel = Nothing

@@ -218,7 +218,8 @@ Partial Public Class MainForm
             ExcelWkSht.Activate()
         Catch exExcel As Exception
             MsgBox(exExcel.Message & vbNewLine & "Please check the Worksheet Name you entered.", vbExclamation)
-            Exit Sub
+            mbCancel = True
+            GoTo ExitProcedure
         End Try
 
         ' These text-to-Integer conversions rely on the numeric checks above.
@@ -412,6 +413,7 @@ Partial Public Class MainForm
 NextRow:
             Application.DoEvents()
         Next
+ExitProcedure:
         'Exit procedure
         ExcelApp.Application.ActiveWorkbook.Close(False)
         ' The workbook is closed with False, so nothing written to it is saved. It is the active

@@ -158,7 +158,7 @@ Partial Public Class MainForm
                     oConn.Close()
                     mbProcessing = False
                     mbCancel = True
-                    Continue For
+                    Exit For
                 End Try
 
                 ' A zero means no unused AR document number is left, so processing stops. Rows
@@ -183,7 +183,7 @@ Partial Public Class MainForm
                     MsgBox(myerror.Message)
                     oConn.Close()
                     mbProcessing = False
-                    Continue For
+                    Exit For
                 End Try
 
                 oUpdateDocNumCmd.Parameters("@iddoc_num").Value = iIdDocNum
@@ -194,7 +194,7 @@ Partial Public Class MainForm
                     MsgBox(myerror.Message)
                     oConn.Close()
                     mbProcessing = False
-                    Continue For
+                    Exit For
                 End Try
 
 
@@ -214,7 +214,7 @@ Partial Public Class MainForm
                     MsgBox(myerror.Message)
                     oConn.Close()
                     mbProcessing = False
-                    Continue For
+                    Exit For
                 End Try
             End If
         Next
@@ -335,7 +335,8 @@ FinishProcessing:
         Catch myerror As Exception
 
             MsgBox(myerror.Message & vbNewLine & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            Exit Sub
+            Me.mbCancel = True
+            GoTo ImportExit
 
         End Try
 
@@ -438,6 +439,7 @@ FinishProcessing:
             My.Application.DoEvents()
 
         Next
+ImportExit:
         Me.MembersCountLabel.Text = Format(iCount, "N0")
 
         My.Application.DoEvents()
