@@ -317,7 +317,7 @@ Partial Public Class MainForm
 
         ' The grid is unbound while rows are added and is rebound to ExcelDataBindingSource once
         ' all lines are built.
-        ImportDataGridView.DataSource = DBNull.Value
+        ImportDataGridView.DataSource = Nothing
         ImportDataGridView.Refresh()
 
         My.Application.DoEvents()
@@ -437,6 +437,7 @@ Partial Public Class MainForm
                 End If
 
                 For mnCnt2 As Integer = 0 To SalDedAcctsDataGridView.Rows.Count - 1
+                    If CInt(SalDedAcctsDataGridView.Rows(mnCnt2).Cells(1).Value) = 0 Then Continue For
 
                     ' Column 7 of each account row is that account's running total across all
                     ' members. It is zeroed before the loop and written back after each credit, so
@@ -551,6 +552,7 @@ Partial Public Class MainForm
         msMemName = ""
         mdblTotalDebit = 0
         For mnCnt2 As Integer = 0 To SalDedAcctsDataGridView.Rows.Count - 1
+            If CInt(SalDedAcctsDataGridView.Rows(mnCnt2).Cells(1).Value) = 0 Then Continue For
             mnSumAmount = CDbl(SalDedAcctsDataGridView.Rows(mnCnt2).Cells(7).Value)
             mnDebit = 0
             msStatus = ""

@@ -87,7 +87,7 @@ Partial Public Class MainForm
         insertcmd.Parameters.Add("@idclient", MySqlDbType.Int32)
 
 
-        Dim oleDBconnect As New OleDbConnection
+        Dim oleDBconnect As OleDbConnection
         Dim oleDBadapter As New OleDbDataAdapter
         Dim oleDBCmd1 As OleDbCommand
         Dim oleDBCmd2 As OleDbCommand
@@ -99,9 +99,6 @@ Partial Public Class MainForm
 
         FromPath = "C:\COOP CLIENT DATA\LANNELIO DATA FOR IMPORT\NOVEMBER 11 DATA"
         FromTable = "RP_CLR07"
-        ' With the Jet dBase driver, Data Source is the folder and the table name is the file name
-        ' inside it.
-        oleDBconnect.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FromPath & ";Extended Properties=dBase III"
 
         Dim doc_no As String
         Dim cact_no As String
@@ -110,6 +107,10 @@ Partial Public Class MainForm
         Dim idclient As Integer
 
         Try
+            oleDBconnect = New OleDbConnection
+            ' With the Jet dBase driver, Data Source is the folder and the table name is the file name
+            ' inside it.
+            oleDBconnect.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FromPath & ";Extended Properties=dBase III"
 
             oleDBCmd2 = New OleDbCommand("SELECT COUNT(*) AS TotRec FROM " & FromTable, oleDBconnect)
             oleDBCmd2.CommandType = CommandType.Text
@@ -235,6 +236,7 @@ MovetoNext:
             ' Catches Jet or reader errors, and any non-MySQL exception raised inside the loop.
             MsgBox("Error while connecting to database." & vbNewLine & _
                    exc.Message & vbNewLine & exc.ToString)
+            mbCancel = True
         End Try
 
 
