@@ -27,6 +27,9 @@ done
 # The run folder keeps its own data files (the SD accounts file) across starts.
 mkdir -p src/bin/Run && cp -ru src/bin/Release/. src/bin/Run/
 cp src/bin/Release/CitrusExcelTransactionImporter.exe.config src/bin/Run/
-sed -i "s|<value>https://licensing.example/addonlic/</value>|<value>http://127.0.0.1:$port/addonlic/</value>|" \
+# Mono's OleDb classes throw from their finalizers (Import Co-Makers makes one): the legacy policy
+# lets the program go on past that.
+sed -i -e "s|<value>https://licensing.example/addonlic/</value>|<value>http://127.0.0.1:$port/addonlic/</value>|" \
+    -e 's|<runtime>|<runtime><legacyUnhandledExceptionPolicy enabled="1" />|' \
     src/bin/Run/CitrusExcelTransactionImporter.exe.config
 mono src/bin/Run/CitrusExcelTransactionImporter.exe "$@"
