@@ -2039,4 +2039,177 @@ Partial Public Class MainForm
         My.Application.DoEvents()
     End Sub
 
+    ' Finds each sheet row's client as the client import does (full name, employee number or
+    ' member code) and writes the client's code and name into the Client Code and Client Name
+    ' columns, then saves the workbook.
+    Private Sub UpdateExcelWCodesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateExcelWCodesButton.Click
+        Dim ExcelApp As excel.Application
+        Dim ExcelWB As excel.Workbook
+        Dim ExcelWS As excel.Worksheet
+        Dim myWtClientRow As MemberLookupDataSet.clientRow
+        Dim temp As String
+        Dim lsClientCode As String
+        Dim lsEmpNo As String
+        Dim liProject As Integer
+        Dim liTotalRecs As Integer
+        Dim liTotalUpdatedCtr As Integer
+        Dim iExcelValues As Integer
+        Dim liCtr As Integer
+
+        If Trim(ExcelFileTextBox.Text) = "" Then
+            MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
+            BrowseButton.Focus()
+            Exit Sub
+        End If
+
+        If Trim(WorksheetNameTextBox.Text) = "" Then
+            MsgBox("Please enter Worksheet Name from your Excel File!", MsgBoxStyle.Exclamation)
+            WorksheetNameTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Not IsNumeric(StartDataRowTextBox.Text) Or Not IsNumeric(EndDataRowTextBox.Text) Then
+            MsgBox("Please enter a valid Number as Starting and Ending Data Row!", MsgBoxStyle.Exclamation)
+            StartDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Val(EndDataRowTextBox.Text) < Val(StartDataRowTextBox.Text) Then
+            MsgBox("Ending Data Row must be >= Starting Data Row!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If UseFullNameFindClientCheckBox.Checked Then
+            If Trim(LastNameColTextBox.Text) = "" Or Trim(FirstNameColTextBox.Text) = "" Or Trim(MidNameColTextBox.Text) = "" Then
+                MsgBox("Please enter Column Letters for Last, First and Middle Name fields!", MsgBoxStyle.Exclamation)
+                LastNameColTextBox.Focus()
+                Exit Sub
+            End If
+        ElseIf SearchByEmpNoCheckBox.Checked Then
+            If Trim(EmpNoColTextBox.Text) = "" Then
+                MsgBox("Please enter Column Letter for Employee Number field!", MsgBoxStyle.Exclamation)
+                EmpNoColTextBox.Focus()
+                Exit Sub
+            End If
+        Else
+            If Trim(MemberCodeTextBox.Text) = "" Then
+                MsgBox("Please enter Member Code column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+                MemberCodeTextBox.Focus()
+                Exit Sub
+            End If
+        End If
+
+        If Trim(UpdExcelClientCodeColTextBox.Text) = "" Then
+            MsgBox("Please enter Client Code column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            UpdExcelClientCodeColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(UpdExcelClientNameColTextBox.Text) = "" Then
+            MsgBox("Please enter Client Name column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            UpdExcelClientNameColTextBox.Focus()
+            Exit Sub
+        End If
+
+        liCtr = MsgBox("This will write the Client Codes and Names found into your Excel File." & vbCrLf & "Please close the Excel File if it is open." & _
+                       vbCrLf & vbCrLf & "Update Excel with Codes & Names now?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
+        If liCtr = MsgBoxResult.No Then Exit Sub
+
+        AppStatusLabel.Text = "Updating Excel..."
+        AppProgressBar.Visible = True
+        AppProgressBar.Value = 0
+        mbProcessing = True
+        mbCancel = False
+        CancelButton.Visible = True
+        CloseButton.Enabled = False
+        ImportClientsInfoButton.Enabled = False
+        UpdateExcelWCodesButton.Enabled = False
+        My.Application.DoEvents()
+
+        ExcelApp = New excel.ApplicationClass
+        ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
+        Try
+            ExcelWS = ExcelWB.Worksheets(WorksheetNameTextBox.Text)
+            ExcelWS.Activate()
+        Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            ExcelApp.Application.ActiveWorkbook.Close(False)
+            ExcelApp.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            CloseButton.Enabled = True
+            ImportClientsInfoButton.Enabled = True
+            UpdateExcelWCodesButton.Enabled = True
+            AppStatusLabel.Text = "Ready"
+            Exit Sub
+        End Try
+
+        liProject = SelProjectComboBox.SelectedValue
+
+        For i As Integer = Val(StartDataRowTextBox.Text) To Val(EndDataRowTextBox.Text)
+            liTotalRecs = liTotalRecs + 1
+            TotalRecClientsLabel.Text = Format(liTotalRecs, "N0")
+            iExcelValues = Int(i / Val(EndDataRowTextBox.Text) * 100)
+            AppStatusLabel.Text = "Updating Excel...  " & iExcelValues & "%"
+            AppProgressBar.Step = iExcelValues - AppProgressBar.Value
+            AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+            If mbCancel = True Then Exit For
+
+            ' Find the client as ImportClientsInfoButton_Click does
+            If UseFullNameFindClientCheckBox.Checked Then
+                ClientTableAdapter.FillByFullName(Me.MemberLookupDataSet.client, liProject, _
+                                                  Mid(ExcelWS.Range(LastNameColTextBox.Text & i).Text, 1, 30), _
+                                                  Mid(ExcelWS.Range(FirstNameColTextBox.Text & i).Text, 1, 30), _
+                                                  Mid(ExcelWS.Range(MidNameColTextBox.Text & i).Text, 1, 30))
+            ElseIf SearchByEmpNoCheckBox.Checked = True Then
+                temp = EmpNoColTextBox.Text
+                temp = temp & i
+                lsEmpNo = Trim(ExcelWS.Range(temp).Text())
+                ClientTableAdapter.FillByEmpNo(Me.MemberLookupDataSet.client, liProject, lsEmpNo)
+            Else
+                temp = MemberCodeTextBox.Text
+                temp = temp & i
+                lsClientCode = Trim(Mid(ExcelWS.Range(temp).Text, 1, 20))
+                ClientTableAdapter.FillByMemCode(Me.MemberLookupDataSet.client, lsClientCode, liProject)
+            End If
+
+            ' A row whose client is not found keeps its cells as they are
+            If ClientBindingSource.Count > 0 Then
+                myWtClientRow = CType(ClientBindingSource.Current, DataRowView).Row
+                ExcelWS.Range(UpdExcelClientCodeColTextBox.Text & i).Value = myWtClientRow.client_code
+                ExcelWS.Range(UpdExcelClientNameColTextBox.Text & i).Value = myWtClientRow.account_name
+                liTotalUpdatedCtr = liTotalUpdatedCtr + 1
+                TotalRecUpdatedLabel.Text = Format(liTotalUpdatedCtr, "N0")
+            End If
+        Next
+
+        ' The workbook is saved only when a cell was written, as the client import saves only
+        ' when it marked cells.
+        If liTotalUpdatedCtr > 0 Then
+            ExcelApp.Application.ActiveWorkbook.Close(True)
+        Else
+            ExcelApp.Application.ActiveWorkbook.Close(False)
+        End If
+        ExcelApp.Quit()
+        ExcelApp = Nothing
+
+        If mbCancel = False Then
+            MsgBox("Update Excel with Codes & Names completed successfully!" & vbCrLf & vbCrLf & _
+                   "Clients Found: " & Format(liTotalUpdatedCtr, "N0") & " of " & Format(liTotalRecs, "N0"), MsgBoxStyle.Information)
+        End If
+        AppStatusLabel.Text = "Ready"
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = False
+        mbProcessing = False
+        mbCancel = False
+        CancelButton.Visible = False
+        CloseButton.Enabled = True
+        ImportClientsInfoButton.Enabled = True
+        UpdateExcelWCodesButton.Enabled = True
+        My.Application.DoEvents()
+    End Sub
+
 End Class

@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports Microsoft.Office.Interop
+Imports MySql.Data.MySqlClient
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -512,6 +513,288 @@ GetNextRow:
     End Sub
 
     Private Sub SetInterestTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetInterestTypeComboBox.SelectedIndexChanged
+    End Sub
+
+    ''' <summary>
+    ''' Adds the sheet's accounts to the selected project's chart of accounts (gl4). The GL ID
+    ''' Number column gives the account's 3rd-level group (gl3) and a "D" in the Nature column makes
+    ''' it a debit account. An Account Code the project already has is skipped and counted. The
+    ''' account lists are refilled afterwards, as a project change does.
+    ''' </summary>
+    Private Sub ImportCHOAButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportCHOAButton.Click
+        Dim lnProjectID As Integer
+        Dim lnStartRow, lnEndRow, lnCurRow As Integer
+        Dim lnAdded, lnSkipped, lnPctProgress As Integer
+        Dim lnGL3ID As Integer
+        Dim lsFieldValue, lsMessage As String
+        Dim lsAcctCode, lsAcctName As String
+        Dim lbDebit As Boolean
+
+        'Check for Required Fields
+        If Trim(ExcelFileTextBox.Text) = "" Then
+            MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
+            BrowseButton.Focus()
+            Exit Sub
+        End If
+
+        If Trim(WorksheetNameTextBox.Text) = "" Then
+            MsgBox("Please enter Worksheet Name from your Excel File!", MsgBoxStyle.Exclamation)
+            WorksheetNameTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(StartDataRowTextBox.Text) = "" Then
+            MsgBox("Please enter Starting Data Row Number from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            StartDataRowTextBox.Focus()
+            Exit Sub
+        Else
+            If Not IsNumeric(StartDataRowTextBox.Text) Then
+                MsgBox("Please enter a valid Number as Starting Data Row!", MsgBoxStyle.Exclamation)
+                StartDataRowTextBox.Focus()
+                Exit Sub
+            End If
+        End If
+
+        If Trim(EndDataRowTextBox.Text) = "" Then
+            MsgBox("Please enter Ending Data Row Number from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        Else
+            If Not IsNumeric(EndDataRowTextBox.Text) Then
+                MsgBox("Please enter a valid Number as Ending Data Row!", MsgBoxStyle.Exclamation)
+                EndDataRowTextBox.Focus()
+                Exit Sub
+            End If
+        End If
+
+        If Val(EndDataRowTextBox.Text) < Val(StartDataRowTextBox.Text) Then
+            MsgBox("Ending Data Row must be >= Starting Data Row!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        lnProjectID = SelProjectComboBox.SelectedValue
+        If lnProjectID = 0 Then
+            MsgBox("Please select a Project first!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        If Trim(CHOAGLIDNoColTextBox.Text) = "" Then
+            MsgBox("Please enter GL ID Number column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            CHOAGLIDNoColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(CHOAAcctCodeColTextBox.Text) = "" Then
+            MsgBox("Please enter Account Code column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            CHOAAcctCodeColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(CHOAAcctTitleColTextBox.Text) = "" Then
+            MsgBox("Please enter Account Title column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            CHOAAcctTitleColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(CHOANatureColTextBox.Text) = "" Then
+            MsgBox("Please enter Nature column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            CHOANatureColTextBox.Focus()
+            Exit Sub
+        End If
+
+        'Ready for import!
+        If MsgBox("You are now ready to Import your Chart of Accounts Excel File." & vbNewLine & _
+                  "For best performance, please close Excel Application running." & vbNewLine & vbNewLine & _
+                  "Continue Excel Data Importing now?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        AppStatusLabel.Text = "Importing Excel..."
+        AppProgressBar.Visible = True
+        AppProgressBar.Value = 0
+        mbProcessing = True
+        mbCancel = False
+        CancelButton.Visible = True
+
+        'Disable Navigation and Action Buttons
+        SaveSettingsButton.Enabled = False
+        ImportExcelButton.Enabled = False
+        ImportGLBEGJVButton.Enabled = False
+        ImportCHOAButton.Enabled = False
+        AddNewMembersButton.Enabled = False
+        ProcessSaveCitrusButton.Enabled = False
+        CloseButton.Enabled = False
+        My.Application.DoEvents()
+
+        'Setup Excel
+        Dim objExcel As New Excel.Application
+        Dim owb As Excel.Workbook
+        Dim wshname As Excel.Worksheet
+
+        'Open the Excel Workbook
+        owb = objExcel.Workbooks.Open(ExcelFileTextBox.Text)
+
+        'Set the Working Sheet
+        Try
+            wshname = owb.Worksheets.Item(WorksheetNameTextBox.Text)
+            wshname.Activate()
+        Catch ex As Exception
+            MsgBox(ex.Message & vbNewLine & _
+                   "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            owb.Close(False)
+            objExcel.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            SaveSettingsButton.Enabled = True
+            ImportExcelButton.Enabled = True
+            ImportGLBEGJVButton.Enabled = True
+            ImportCHOAButton.Enabled = True
+            AddNewMembersButton.Enabled = True
+            ProcessSaveCitrusButton.Enabled = True
+            CloseButton.Enabled = True
+            Exit Sub
+        End Try
+
+        Dim oConn As New MySqlConnection
+        oConn.ConnectionString = My.Settings.citrussldbConnectionString
+        oConn.Open()
+
+        ' Finds a code the project already has, from the database or from an earlier row of this
+        ' sheet.
+        Dim oFindCmd As New MySqlCommand("SELECT idgl4 FROM gl4 WHERE idproject = @idproject AND gl4_code = @gl4_code", oConn)
+        oFindCmd.Parameters.Add("@idproject", MySqlDbType.Int32)
+        oFindCmd.Parameters.Add("@gl4_code", MySqlDbType.VarChar)
+
+        Dim oInsertCmd As New MySqlCommand("INSERT INTO gl4 (idproject, idgl3, gl4_code, gl4_name, debit) VALUES (@idproject, @idgl3, @gl4_code, @gl4_name, @debit)", oConn)
+        oInsertCmd.Parameters.Add("@idproject", MySqlDbType.Int32)
+        oInsertCmd.Parameters.Add("@idgl3", MySqlDbType.Int32)
+        oInsertCmd.Parameters.Add("@gl4_code", MySqlDbType.VarChar)
+        oInsertCmd.Parameters.Add("@gl4_name", MySqlDbType.VarChar)
+        oInsertCmd.Parameters.Add("@debit", MySqlDbType.Byte)
+
+        lnStartRow = CInt(StartDataRowTextBox.Text)
+        lnEndRow = CInt(EndDataRowTextBox.Text)
+        lnAdded = 0
+        lnSkipped = 0
+
+        'Ready to Loop and Process each Excel Row
+        For lnCurRow = lnStartRow To lnEndRow
+
+            lnPctProgress = Int(lnCurRow / lnEndRow * 100)
+            AppStatusLabel.Text = "Importing Excel...  " & lnPctProgress & "%"
+            AppProgressBar.Step = (lnPctProgress - AppProgressBar.Value)
+            AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+
+            'Check for Cancellation
+            If mbCancel Then Exit For
+
+            'Get the Account Code; a row without one is passed over
+            lsFieldValue = CHOAAcctCodeColTextBox.Text & lnCurRow
+            lsAcctCode = Trim(wshname.Range(lsFieldValue).Text)
+            If lsAcctCode = "" Then GoTo GetNextRow
+            ' Code and title are cut to fit the gl4_code and gl4_name fields
+            lsAcctCode = Mid(lsAcctCode, 1, 8)
+
+            lsFieldValue = CHOAAcctTitleColTextBox.Text & lnCurRow
+            lsAcctName = Mid(Trim(wshname.Range(lsFieldValue).Text), 1, 70)
+
+            lsFieldValue = CHOAGLIDNoColTextBox.Text & lnCurRow
+            lsMessage = wshname.Range(lsFieldValue).Text
+            If Trim(lsMessage) = "" Or Not IsNumeric(lsMessage) Then
+                lsMessage = "0"
+            End If
+            lnGL3ID = CInt(lsMessage)
+
+            lsFieldValue = CHOANatureColTextBox.Text & lnCurRow
+            lbDebit = (UCase(Trim(wshname.Range(lsFieldValue).Text)) = "D")
+
+            oFindCmd.Parameters("@idproject").Value = lnProjectID
+            oFindCmd.Parameters("@gl4_code").Value = lsAcctCode
+            oInsertCmd.Parameters("@idproject").Value = lnProjectID
+            ' A row without a GL ID Number adds an account in no group.
+            oInsertCmd.Parameters("@idgl3").Value = IIf(lnGL3ID = 0, DBNull.Value, lnGL3ID)
+            oInsertCmd.Parameters("@gl4_code").Value = lsAcctCode
+            oInsertCmd.Parameters("@gl4_name").Value = lsAcctName
+            oInsertCmd.Parameters("@debit").Value = IIf(lbDebit, 1, 0)
+            Try
+                If oFindCmd.ExecuteScalar() IsNot Nothing Then
+                    lnSkipped = lnSkipped + 1
+                Else
+                    oInsertCmd.ExecuteNonQuery()
+                    lnAdded = lnAdded + 1
+                End If
+            Catch myerror As MySqlException
+                ' The import stops at the first row that fails; the rows added before it stay.
+                MsgBox(myerror.Message & vbNewLine & "Excel Row: " & lnCurRow, MsgBoxStyle.Exclamation)
+                mbCancel = True
+                Exit For
+            End Try
+
+GetNextRow:
+            My.Application.DoEvents()
+
+        Next
+
+        oConn.Close()
+
+        'Release References for both Workbook and Application before quitting the Application
+        objExcel.Application.ActiveWorkbook.Close(False)
+        objExcel.Quit()
+        objExcel = Nothing
+
+        'Refill the account lists with the new accounts
+        SelProjectComboBox_SelectedIndexChanged(sender, e)
+
+        If Not mbCancel Then
+            AppStatusLabel.Text = "Importing completed!"
+            MsgBox("Import Chart of Accounts completed successfully!" & vbNewLine & vbNewLine & _
+                   "Accounts Added: " & Format(lnAdded, "N0") & vbNewLine & _
+                   "Account Codes already found (skipped): " & Format(lnSkipped, "N0"), MsgBoxStyle.Information)
+            AppStatusLabel.Text = "Ready"
+        End If
+
+        'Hide the ProgressBar
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = False
+        mbProcessing = False
+        mbCancel = False
+        CancelButton.Visible = False
+
+        'Enable Navigation and Action Buttons
+        SaveSettingsButton.Enabled = True
+        ImportExcelButton.Enabled = True
+        ImportGLBEGJVButton.Enabled = True
+        ImportCHOAButton.Enabled = True
+        AddNewMembersButton.Enabled = True
+        ProcessSaveCitrusButton.Enabled = True
+        CloseButton.Enabled = True
+        My.Application.DoEvents()
+
+    End Sub
+
+    ''' <summary>
+    ''' Lists the 3rd-level account groups (gl3). Their ids are the GL ID Numbers that the chart of
+    ''' accounts sheet gives its accounts.
+    ''' </summary>
+    Private Sub RefreshGL3Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshGL3Button.Click
+        Dim oConn As New MySqlConnection
+        oConn.ConnectionString = My.Settings.citrussldbConnectionString
+
+        Dim oAdapter As New MySqlDataAdapter("SELECT idgl3, gl3_code, gl3_name FROM gl3 ORDER BY gl3_code", oConn)
+        Dim dtGL3 As New DataTable
+
+        Try
+            oAdapter.Fill(dtGL3)
+        Catch myerror As MySqlException
+            MsgBox(myerror.Message)
+            Exit Sub
+        End Try
+
+        GL3DataGridView.DataSource = dtGL3
+
     End Sub
 
 End Class

@@ -474,4 +474,254 @@ FinishProcessing:
 
     End Sub
 
+    ''' <summary>
+    ''' For each sheet row, the loan whose reference number (doc_no) is in the Original Loan RefNo.
+    ''' column gets the Correct Loan RefNo. and the row's loan and interest balances. A reference
+    ''' that no loan carries is skipped and listed in the completion message.
+    ''' </summary>
+    Private Sub SetCorrectLoanRefNoBalButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetCorrectLoanRefNoBalButton.Click
+
+        Dim oConn As MySqlConnection = New MySqlConnection
+
+        oConn.ConnectionString = My.Settings.citrussldbConnectionString
+
+        If Trim(Me.ExcelFileTextBox.Text) = "" Then
+            MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
+            Me.BrowseButton.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.WorksheetNameTextBox.Text) = "" Then
+            MsgBox("Please enter Worksheet Name from your Excel File!", MsgBoxStyle.Exclamation)
+            Me.WorksheetNameTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.StartDataRowTextBox.Text) = "" Then
+            MsgBox("Please enter Starting Data Row Number from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            Me.StartDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If IsNumeric(Me.StartDataRowTextBox.Text) = False Then
+            MsgBox("Please enter a valid Number as Starting Data Row!", MsgBoxStyle.Exclamation)
+            Me.StartDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.EndDataRowTextBox.Text) = "" Then
+            MsgBox("Please enter Ending Data Row Number from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            Me.EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If IsNumeric(Me.EndDataRowTextBox.Text) = False Then
+            MsgBox("Please enter a valid Number as Ending Data Row!", MsgBoxStyle.Exclamation)
+            Me.EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Val(Me.EndDataRowTextBox.Text) < Val(Me.StartDataRowTextBox.Text) Then
+            MsgBox("Ending Data Row must be >= Starting Data Row!", MsgBoxStyle.Exclamation)
+            Me.EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.OrigLoanRefNoColTextBox.Text) = "" Then
+            MsgBox("Please enter Original Loan RefNo. column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            Me.OrigLoanRefNoColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.CorrectLoanRefNoColTextBox.Text) = "" Then
+            MsgBox("Please enter Correct Loan RefNo. column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            Me.CorrectLoanRefNoColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.LoanBalColTextBox.Text) = "" Then
+            MsgBox("Please enter Loan Balance column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            Me.LoanBalColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Trim(Me.InterestBalColTextBox.Text) = "" Then
+            MsgBox("Please enter Interest Balance column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            Me.InterestBalColTextBox.Focus()
+            Exit Sub
+        End If
+
+        If MsgBox("You are now ready to Import your Excel File." & vbNewLine & vbNewLine & "Set Correct Loan RefNo. with Loan and Interest Balances now?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        Me.AppStatusLabel.Text = "Importing Excel..."
+        Me.AppProgressBar.Visible = True
+        Me.AppProgressBar.Value = 0
+        Me.mbProcessing = True
+        Me.mbCancel = False
+        Me.CancelButton.Visible = True
+        Me.SaveSettingsButton.Enabled = False
+        Me.ImportExcelButton.Enabled = False
+        Me.AddNewMembersButton.Enabled = False
+        Me.ProcessSaveCitrusButton.Enabled = False
+        Me.CloseButton.Enabled = False
+        Me.ImportByLoanIDButton.Enabled = False
+        Me.SetCorrectLoanRefNoBalButton.Enabled = False
+
+        My.Application.DoEvents()
+
+        Dim objExcel As Excel.Application = New Excel.ApplicationClass
+        Dim objWS As Excel.Worksheet
+        Dim objWB As Excel.Workbook
+        Dim j As Integer                        'row counter
+        Dim iStartRow As Integer                'row start
+        Dim iEndRow As Integer                  'row end
+        Dim sCellRef As String
+        Dim sOrigRefNo, sCorrectRefNo As String
+        Dim sNotFound As String                 'rows whose original RefNo. no loan carries
+
+        Dim oFindLoanCommand As MySqlCommand
+        Dim oLoanCommand As MySqlCommand
+        Dim iIDLoan As Integer
+
+        Dim dLoanBalance, dInterestForward As Double
+        Dim iLoopCount As Integer
+        Dim iCount, iNotFound As Integer
+
+        objWB = objExcel.Workbooks.Open(Me.ExcelFileTextBox.Text)
+
+        Try
+            objWS = objWB.Worksheets(Me.WorksheetNameTextBox.Text)
+
+            objWS.Activate()
+        Catch myerror As Exception
+
+            MsgBox(myerror.Message & vbNewLine & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            objWB.Close(False)
+            objExcel.Quit()
+            Me.mbCancel = True
+            GoTo FinishProcessing
+
+        End Try
+
+        oConn.Open()
+
+        oFindLoanCommand = New MySqlCommand("SELECT idloan FROM loan WHERE doc_no = @doc_no", oConn)
+        oFindLoanCommand.Parameters.Add("@doc_no", MySqlDbType.VarChar)
+
+        oLoanCommand = New MySqlCommand("UPDATE loan SET doc_no = @doc_no, loan_balance = @loan_balance, interest_forward = @interest_forward WHERE idloan = @idloan", oConn)
+        oLoanCommand.Parameters.Add("@idloan", MySqlDbType.Int32)
+        oLoanCommand.Parameters.Add("@doc_no", MySqlDbType.VarChar)
+        oLoanCommand.Parameters.Add("@loan_balance", MySqlDbType.Double)
+        oLoanCommand.Parameters.Add("@interest_forward", MySqlDbType.Double)
+
+        iStartRow = Me.StartDataRowTextBox.Text
+        iEndRow = Me.EndDataRowTextBox.Text
+        iCount = 0
+        iNotFound = 0
+        sNotFound = ""
+
+        Me.MembersCountLabel.Text = Format(iCount, "N0")
+        My.Application.DoEvents()
+
+        For j = iStartRow To iEndRow
+            Me.MembersCountLabel.Text = Format(iCount, "N0")
+            iLoopCount = Int(j / iEndRow * 100)
+            Me.AppStatusLabel.Text = "Importing Excel...  " & iLoopCount & "%"
+            Me.AppProgressBar.Step = iLoopCount - Me.AppProgressBar.Value
+            Me.AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+            If Me.mbCancel Then
+                Exit For
+            End If
+
+            sOrigRefNo = Trim(objWS.Range(OrigLoanRefNoColTextBox.Text & j).Text)
+            sCorrectRefNo = Trim(objWS.Range(CorrectLoanRefNoColTextBox.Text & j).Text)
+
+            ' A row without both reference numbers writes nothing.
+            If sOrigRefNo = "" Or sCorrectRefNo = "" Then
+                Continue For
+            End If
+
+            sCellRef = objWS.Range(LoanBalColTextBox.Text & j).Text
+            If Trim(sCellRef) = "" Or Trim(sCellRef) = "-" Then
+                sCellRef = "0"
+            ElseIf IsNumeric(sCellRef) = False Then
+                sCellRef = "0"
+            End If
+            dLoanBalance = CDbl(sCellRef)
+
+            sCellRef = objWS.Range(InterestBalColTextBox.Text & j).Text
+            If Trim(sCellRef) = "" Or Trim(sCellRef) = "-" Then
+                sCellRef = "0"
+            ElseIf IsNumeric(sCellRef) = False Then
+                sCellRef = "0"
+            End If
+            dInterestForward = CDbl(sCellRef)
+
+            oFindLoanCommand.Parameters("@doc_no").Value = sOrigRefNo
+            oLoanCommand.Parameters("@doc_no").Value = sCorrectRefNo
+            oLoanCommand.Parameters("@loan_balance").Value = dLoanBalance
+            oLoanCommand.Parameters("@interest_forward").Value = dInterestForward
+
+            Try
+                ' No loan with that reference number gives 0.
+                iIDLoan = Convert.ToInt32(oFindLoanCommand.ExecuteScalar)
+                If iIDLoan = 0 Then
+                    iNotFound = iNotFound + 1
+                    sNotFound = sNotFound & vbNewLine & "Row " & j & ": " & sOrigRefNo
+                Else
+                    oLoanCommand.Parameters("@idloan").Value = iIDLoan
+                    oLoanCommand.ExecuteNonQuery()
+                    iCount = iCount + 1
+                End If
+            Catch myerror As MySqlException
+                MsgBox(myerror.Message)
+                mbCancel = True
+                Exit For
+            End Try
+
+            My.Application.DoEvents()
+
+        Next
+        Me.MembersCountLabel.Text = Format(iCount, "N0")
+
+        oConn.Close()
+
+        objExcel.Application.ActiveWorkbook.Close(SaveChanges:=False)
+        objExcel.Quit()
+        objExcel = Nothing
+
+FinishProcessing:
+        If Me.mbCancel = True Then
+        Else
+            Me.AppStatusLabel.Text = "Importing completed!"
+            If iNotFound = 0 Then
+                MsgBox("Set Correct Loan RefNo. with Balances completed successfully!" & vbNewLine & vbNewLine & "Loans Updated: " & Format(iCount, "N0"), MsgBoxStyle.Information)
+            Else
+                MsgBox("Set Correct Loan RefNo. with Balances completed successfully!" & vbNewLine & vbNewLine & "Loans Updated: " & Format(iCount, "N0") & vbNewLine & vbNewLine & _
+                       "Loan RefNo. Not Found (skipped): " & Format(iNotFound, "N0") & sNotFound, MsgBoxStyle.Exclamation)
+            End If
+            Me.AppStatusLabel.Text = "Ready"
+        End If
+
+        Me.AppProgressBar.Value = 0
+        Me.AppProgressBar.Visible = False
+
+        Me.mbProcessing = False
+        Me.mbCancel = False
+        Me.CancelButton.Visible = False
+        Me.SaveSettingsButton.Enabled = True
+        Me.ImportExcelButton.Enabled = True
+        Me.AddNewMembersButton.Enabled = True
+        Me.ProcessSaveCitrusButton.Enabled = True
+        Me.CloseButton.Enabled = True
+        Me.ImportByLoanIDButton.Enabled = True
+        Me.SetCorrectLoanRefNoBalButton.Enabled = True
+
+        My.Application.DoEvents()
+
+    End Sub
+
 End Class

@@ -1,3 +1,5 @@
+Imports MySql.Data.MySqlClient
+
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
@@ -329,6 +331,49 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub TabPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage2.Click, TabPage3.Click, TabPage3.Enter, TabPage3.GotFocus, TabPage4.Click
+    End Sub
+
+    ''' <summary>
+    ''' Marks used every document number of the selected project that a transaction (tran)
+    ''' already carries, then refills the document number list for the chosen type.
+    ''' </summary>
+    Private Sub UpdateALLDOCSASUSEDButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateALLDOCSASUSEDButton.Click
+        Dim lProjectID As Integer, lDocTypeID As Integer, lUpdated As Integer
+
+        lProjectID = SelProjectComboBox.SelectedValue
+        If lProjectID = 0 Then
+            MsgBox("Please select a Project first!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        If MsgBox("This will Update ALL Document Numbers with Transactions as USED." + Chr(13) + Chr(10) +
+                  "Are you sure you want to continue?", MsgBoxStyle.Question _
+           Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
+
+        Dim oConn As New MySqlConnection
+        oConn.ConnectionString = My.Settings.citrussldbConnectionString
+        oConn.Open()
+
+        Dim objCmd As New MySqlCommand("UPDATE doc_num SET used = 1 WHERE idproject = @idproject AND NOT used AND iddoc_num IN (SELECT iddoc_num FROM tran)", oConn)
+        objCmd.Parameters.Add("@idproject", MySqlDbType.Int32)
+        objCmd.Parameters("@idproject").Value = lProjectID
+
+        Try
+            lUpdated = objCmd.ExecuteNonQuery()
+        Catch ex As MySqlException
+            MsgBox(ex.Message)
+            Exit Sub
+        Finally
+            oConn.Close()
+        End Try
+
+        lDocTypeID = SelDocTypeComboBox.SelectedValue
+        Me.Doc_numTableAdapter.Fill(Me.DocNumDataSet.doc_num, lProjectID, lDocTypeID, 0)
+        SelDocNumComboBox.SelectedIndex = -1
+
+        MsgBox("Update ALL Doc. Nos. with Txn as USED completed successfully!" & vbNewLine & vbNewLine &
+               "Doc. Nos. Updated: " & Format(lUpdated, "N0"), MsgBoxStyle.Information)
+
     End Sub
 
 End Class

@@ -1075,4 +1075,165 @@ finish:
 
     End Sub
 
+    ''' <summary>
+    ''' Writes the imported rows whose Status is an error to a CSV file that the user names, with
+    ''' their row number, member, account, debit, credit and status.
+    ''' </summary>
+    Private Sub ExportDataErrorsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportDataErrorsButton.Click
+        Dim lsStatus As String
+        Dim lsLine As String
+        Dim loErrorLines As New List(Of String)
+
+        For Each lo_row As DataImportsDataSet.ExcelDataRow In DataImportsDataSet.ExcelData.Rows
+            lsStatus = lo_row("Status").ToString
+            If lsStatus = "MEMBER NOT FOUND" Or lsStatus = "G/L ACCOUNT NOT FOUND" Or lsStatus = "NOT FOUND" Or lsStatus = "LOAN NOT FOUND" Then
+                ' Every field is quoted, so commas in names and amounts stay in their column.
+                lsLine = ""
+                For Each lsField As String In New String() {lo_row("RowNo").ToString, lo_row("MemCode").ToString, lo_row("MemName").ToString, _
+                                                            lo_row("AccountCode").ToString, lo_row("AccountName").ToString, _
+                                                            lo_row("Debit").ToString, lo_row("Credit").ToString, lsStatus}
+                    lsLine = lsLine & ",""" & Replace(lsField, """", """""") & """"
+                Next
+                loErrorLines.Add(Mid(lsLine, 2))
+            End If
+        Next
+
+        If loErrorLines.Count = 0 Then
+            MsgBox("There are no Data Errors to export!", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        Dim loSaveFileDialog As New SaveFileDialog
+        loSaveFileDialog.DefaultExt = "csv"
+        loSaveFileDialog.FileName = "DataErrors.csv"
+        loSaveFileDialog.Filter = "CSV File|*.csv|All Files|*.*"
+        loSaveFileDialog.Title = "Export Data Errors"
+        If loSaveFileDialog.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+
+        Try
+            ' The byte order mark lets Excel read the names as UTF-8.
+            Using loWriter As New System.IO.StreamWriter(loSaveFileDialog.FileName, False, New System.Text.UTF8Encoding(True))
+                loWriter.WriteLine("Row No.,Member Code,Member Name,Account Code,Account Title,Debit,Credit,Status")
+                For Each lsLine In loErrorLines
+                    loWriter.WriteLine(lsLine)
+                Next
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
+
+        MsgBox("Export Data Errors completed successfully!" & vbNewLine & vbNewLine & "Data Errors: " & Format(loErrorLines.Count, "N0"), MsgBoxStyle.Information)
+
+    End Sub
+
+    ''' <summary>
+    ''' Looks up the subsidiary ledger account of each imported member row as posting does (the
+    ''' account register of a savings account, the loan of a loan account) and lists the rows that
+    ''' have none, so that they can be set up before posting. Nothing is written.
+    ''' </summary>
+    Private Sub CheckSLAccountsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckSLAccountsButton.Click
+        Dim lnProjIdx As Integer
+        Dim lnRow, lnRowCount, lnPercent As Integer
+        Dim lnNotFound As Integer
+        Dim lsNotFound As String
+        Dim lbFound As Boolean
+
+        lnProjIdx = SelProjectComboBox.SelectedValue
+        If lnProjIdx = 0 Then
+            MsgBox("Please select a Project first!", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        lnRowCount = ExcelDataBindingSource.Count
+        If lnRowCount = 0 Then
+            MsgBox("Nothing to Check!", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        ''---- set processing
+        AppStatusLabel.Text = "Checking SL Accounts..."
+        AppProgressBar.Visible = True
+        AppProgressBar.Value = 0
+        mbProcessing = True
+        mbCancel = False
+        CancelButton.Visible = True
+
+        SaveSettingsButton.Enabled = False
+        ImportExcelButton.Enabled = False
+        CheckSLAccountsButton.Enabled = False
+        ProcessSaveCitrusButton.Enabled = False
+        CloseButton.Enabled = False
+        My.Application.DoEvents()
+
+        lnRow = 0
+        lnNotFound = 0
+        lsNotFound = ""
+
+        For Each drv As DataRowView In ExcelDataBindingSource
+            lnRow = lnRow + 1
+            lnPercent = Int(lnRow / lnRowCount * 100)
+            AppStatusLabel.Text = "Checking SL Accounts... " & lnPercent & "%"
+            AppProgressBar.Step = lnPercent - AppProgressBar.Value
+            AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+
+            ''---- check for cancel
+            If mbCancel = True Then
+                Exit For
+            End If
+
+            ' Only the member rows that posting would write are looked up: posted (OK) rows, rows
+            ' in error, the TOTAL row and G/L entries are passed over.
+            Dim lo_row As DataImportsDataSet.ExcelDataRow = drv.Row
+            Select Case lo_row("Status").ToString
+                Case "OK", "NOT FOUND", "MEMBER NOT FOUND", "G/L ACCOUNT NOT FOUND"
+                    Continue For
+            End Select
+            If lo_row.RowNo = "TOTAL" Then Continue For
+            If lo_row.IsGLEntry = True Then Continue For
+
+            lbFound = True
+            If lo_row.IsSavingsAcct = True Then
+                Account_registerTableAdapter.Fill(AcctRegsDataSet.account_register, lnProjIdx, lo_row.AccountID, lo_row.MemberID)
+                lbFound = (Account_registerBindingSource.Count > 0)
+            ElseIf lo_row.IsLoanAcct = True Then
+                LoanTableAdapter.Fill(LoanRefNoDataSet.loan, lnProjIdx, lo_row.AccountID, lo_row.MemberID)
+                lbFound = (LoanBindingSource.Count > 0)
+            End If
+
+            If lbFound = False Then
+                lnNotFound = lnNotFound + 1
+                lsNotFound = lsNotFound & vbNewLine & "Row " & lo_row.RowNo & ": " & lo_row("MemCode").ToString & " " & lo_row("MemName").ToString & _
+                             " - " & lo_row("AccountCode").ToString & " " & lo_row("AccountName").ToString
+            End If
+        Next
+
+        If mbCancel = False Then
+            AppStatusLabel.Text = "Checking completed!"
+            If lnNotFound = 0 Then
+                MsgBox("Check SL Accounts completed successfully!" & vbNewLine & vbNewLine & "All SL Accounts found.", MsgBoxStyle.Information)
+            Else
+                MsgBox("Check SL Accounts completed!" & vbNewLine & vbNewLine & "SL Accounts Not Found: " & Format(lnNotFound, "N0") & vbNewLine & lsNotFound & _
+                       vbNewLine & vbNewLine & "Please setup these SL Accounts before posting.", MsgBoxStyle.Exclamation)
+            End If
+            AppStatusLabel.Text = "Ready"
+        End If
+
+        ''---- finished processing... reset local variables
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = False
+        mbProcessing = False
+        mbCancel = False
+        CancelButton.Visible = False
+
+        SaveSettingsButton.Enabled = True
+        ImportExcelButton.Enabled = True
+        CheckSLAccountsButton.Enabled = True
+        ProcessSaveCitrusButton.Enabled = True
+        CloseButton.Enabled = True
+        My.Application.DoEvents()
+
+    End Sub
+
 End Class

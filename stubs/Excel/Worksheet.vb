@@ -1,5 +1,6 @@
 ' Stand-in for Excel's COM interop (Microsoft.Office.Interop.Excel): Worksheet, Range and Interior, with
-' only the members the import routines call: Activate, Range(address).Text and Range(address).Interior.Color.
+' only the members the import routines call: Activate, Range(address).Text, Range(address).Value (write)
+' and Range(address).Interior.Color.
 Imports System.Runtime.InteropServices
 Imports System.Text.RegularExpressions
 Imports NPOI.HSSF.UserModel
@@ -82,6 +83,16 @@ Namespace Microsoft.Office.Interop.Excel
                 End If
                 Return If(_wb.Formatter.FormatCellValue(c, _wb.Evaluator), "")
             End Get
+        End Property
+
+        ' Writes the value into the cell as its text, making the cell if it is empty. The workbook
+        ' keeps it until Close(True) saves.
+        Public WriteOnly Property Value As Object
+            Set(v As Object)
+                Dim r As IRow = If(_sheet.GetRow(_row), _sheet.CreateRow(_row))
+                Dim c As ICell = If(r.GetCell(_col), r.CreateCell(_col))
+                c.SetCellValue(Convert.ToString(v))
+            End Set
         End Property
 
         Public ReadOnly Property Interior As Interior
