@@ -363,3 +363,14 @@ CREATE TABLE IF NOT EXISTS comaker (
   idclient INT UNSIGNED NOT NULL,
   KEY idloan (idloan)
 ) ENGINE=InnoDB;
+
+-- Chart of accounts, 3rd level: the groups of the gl4 accounts. gl4.idgl3 names an account's
+-- group; it is the GL ID Number of the Import Chart of Accounts sheet (NULL: no group).
+CREATE TABLE IF NOT EXISTS gl3 (
+  idgl3 SMALLINT UNSIGNED NOT NULL AUTO_INCREMENT,
+  gl3_code CHAR(8) NOT NULL,
+  gl3_name VARCHAR(70) NOT NULL,
+  PRIMARY KEY (idgl3)
+) ENGINE=InnoDB;
+
+ALTER TABLE gl4 ADD COLUMN IF NOT EXISTS idgl3 SMALLINT UNSIGNED NULL AFTER idproject;

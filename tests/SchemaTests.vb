@@ -6,7 +6,7 @@ Public Class SchemaTests
     Public Sub SchemaLoadsWithItsTablesAndTheLoginReachesIt()
         Dim sLogin As String = TestDb.Reset()
         Assert.Equal(sLogin, MySettings.Default.citrussldbConnectionString)
-        Assert.Equal(29L, CLng(TestDb.Scalar("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE()")))
+        Assert.Equal(30L, CLng(TestDb.Scalar("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE()")))
         ' The row MainForm_Shown reads for the typed login ID.
         Assert.Equal(1L, CLng(TestDb.Scalar("SELECT COUNT(*) FROM users WHERE login_id = 'citrustest' AND admin AND NOT closed AND NOT blocked")))
     End Sub

@@ -69,3 +69,7 @@ INSERT INTO loan_charges_type (idloan_charges_type, idgl4) VALUES (1, 3), (2, 4)
 
 INSERT INTO loan (idloan, idproject, iddoc_num, idgl4, idclient, idusers, idmodepayment, idloan_charges_type, released, posted, doc_date, date_granted, first_paydate, maturity, date_created, loan_amount, total_loan_amount, loan_balance, interest_rate, terms, numberpayment, addon, payroll, loan_status) VALUES
  (1, 1, 17, 3, 1, 1, 4, 1, 1, 1, '2024-01-15', '2024-01-15', '2024-02-15', '2025-01-15', '2024-01-15 09:00:00', 12000.00, 12000.00, 8000.00, 12, 12, 12, 1, 1, 'R');
+
+-- 3rd-level account groups (the Chart of Accounts sheet's GL ID Numbers).
+INSERT INTO gl3 (idgl3, gl3_code, gl3_name) VALUES
+ (1, '1-01', 'CASH'), (2, '1-03', 'LOANS RECEIVABLE'), (3, '2-01', 'DEPOSIT LIABILITIES');
