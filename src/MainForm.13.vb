@@ -482,8 +482,9 @@ GetNextRow:
     End Sub
 
     ' The Setup button and column box beside each "Set ... as" combo serve only when no default
-    ' is chosen.
+    ' is chosen. While MainForm_Shown fills and sets the combos, the designer's states stand.
     Private Sub SetLoanTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetLoanTypeComboBox.SelectedIndexChanged
+        If mbFormLoading Then Exit Sub
         SetupLoanTypesButton.Enabled = (SetLoanTypeComboBox.SelectedIndex = -1)
         LoanTypeColTextBox.Enabled = (SetLoanTypeComboBox.SelectedIndex = -1)
         ' Update Loan Acct No. sets loans to the chosen loan type's account.
@@ -491,21 +492,25 @@ GetNextRow:
     End Sub
 
     Private Sub SetTermsTypeComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetTermsTypeComboBox.SelectedIndexChanged
+        If mbFormLoading Then Exit Sub
         SetupTermsTypeButton.Enabled = (SetTermsTypeComboBox.SelectedIndex = -1)
         TermsTypeColTextBox.Enabled = (SetTermsTypeComboBox.SelectedIndex = -1)
     End Sub
 
     Private Sub SetMOPComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetMOPComboBox.SelectedIndexChanged
+        If mbFormLoading Then Exit Sub
         SetupMOPTypesButton.Enabled = (SetMOPComboBox.SelectedIndex = -1)
         MOPColTextBox.Enabled = (SetMOPComboBox.SelectedIndex = -1)
     End Sub
 
     Private Sub SetIntTermComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetIntTermComboBox.SelectedIndexChanged
+        If mbFormLoading Then Exit Sub
         SetupIntTermsButton.Enabled = (SetIntTermComboBox.SelectedIndex = -1)
         IntTermColTextBox.Enabled = (SetIntTermComboBox.SelectedIndex = -1)
     End Sub
 
     Private Sub SetCompMethodComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetCompMethodComboBox.SelectedIndexChanged
+        If mbFormLoading Then Exit Sub
         CompMethodColTextBox.Enabled = (SetCompMethodComboBox.SelectedIndex = -1)
         ValueDimYesTextBox.Enabled = (SetCompMethodComboBox.SelectedIndex = -1)
         ValueDimNoTextBox.Enabled = (SetCompMethodComboBox.SelectedIndex = -1)

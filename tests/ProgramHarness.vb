@@ -127,12 +127,22 @@ Public Module ProgramHarness
 
     ''' <summary>Clicks a button on the UI thread and waits until the handler has ended.</summary>
     Public Sub Click(button As Button)
-        RunUi(Sub() button.PerformClick())
+        RunUi(Sub() Press(button))
+    End Sub
+
+    ''' <summary>On the UI thread: brings the button's tab to the front, as a user must, and clicks it.</summary>
+    Public Sub Press(button As Button)
+        Dim c As Control = button
+        Do While c IsNot Nothing
+            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = DirectCast(c, TabPage)
+            c = c.Parent
+        Loop
+        button.PerformClick()
     End Sub
 
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
         For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If Not f.Visible OrElse Not f.Modal OrElse f.InvokeRequired Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim t = f.GetType()
                 Dim sText = CStr(t.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
