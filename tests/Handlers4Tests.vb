@@ -74,7 +74,7 @@ Public Class Handlers4Tests
     Public Sub ImportChartOfAccountsAddsTheNewCodesToTheProjectAndSkipsTheKnownOnes()
         Dim f = Start(Workbook({"1", "1-01-003", "PETTY CASH FUND", "D"}, {"3", "2-01-002", "TIME DEPOSITS", "C"},
                                {"1", "1-01-001", "CASH ON HAND", "D"}), 4)
-        Press(f.ImportCHOAButton)
+        Click(f.ImportCHOAButton)
         Assert.Contains("Accounts Added: 2" & vbNewLine & "Account Codes already found (skipped): 1", Messages.Last())
         Assert.Equal("1 1 PETTY CASH FUND", TestDb.Scalar("SELECT CONCAT_WS(' ', idgl3, debit, gl4_name) FROM gl4 WHERE idproject = 1 AND gl4_code = '1-01-003'"))
         Assert.Equal("3 0", TestDb.Scalar("SELECT CONCAT_WS(' ', idgl3, debit) FROM gl4 WHERE idproject = 1 AND gl4_code = '2-01-002'"))
@@ -85,7 +85,7 @@ Public Class Handlers4Tests
     <Fact>
     Public Sub RefreshGL3ListsTheThirdLevelGroups()
         Dim f = Start(Workbook(), 2)
-        Press(f.RefreshGL3Button)
+        Click(f.RefreshGL3Button)
         Dim dt = DirectCast(f.GL3DataGridView.DataSource, DataTable)
         Assert.Equal({"1-01", "1-03", "2-01"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("gl3_code").ToString.Trim))
     End Sub
@@ -94,7 +94,7 @@ Public Class Handlers4Tests
     Public Sub SetCorrectLoanRefNoRenamesTheLoanWithItsBalancesAndReportsAnUnknownRefNo()
         Dim f = Start(Workbook({"LN-001", "LN-0001", "7500.50", "120"}, {"LN-999", "LN-1000", "1", "1"}), 3)
         TestDb.Exec("UPDATE loan SET doc_no = 'LN-001' WHERE idloan = 1")
-        Press(f.SetCorrectLoanRefNoBalButton)
+        Click(f.SetCorrectLoanRefNoBalButton)
         Assert.Equal("LN-0001 7500.50 120.00", TestDb.Scalar("SELECT CONCAT_WS(' ', doc_no, loan_balance, interest_forward) FROM loan WHERE idloan = 1"))
         Assert.Contains("Loans Updated: 1", Messages.Last())
         Assert.EndsWith("Loan RefNo. Not Found (skipped): 1" & vbNewLine & "Row 3: LN-999", Messages.Last())
@@ -111,7 +111,7 @@ Public Class Handlers4Tests
                   Next
               End Sub)
         Assert.Contains(f.DocNumDataSet.doc_num.Rows.Cast(Of DataRow), Function(r) r("doc_num") = "OR-0002")
-        Press(f.UpdateALLDOCSASUSEDButton)
+        Click(f.UpdateALLDOCSASUSEDButton)
         Assert.Equal("1 0 0", TestDb.Scalar("SELECT CONCAT_WS(' ', (SELECT used FROM doc_num WHERE iddoc_num = 2), (SELECT used FROM doc_num WHERE iddoc_num = 21), (SELECT used FROM doc_num WHERE iddoc_num = 3))"))
         Assert.Contains("Doc. Nos. Updated: 1", Messages.Last())
         Assert.DoesNotContain(f.DocNumDataSet.doc_num.Rows.Cast(Of DataRow), Function(r) r("doc_num") = "OR-0002")
@@ -130,25 +130,13 @@ Public Class Handlers4Tests
                        DirectCast(dlg.AcceptButton, Button).PerformClick()
                    End Sub
         Try
-            Press(f.ExportDataErrorsButton)
+            Click(f.ExportDataErrorsButton)
         Finally
             OnDialog = Nothing
         End Try
         Assert.Equal({"Row No.,Member Code,Member Name,Account Code,Account Title,Debit,Credit,Status",
                       """5"",""0009"",""NAME 0009"",""2-01-001"",""TITLE, 2-01-001"",""0"",""150.5"",""MEMBER NOT FOUND"""},
                      File.ReadAllLines(sCsv))
-    End Sub
-
-    ' Shows the button's tab, as the user picks it, and clicks the button.
-    Private Shared Sub Press(b As Button)
-        RunUi(Sub()
-                  Dim p As Control = b.Parent
-                  While p IsNot Nothing AndAlso TypeOf p IsNot TabPage
-                      p = p.Parent
-                  End While
-                  If p IsNot Nothing Then DirectCast(p.Parent, TabControl).SelectedTab = p
-              End Sub)
-        Click(b)
     End Sub
 
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
@@ -162,7 +150,7 @@ Public Class Handlers4Tests
         AddRows(f, {"2", 1, "0001", 7, "2-01-001", "S", ""}, {"3", 2, "0002", 7, "2-01-001", "S", ""},
                 {"4", 1, "0001", 3, "1-03-001", "L", ""}, {"5", 1, "0001", 4, "1-03-002", "L", ""},
                 {"6", 0, "0009", 7, "2-01-001", "S", "MEMBER NOT FOUND"}, {"7", 0, "", 1, "1-01-001", "", ""})
-        Press(f.CheckSLAccountsButton)
+        Click(f.CheckSLAccountsButton)
         Assert.Contains("SL Accounts Not Found: 2" & vbNewLine & vbNewLine & "Row 3: 0002 NAME 0002 - 2-01-001 TITLE, 2-01-001" & vbNewLine &
                         "Row 5: 0001 NAME 0001 - 1-03-002 TITLE, 1-03-002" & vbNewLine & vbNewLine, Messages.Last())
         Assert.Equal("2 1", TestDb.Scalar("SELECT CONCAT_WS(' ', (SELECT COUNT(*) FROM account_register), (SELECT COUNT(*) FROM loan))"))
@@ -172,7 +160,7 @@ Public Class Handlers4Tests
     Public Sub UpdateExcelWithCodesWritesTheFoundClientsCodeAndNameIntoTheWorkbook()
         Dim sPath = Workbook({"0002", "", ""}, {"0404", "", ""})
         Dim f = Start(sPath, 3)
-        Press(f.UpdateExcelWCodesButton)
+        Click(f.UpdateExcelWCodesButton)
         Assert.Contains("Clients Found: 1 of 2", Messages.Last())
         Assert.Equal({"0002", "SANTOS, MARIA B.", "", ""}, {Cell(sPath, "B2"), Cell(sPath, "C2"), Cell(sPath, "B3"), Cell(sPath, "C3")})
     End Sub
@@ -193,7 +181,7 @@ Public Class Handlers4Tests
                       If TypeOf ctl(sBlank) Is ComboBox Then DirectCast(ctl(sBlank), ComboBox).SelectedIndex = -1 Else ctl(sBlank).Text = ""
                   End Sub)
         End If
-        Press(DirectCast(ctl(sButton), Button))
+        Click(DirectCast(ctl(sButton), Button))
         Assert.Equal({sMessage}, Messages)
     End Sub
 
