@@ -10,7 +10,7 @@ Partial Public Class MainForm
     ''' account and date granted. For each group it writes the schedule to amort and updates that
     ''' loan's summary fields. Every setting is checked before Excel or the database is opened.
     ''' </summary>
-    Private Sub ImportAmortExcelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportAmortExcelButton.Click
+    Private Sub ImportAmortExcelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportAmortExcelButton.Click, SJCImportAmortButton.Click
         Dim dblAppAmtPaid As Double = 0
         Dim dblAppIntPaid As Double = 0
         Dim dblAppPrinPaid As Double = 0

@@ -453,4 +453,591 @@ NextRow:
 
         Application.DoEvents()
     End Sub
+
+    ''' <summary>
+    ''' For each sheet row in the range, this finds the member by the STEP 1 member code column and
+    ''' inserts a loan application with the next unused document number of the chosen type, taking
+    ''' each loan detail from its column where one is given, else from its "Set ... as" default.
+    ''' </summary>
+    Private Sub ImportLoanDetailsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportLoanDetailsButton.Click
+        Dim cn As New MySqlConnection
+        cn.ConnectionString = My.Settings.citrussldbConnectionString
+
+        If Trim(ExcelFileTextBox.Text) = "" Then
+            MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
+            BrowseButton.Focus()
+            Exit Sub
+        End If
+        If Trim(WorksheetNameTextBox.Text) = "" Then
+            MsgBox("Please enter Worksheet Name from your Excel File!", MsgBoxStyle.Exclamation)
+            WorksheetNameTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(StartDataRowTextBox.Text) = "" Or Not IsNumeric(StartDataRowTextBox.Text) Then
+            MsgBox("Please enter a valid Number as Starting Data Row!", MsgBoxStyle.Exclamation)
+            StartDataRowTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(EndDataRowTextBox.Text) = "" Or Not IsNumeric(EndDataRowTextBox.Text) Then
+            MsgBox("Please enter a valid Number as Ending Data Row!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+        If Val(EndDataRowTextBox.Text) < Val(StartDataRowTextBox.Text) Then
+            MsgBox("Ending Data Row must be >= Starting Data Row!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(MemberCodeTextBox.Text) = "" Then
+            MsgBox("Please enter Member Code column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            MemberCodeTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(LoanAmountColTextBox.Text) = "" Then
+            MsgBox("Please input Loan Principal Amt. Column Letter!", MsgBoxStyle.Exclamation)
+            LoanAmountColTextBox.Focus()
+            Exit Sub
+        End If
+        If SetLoanTypeComboBox.SelectedIndex = -1 And Trim(LoanTypeColTextBox.Text) = "" Then
+            MsgBox("Please Set Loan Type or input Loan Types Column Letter!", MsgBoxStyle.Exclamation)
+            SetLoanTypeComboBox.Focus()
+            Exit Sub
+        End If
+        If LoanDocTypeComboBox.SelectedIndex = -1 Then
+            MsgBox("Please select Trans. Doc. Type!", MsgBoxStyle.Exclamation)
+            LoanDocTypeComboBox.Focus()
+            Exit Sub
+        End If
+        If StartingLoanAppDocNoComboBox.SelectedIndex = -1 Then
+            MsgBox("Please select Starting Doc. No.!", MsgBoxStyle.Exclamation)
+            StartingLoanAppDocNoComboBox.Focus()
+            Exit Sub
+        End If
+
+        Dim response = MsgBox("You are now ready to Import your Excel File." + vbCrLf + vbCrLf + _
+                      "Import Loan Details now?", _
+                      MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
+        If response = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        Dim cmdDocNum, cmdUsed, cmdCharges, cmdLoan As MySqlCommand
+        Dim sSQL, sCol, sMemberCode, sColValue, sTermsType, sIntTerm, sModePay, sLoanRefNo As String
+        Dim nProj, nDocType, nDocNumID, nGL4ID, nClientID, nModePayID, nLoanChargeTypeID, nPos As Integer
+        Dim iRow, nStartRow, nEndRow, nProgress, nAdded As Integer
+        Dim nPrincipal, nTotalAmt, nTerms, nPayPerYear, nIntRate, nIntAmt, nServiceAmt As Double
+        Dim bDiminishing, bAddOn, bRestructured As Boolean
+        Dim dTransDate, dDateGranted, dFirstPayDate, dMaturity As Date
+
+        nProj = Me.SelProjectComboBox.SelectedValue
+        nDocType = LoanDocTypeComboBox.SelectedValue
+        ' Numbers are issued from the chosen starting number onward, lowest unused first.
+        nDocNumID = StartingLoanAppDocNoComboBox.SelectedValue
+
+        AppStatusLabel.Text = "Importing Loan Details..."
+        AppProgressBar.Visible = True
+        AppProgressBar.Value = 0
+        ' DoEvents in the loop would otherwise let these buttons start another run.
+        mbProcessing = True
+        mbCancel = False
+        CancelButton.Visible = True
+        SaveSettingsButton.Enabled = False
+        ImportExcelButton.Enabled = False
+        AddNewMembersButton.Enabled = False
+        ProcessSaveCitrusButton.Enabled = False
+        ImportLoanDetailsButton.Enabled = False
+        UpdateLoanAcctNoButton.Enabled = False
+        UpdateRetructuredLoansButton.Enabled = False
+        CloseButton.Enabled = False
+        CreateAmortizationButton.Enabled = False
+        CheckSLAccountsButton.Enabled = False
+        My.Application.DoEvents()
+
+        Dim oExcel As EXCEL.Application = New EXCEL.ApplicationClass
+        Dim Bk As EXCEL.Workbook
+        Dim Sh As EXCEL.Worksheet = Nothing
+        Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
+        Try
+            Sh = Bk.Worksheets(WorksheetNameTextBox.Text)
+            Sh.Activate()
+        Catch ex As Exception
+            MsgBox(ex.Message + vbCrLf + "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            mbCancel = True
+            GoTo ImportExit
+        End Try
+
+        cn.Open()
+
+        sSQL = "SELECT iddoc_num FROM doc_num WHERE iddoc_type = @iddoc_type and idproject = @idproject and iddoc_num >= @iddoc_num and not used ORDER BY iddoc_num LIMIT 1"
+        cmdDocNum = New MySqlCommand(sSQL, cn)
+        cmdDocNum.Parameters.Add("@iddoc_type", MySqlDbType.Int32)
+        cmdDocNum.Parameters.Add("@idproject", MySqlDbType.Int32)
+        cmdDocNum.Parameters.Add("@iddoc_num", MySqlDbType.Int32)
+
+        sSQL = "UPDATE doc_num SET used = 1 WHERE iddoc_num = @iddoc_num"
+        cmdUsed = New MySqlCommand(sSQL, cn)
+        cmdUsed.Parameters.Add("@iddoc_num", MySqlDbType.Int32)
+
+        sSQL = "SELECT idloan_charges_type FROM loan_charges_type where idgl4 = @idgl4"
+        cmdCharges = New MySqlCommand(sSQL, cn)
+        cmdCharges.Parameters.Add("@idgl4", MySqlDbType.Int32)
+
+        sSQL = "INSERT INTO loan (idproject, iddoc_num, idgl4, idclient, idusers, idmodepayment, released, posted, doc_date, date_granted, first_paydate, maturity, date_created, loan_balance, " + _
+              "interest_forward, idloan_charges_type, loan_amount, total_loan_amount, interest_rate, terms, numberpayment, diminishing, declining, service_add_on, " + _
+              "addon, deducted, loan_status, payroll, service_amount, restructured, doc_no) VALUES " + _
+              "(@idproject, @iddoc_num, @idgl4, @idclient, @idusers, @idmodepayment, 1, 1, @doc_date, @date_granted, @first_paydate, @maturity, @date_created, @loan_balance, " + _
+              "@interest_forward, @idloan_charges_type, @loan_amount, @total_loan_amount, @interest_rate, @terms, @numberpayment, @diminishing, 0, 0, " + _
+              "@addon, @deducted, 'R', 1, @service_amount, @restructured, @doc_no)"
+        cmdLoan = New MySqlCommand(sSQL, cn)
+        cmdLoan.Parameters.Add("@idproject", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@iddoc_num", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@idgl4", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@idclient", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@idusers", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@idmodepayment", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@doc_date", MySqlDbType.Date)
+        cmdLoan.Parameters.Add("@date_granted", MySqlDbType.Date)
+        cmdLoan.Parameters.Add("@first_paydate", MySqlDbType.Date)
+        cmdLoan.Parameters.Add("@maturity", MySqlDbType.Date)
+        cmdLoan.Parameters.Add("@date_created", MySqlDbType.DateTime)
+        cmdLoan.Parameters.Add("@loan_balance", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@interest_forward", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@idloan_charges_type", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@loan_amount", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@total_loan_amount", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@interest_rate", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@terms", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@numberpayment", MySqlDbType.Int32)
+        cmdLoan.Parameters.Add("@diminishing", MySqlDbType.Bit)
+        cmdLoan.Parameters.Add("@addon", MySqlDbType.Bit)
+        cmdLoan.Parameters.Add("@deducted", MySqlDbType.Bit)
+        cmdLoan.Parameters.Add("@service_amount", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@restructured", MySqlDbType.Bit)
+        cmdLoan.Parameters.Add("@doc_no", MySqlDbType.VarChar)
+
+        nStartRow = StartDataRowTextBox.Text
+        nEndRow = EndDataRowTextBox.Text
+        nAdded = 0
+        LoanAppTotalRecsLabel.Text = Format(nEndRow - nStartRow + 1, "N0")
+        LoanAppRecsAddedLabel.Text = "0"
+
+        For iRow = nStartRow To nEndRow
+            nProgress = Int(iRow / nEndRow * 100)
+            AppStatusLabel.Text = "Importing Loan Details...  " & nProgress & "%"
+            AppProgressBar.Step = nProgress - AppProgressBar.Value
+            AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+            If mbCancel Then Exit For
+
+            sCol = Trim(MemberCodeTextBox.Text) & CStr(iRow)
+            sMemberCode = Trim(CStr(Sh.Range(sCol).Text))
+            Me.ClientTableAdapter.FillByMemCode(Me.MemberLookupDataSet.client, sMemberCode, nProj)
+            If ClientBindingSource.Count = 0 Then
+                MsgBox("Row = " & Format(iRow, "N0") & "  -  Member Not Found!  Code = " & sMemberCode, MsgBoxStyle.Exclamation)
+                GoTo NextLoanRow
+            End If
+            nClientID = CType(CType(Me.ClientBindingSource.Current, DataRowView).Row, MemberLookupDataSet.clientRow).idclient
+
+            ' The sheet's loan type is looked up among the values set in Setup Loan Types, whose
+            ' positions match the loan accounts list; an unknown value takes the Set default.
+            nGL4ID = 0
+            If SetLoanTypeComboBox.SelectedIndex <> -1 Then nGL4ID = SetLoanTypeComboBox.SelectedValue
+            sColValue = Trim(fnLoanColText(Sh, LoanTypeColTextBox, iRow))
+            For nPos = 0 To LoanTypesValuesComboBox.Items.Count - 1
+                If sColValue <> "" And sColValue = Trim(LoanTypesValuesComboBox.Items(nPos).ToString) Then
+                    LoanTypesComboBox.SelectedIndex = nPos
+                    nGL4ID = LoanTypesComboBox.SelectedValue
+                    Exit For
+                End If
+            Next
+            If nGL4ID = 0 Then
+                MsgBox("Row = " & Format(iRow, "N0") & "  -  Loan Type Not Found!  Value = " & sColValue, MsgBoxStyle.Exclamation)
+                GoTo NextLoanRow
+            End If
+
+            ' Dates: the transaction date (picker or its column) stands for any date column not given.
+            dTransDate = TransDateTimePicker.Value.Date
+            If UseTransDateColCheckBox.Checked Then
+                sColValue = fnLoanColText(Sh, TransDateColTextBox, iRow)
+                If IsDate(sColValue) Then dTransDate = CDate(sColValue)
+            End If
+            dDateGranted = dTransDate
+            dFirstPayDate = dTransDate
+            dMaturity = dTransDate
+            sColValue = fnLoanColText(Sh, DateGrantedColTextBox, iRow)
+            If sColValue <> "" Then
+                If Not IsDate(sColValue) Then GoTo BadDate
+                dDateGranted = CDate(sColValue)
+            End If
+            sColValue = fnLoanColText(Sh, FirstPayDateColTextBox, iRow)
+            If sColValue <> "" Then
+                If Not IsDate(sColValue) Then GoTo BadDate
+                dFirstPayDate = CDate(sColValue)
+            End If
+            sColValue = fnLoanColText(Sh, MaturityDateColTextBox, iRow)
+            If sColValue <> "" Then
+                If Not IsDate(sColValue) Then GoTo BadDate
+                dMaturity = CDate(sColValue)
+            End If
+
+            nPrincipal = fnLoanColAmount(Sh, LoanAmountColTextBox, iRow)
+            If nPrincipal <= 0 Then
+                MsgBox("Row = " & Format(iRow, "N0") & "  -  Loan Principal Amount not valid!", MsgBoxStyle.Exclamation)
+                GoTo NextLoanRow
+            End If
+
+            ' Terms are kept in months and the interest rate in % per year.
+            sTermsType = UCase(Trim(fnLoanColText(Sh, TermsTypeColTextBox, iRow)))
+            If sTermsType = "" Then sTermsType = SetTermsTypeComboBox.Text
+            nTerms = fnLoanColAmount(Sh, TermsValueColTextBox, iRow)
+            If Mid(sTermsType, 1, 1) = "Y" Then nTerms = nTerms * 12
+            If Mid(sTermsType, 1, 1) = "D" Then nTerms = nTerms / 30
+            nTerms = Math.Round(nTerms)
+
+            sIntTerm = UCase(Trim(fnLoanColText(Sh, IntTermColTextBox, iRow)))
+            If sIntTerm = "" Then sIntTerm = SetIntTermComboBox.Text
+            nIntRate = fnLoanColAmount(Sh, IntRateColTextBox, iRow)
+            If Mid(sIntTerm, 1, 1) = "M" Then nIntRate = nIntRate * 12
+
+            nModePayID = Me.SetMOPComboBox.SelectedValue
+            sModePay = SetMOPComboBox.Text
+            sColValue = UCase(Trim(fnLoanColText(Sh, MOPColTextBox, iRow)))
+            For Each drvMOP As DataRowView In ModepaymentBindingSource
+                If sColValue <> "" And sColValue = UCase(Trim(drvMOP.Item("modepayment"))) Then
+                    nModePayID = drvMOP.Item("idmodepayment")
+                    sModePay = sColValue
+                    Exit For
+                End If
+            Next
+            Select Case UCase(Trim(sModePay))
+                Case "DAILY" : nPayPerYear = 360
+                Case "WEEKLY" : nPayPerYear = 52
+                Case "SEMI-MONTHLY" : nPayPerYear = 24
+                Case "QUARTERLY" : nPayPerYear = 4
+                Case "SEMI-ANNUAL" : nPayPerYear = 2
+                Case "ANNUAL", "LUMPSUM" : nPayPerYear = 1
+                Case Else : nPayPerYear = 12
+            End Select
+
+            bDiminishing = (SetCompMethodComboBox.SelectedIndex = 1)
+            sColValue = UCase(Trim(fnLoanColText(Sh, CompMethodColTextBox, iRow)))
+            If sColValue <> "" And sColValue = UCase(Trim(ValueDimYesTextBox.Text)) Then bDiminishing = True
+            If sColValue <> "" And sColValue = UCase(Trim(ValueDimNoTextBox.Text)) Then bDiminishing = False
+            bAddOn = (SetInterestTypeComboBox.Text <> "DEDUCTED")
+            sColValue = UCase(Trim(fnLoanColText(Sh, txtColRestLoan, iRow)))
+            bRestructured = (sColValue <> "" And sColValue = UCase(Trim(txtColValueRestLoan.Text)))
+
+            ' Without their columns, interest is simple interest over the terms, the total adds
+            ' add-on interest to the principal, and the service fee is its rate of the principal.
+            If Trim(IntAmountColTextBox.Text) <> "" Then
+                nIntAmt = fnLoanColAmount(Sh, IntAmountColTextBox, iRow)
+            Else
+                nIntAmt = Math.Round(nPrincipal * nIntRate / 100 * nTerms / 12, 2)
+            End If
+            If Trim(TotalLoanAmtColTextBox.Text) <> "" Then
+                nTotalAmt = fnLoanColAmount(Sh, TotalLoanAmtColTextBox, iRow)
+            ElseIf bAddOn Then
+                nTotalAmt = nPrincipal + nIntAmt
+            Else
+                nTotalAmt = nPrincipal
+            End If
+            If Trim(ServiceFeeAmountColTextBox.Text) <> "" Then
+                nServiceAmt = fnLoanColAmount(Sh, ServiceFeeAmountColTextBox, iRow)
+            Else
+                nServiceAmt = Math.Round(nPrincipal * fnLoanColAmount(Sh, ServiceFeeRateColTextBox, iRow) / 100, 2)
+            End If
+            sLoanRefNo = Trim(fnLoanColText(Sh, LoanRefDocNoColTextBox, iRow))
+
+            cmdCharges.Parameters.Item("@idgl4").Value = nGL4ID
+            cmdDocNum.Parameters.Item("@iddoc_type").Value = nDocType
+            cmdDocNum.Parameters.Item("@idproject").Value = nProj
+            cmdDocNum.Parameters.Item("@iddoc_num").Value = nDocNumID
+            Try
+                nLoanChargeTypeID = Convert.ToInt32(cmdCharges.ExecuteScalar)
+                nDocNumID = Convert.ToInt32(cmdDocNum.ExecuteScalar)
+            Catch myerror As MySqlException
+                MsgBox(myerror.Message)
+                mbCancel = True
+                Exit For
+            End Try
+            ' With no unused number left the import stops here; the loans added so far stay.
+            If nDocNumID = 0 Then
+                MsgBox("Please Issue Document Numbers for Loan Application!", MsgBoxStyle.Exclamation)
+                mbCancel = True
+                Exit For
+            End If
+
+            cmdLoan.Parameters.Item("@idproject").Value = nProj
+            cmdLoan.Parameters.Item("@iddoc_num").Value = nDocNumID
+            cmdLoan.Parameters.Item("@idgl4").Value = nGL4ID
+            cmdLoan.Parameters.Item("@idclient").Value = nClientID
+            cmdLoan.Parameters.Item("@idusers").Value = giUserID
+            cmdLoan.Parameters.Item("@idmodepayment").Value = nModePayID
+            cmdLoan.Parameters.Item("@doc_date").Value = dTransDate
+            cmdLoan.Parameters.Item("@date_granted").Value = dDateGranted
+            cmdLoan.Parameters.Item("@first_paydate").Value = dFirstPayDate
+            cmdLoan.Parameters.Item("@maturity").Value = dMaturity
+            cmdLoan.Parameters.Item("@date_created").Value = Now
+            cmdLoan.Parameters.Item("@loan_balance").Value = fnLoanColAmount(Sh, PrincipalBalanceColTextBox, iRow)
+            cmdLoan.Parameters.Item("@interest_forward").Value = fnLoanColAmount(Sh, InterestBalanceColTextBox, iRow)
+            cmdLoan.Parameters.Item("@idloan_charges_type").Value = nLoanChargeTypeID
+            cmdLoan.Parameters.Item("@loan_amount").Value = nPrincipal
+            cmdLoan.Parameters.Item("@total_loan_amount").Value = nTotalAmt
+            cmdLoan.Parameters.Item("@interest_rate").Value = nIntRate
+            cmdLoan.Parameters.Item("@terms").Value = nTerms
+            cmdLoan.Parameters.Item("@numberpayment").Value = Math.Max(1, Math.Round(nTerms * nPayPerYear / 12))
+            cmdLoan.Parameters.Item("@diminishing").Value = IIf(bDiminishing, 1, 0)
+            cmdLoan.Parameters.Item("@addon").Value = IIf(bAddOn, 1, 0)
+            cmdLoan.Parameters.Item("@deducted").Value = IIf(bAddOn, 0, 1)
+            cmdLoan.Parameters.Item("@service_amount").Value = nServiceAmt
+            cmdLoan.Parameters.Item("@restructured").Value = IIf(bRestructured, 1, 0)
+            cmdLoan.Parameters.Item("@doc_no").Value = IIf(sLoanRefNo = "", System.DBNull.Value, sLoanRefNo)
+            cmdUsed.Parameters.Item("@iddoc_num").Value = nDocNumID
+            Try
+                cmdLoan.ExecuteNonQuery()
+                cmdUsed.ExecuteNonQuery()
+                nAdded = nAdded + 1
+                LoanAppRecsAddedLabel.Text = Format(nAdded, "N0")
+            Catch myerror As MySqlException
+                MsgBox(myerror.Message)
+                mbCancel = True
+                Exit For
+            End Try
+            GoTo NextLoanRow
+
+BadDate:
+            MsgBox("Row = " & Format(iRow, "N0") & "  -  Date not valid!  Value = " & sColValue, MsgBoxStyle.Exclamation)
+NextLoanRow:
+            My.Application.DoEvents()
+        Next iRow
+
+        cn.Close()
+        ' The starting number list is refilled, so it now begins at the next unused number.
+        Me.Doc_numTableAdapter1.Fill(Me.LoanDocNumDataSet.doc_num, nProj, nDocType, 0)
+
+ImportExit:
+        Bk.Close(False)
+        oExcel.Quit()
+        oExcel = Nothing
+
+        If mbCancel = False Then
+            AppStatusLabel.Text = "Importing Loan Details completed!"
+            MsgBox("Importing of Loan Details completed successfully!", MsgBoxStyle.Information)
+            AppStatusLabel.Text = "Ready"
+        End If
+
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = False
+        mbProcessing = False
+        mbCancel = False
+        CancelButton.Visible = False
+        SaveSettingsButton.Enabled = True
+        ImportExcelButton.Enabled = True
+        AddNewMembersButton.Enabled = True
+        ProcessSaveCitrusButton.Enabled = True
+        ImportLoanDetailsButton.Enabled = True
+        UpdateLoanAcctNoButton.Enabled = (SetLoanTypeComboBox.SelectedIndex <> -1)
+        UpdateRetructuredLoansButton.Enabled = True
+        CloseButton.Enabled = True
+        CreateAmortizationButton.Enabled = True
+        CheckSLAccountsButton.Enabled = True
+        My.Application.DoEvents()
+
+    End Sub
+
+    ''' <summary>
+    ''' For each sheet row in the range, this finds the member's loan by its loan reference number
+    ''' (loan.doc_no) and sets that loan's account to the one chosen in "Set Loan Type as".
+    ''' </summary>
+    Private Sub UpdateLoanAcctNoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateLoanAcctNoButton.Click
+        Dim cn As New MySqlConnection
+        cn.ConnectionString = My.Settings.citrussldbConnectionString
+
+        If Trim(ExcelFileTextBox.Text) = "" Then
+            MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
+            BrowseButton.Focus()
+            Exit Sub
+        End If
+        If Trim(WorksheetNameTextBox.Text) = "" Then
+            MsgBox("Please enter Worksheet Name from your Excel File!", MsgBoxStyle.Exclamation)
+            WorksheetNameTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(StartDataRowTextBox.Text) = "" Or Not IsNumeric(StartDataRowTextBox.Text) Then
+            MsgBox("Please enter a valid Number as Starting Data Row!", MsgBoxStyle.Exclamation)
+            StartDataRowTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(EndDataRowTextBox.Text) = "" Or Not IsNumeric(EndDataRowTextBox.Text) Then
+            MsgBox("Please enter a valid Number as Ending Data Row!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+        If Val(EndDataRowTextBox.Text) < Val(StartDataRowTextBox.Text) Then
+            MsgBox("Ending Data Row must be >= Starting Data Row!", MsgBoxStyle.Exclamation)
+            EndDataRowTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(MemberCodeTextBox.Text) = "" Then
+            MsgBox("Please enter Member Code column letter from your Excel Sheet!", MsgBoxStyle.Exclamation)
+            MemberCodeTextBox.Focus()
+            Exit Sub
+        End If
+        If Trim(LoanRefDocNoColTextBox.Text) = "" Then
+            MsgBox("Please input Loan Ref. Doc. No. Column Letter!", MsgBoxStyle.Exclamation)
+            LoanRefDocNoColTextBox.Focus()
+            Exit Sub
+        End If
+        If SetLoanTypeComboBox.SelectedIndex = -1 Then
+            MsgBox("Please Set Loan Type first!", MsgBoxStyle.Exclamation)
+            SetLoanTypeComboBox.Focus()
+            Exit Sub
+        End If
+
+        Dim response = MsgBox("This will Update the Loan Account of the Loans in your Excel File to " + _
+                      SetLoanTypeComboBox.Text + "." + vbCrLf + vbCrLf + "Do you want to continue?", _
+                      MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
+        If response = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        Dim cmdUpdAcct As MySqlCommand
+        Dim sSQL, sCol, sMemberCode, sLoanRefNo As String
+        Dim nProj, nGL4ID, iRow, nStartRow, nEndRow, nProgress, nUpdated As Integer
+
+        nProj = Me.SelProjectComboBox.SelectedValue
+        nGL4ID = SetLoanTypeComboBox.SelectedValue
+
+        AppStatusLabel.Text = "Updating Loans..."
+        AppProgressBar.Visible = True
+        AppProgressBar.Value = 0
+        mbProcessing = True
+        mbCancel = False
+        CancelButton.Visible = True
+        SaveSettingsButton.Enabled = False
+        ImportExcelButton.Enabled = False
+        AddNewMembersButton.Enabled = False
+        ProcessSaveCitrusButton.Enabled = False
+        ImportLoanDetailsButton.Enabled = False
+        UpdateLoanAcctNoButton.Enabled = False
+        UpdateRetructuredLoansButton.Enabled = False
+        CloseButton.Enabled = False
+        CreateAmortizationButton.Enabled = False
+        CheckSLAccountsButton.Enabled = False
+        My.Application.DoEvents()
+
+        Dim oExcel As EXCEL.Application = New EXCEL.ApplicationClass
+        Dim Bk As EXCEL.Workbook
+        Dim Sh As EXCEL.Worksheet = Nothing
+        Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
+        Try
+            Sh = Bk.Worksheets(WorksheetNameTextBox.Text)
+            Sh.Activate()
+        Catch ex As Exception
+            MsgBox(ex.Message + vbCrLf + "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            mbCancel = True
+            GoTo UpdateExit
+        End Try
+
+        cn.Open()
+        sSQL = "UPDATE loan SET idgl4 = @idgl4 WHERE idproject = @idproject and idclient = @idclient and doc_no = @doc_no"
+        cmdUpdAcct = New MySqlCommand(sSQL, cn)
+        cmdUpdAcct.Parameters.Add("@idgl4", MySqlDbType.Int32)
+        cmdUpdAcct.Parameters.Add("@idproject", MySqlDbType.Int32)
+        cmdUpdAcct.Parameters.Add("@idclient", MySqlDbType.Int32)
+        cmdUpdAcct.Parameters.Add("@doc_no", MySqlDbType.VarChar)
+
+        nStartRow = StartDataRowTextBox.Text
+        nEndRow = EndDataRowTextBox.Text
+        nUpdated = 0
+        LoanAppTotalRecsLabel.Text = Format(nEndRow - nStartRow + 1, "N0")
+        LoanAppRecsAddedLabel.Text = "0"
+
+        For iRow = nStartRow To nEndRow
+            nProgress = Int(iRow / nEndRow * 100)
+            AppStatusLabel.Text = "Updating Loans...  " & nProgress & "%"
+            AppProgressBar.Step = nProgress - AppProgressBar.Value
+            AppProgressBar.PerformStep()
+            My.Application.DoEvents()
+            If mbCancel Then Exit For
+
+            sCol = Trim(MemberCodeTextBox.Text) & CStr(iRow)
+            sMemberCode = Trim(CStr(Sh.Range(sCol).Text))
+            sCol = Trim(LoanRefDocNoColTextBox.Text) & CStr(iRow)
+            sLoanRefNo = Trim(CStr(Sh.Range(sCol).Text))
+
+            Me.ClientTableAdapter.FillByMemCode(Me.MemberLookupDataSet.client, sMemberCode, nProj)
+            If ClientBindingSource.Count = 0 Then
+                MsgBox("Row = " & Format(iRow, "N0") & "  -  Member Not Found!  Code = " & sMemberCode, MsgBoxStyle.Exclamation)
+                GoTo NextAcctRow
+            End If
+
+            cmdUpdAcct.Parameters.Item("@idgl4").Value = nGL4ID
+            cmdUpdAcct.Parameters.Item("@idproject").Value = nProj
+            cmdUpdAcct.Parameters.Item("@idclient").Value = CType(CType(Me.ClientBindingSource.Current, DataRowView).Row, MemberLookupDataSet.clientRow).idclient
+            cmdUpdAcct.Parameters.Item("@doc_no").Value = sLoanRefNo
+            Try
+                If cmdUpdAcct.ExecuteNonQuery() = 0 Then
+                    MsgBox("Row = " & Format(iRow, "N0") & "  -  Loan Ref. No. Not Found!  Value = " & sLoanRefNo, MsgBoxStyle.Exclamation)
+                Else
+                    nUpdated = nUpdated + 1
+                    LoanAppRecsAddedLabel.Text = Format(nUpdated, "N0")
+                End If
+            Catch myerror As MySqlException
+                MsgBox(myerror.Message)
+                mbCancel = True
+                Exit For
+            End Try
+NextAcctRow:
+            My.Application.DoEvents()
+        Next iRow
+        cn.Close()
+
+UpdateExit:
+        Bk.Close(False)
+        oExcel.Quit()
+        oExcel = Nothing
+
+        If mbCancel = False Then
+            AppStatusLabel.Text = "Updating Loan Account No. completed!"
+            MsgBox("Updating Loan Account No. completed successfully!", MsgBoxStyle.Information)
+            AppStatusLabel.Text = "Ready"
+        End If
+
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = False
+        mbProcessing = False
+        mbCancel = False
+        CancelButton.Visible = False
+        SaveSettingsButton.Enabled = True
+        ImportExcelButton.Enabled = True
+        AddNewMembersButton.Enabled = True
+        ProcessSaveCitrusButton.Enabled = True
+        ImportLoanDetailsButton.Enabled = True
+        UpdateLoanAcctNoButton.Enabled = True
+        UpdateRetructuredLoansButton.Enabled = True
+        CloseButton.Enabled = True
+        CreateAmortizationButton.Enabled = True
+        CheckSLAccountsButton.Enabled = True
+        My.Application.DoEvents()
+
+    End Sub
+
+    ''' <summary>
+    ''' The text of a loan detail cell in the given row, or "" when the column box is empty or
+    ''' disabled (a "Set ... as" default is chosen).
+    ''' </summary>
+    Private Function fnLoanColText(ByVal Sh As EXCEL.Worksheet, ByVal ColTextBox As TextBox, ByVal iRow As Integer) As String
+        If Not ColTextBox.Enabled Or Trim(ColTextBox.Text) = "" Then Return ""
+        Return CStr(Sh.Range(Trim(ColTextBox.Text) & CStr(iRow)).Text)
+    End Function
+
+    ''' <summary>
+    ''' The amount in a loan detail cell; a blank, "-" or non-numeric cell, or no column, gives 0.
+    ''' </summary>
+    Private Function fnLoanColAmount(ByVal Sh As EXCEL.Worksheet, ByVal ColTextBox As TextBox, ByVal iRow As Integer) As Double
+        Dim sValue As String = Trim(fnLoanColText(Sh, ColTextBox, iRow))
+        If sValue = "" Or sValue = "-" Or Not IsNumeric(sValue) Then Return 0
+        Return CDbl(sValue)
+    End Function
 End Class
