@@ -4,6 +4,8 @@
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
+# One run at a time on this machine: the program logs in to the one database citrussldb.
+exec 9>/tmp/citrus-tests.lock && flock -w 1200 9
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:99
     pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }

@@ -1024,11 +1024,10 @@ UpdateExit:
     End Sub
 
     ''' <summary>
-    ''' The text of a loan detail cell in the given row, or "" when the column box is empty or
-    ''' disabled (a "Set ... as" default is chosen).
+    ''' The text of a loan detail cell in the given row, or "" when no column letter is given.
     ''' </summary>
     Private Function fnLoanColText(ByVal Sh As EXCEL.Worksheet, ByVal ColTextBox As TextBox, ByVal iRow As Integer) As String
-        If Not ColTextBox.Enabled Or Trim(ColTextBox.Text) = "" Then Return ""
+        If Trim(ColTextBox.Text) = "" Then Return ""
         Return CStr(Sh.Range(Trim(ColTextBox.Text) & CStr(iRow)).Text)
     End Function
 

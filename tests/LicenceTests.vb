@@ -80,7 +80,7 @@ Public Class LicenceTests
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f IsNot _dlg AndAlso f.Visible Then
+                                   If f IsNot _dlg AndAlso f.Visible AndAlso f.Modal AndAlso Not f.InvokeRequired Then
                                        t.Stop()
                                        n += 1
                                        act(f)
