@@ -6,14 +6,6 @@ Imports NPOI.XSSF.UserModel
 ' and the tests' database (project 1: members 0001 and 0002, loan accounts 3 and 4, LA numbers 18-20
 ' unused, loan 1 of member 0001).
 Public Class LoanDetailsTests
-    Implements IDisposable
-
-    Private f As MainForm
-
-    ' The main window is closed after each test, as the user would close it.
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If f IsNot Nothing Then ProgramHarness.RunUi(Sub() f.Dispose())
-    End Sub
 
     ' Sheet "Loans" from row 2, one row per array: its cells from column A on.
     Private Shared Function MakeWorkbook(ParamArray rows As String()()) As String
@@ -48,7 +40,7 @@ Public Class LoanDetailsTests
 
     <Fact>
     Public Sub ImportLoanDetailsAddsALoanPerFoundMemberAndSkipsOthers()
-        f = ProgramHarness.StartMainForm()
+        Dim f As MainForm = ProgramHarness.StartMainForm()
         Dim sPath As String = MakeWorkbook(
             {"0001", "12000", "EMER", "2026-03-02", "12", "12", "LR-7"},
             {"9999", "5000", "REG", "2026-03-02", "12", "12", "LR-8"},
@@ -78,7 +70,7 @@ Public Class LoanDetailsTests
 
     <Fact>
     Public Sub ImportLoanDetailsRefusesAnEmptyPrincipalColumn()
-        f = ProgramHarness.StartMainForm()
+        Dim f As MainForm = ProgramHarness.StartMainForm()
         Dim sPath As String = MakeWorkbook({"0001", "12000"})
         ProgramHarness.RunUi(Sub()
                                  PointAt(f, sPath, 1)
@@ -92,7 +84,7 @@ Public Class LoanDetailsTests
 
     <Fact>
     Public Sub UpdateLoanAcctNoSetsTheFoundLoansAccount()
-        f = ProgramHarness.StartMainForm()
+        Dim f As MainForm = ProgramHarness.StartMainForm()
         TestDb.Exec("UPDATE loan SET doc_no = 'LR-1' WHERE idloan = 1")
         Dim sPath As String = MakeWorkbook({"0001", "LR-1"}, {"0002", "LR-1"})
         ProgramHarness.RunUi(Sub()
