@@ -282,4 +282,461 @@ Partial Public Class MainForm
 
     End Sub
 
+    ''' <summary>
+    ''' Creates the schedule of each loan of the selected project that has no amort rows yet and
+    ''' writes it as the amortization import does: an opening row and one row per payment in amort,
+    ''' then the loan's amortization, principal, interest and maturity. Each loan and its schedule
+    ''' are shown on the tab as it goes. Change Date Only is enabled when it ends.
+    ''' </summary>
+    Private Sub CreateAmortizationButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateAmortizationButton.Click
+        Dim rLoan As LoansDataSet.loanRow
+        Dim llRowIndx As Integer
+        Dim intRow As Integer
+        Dim TotalRecs As Integer
+        Dim intLoanID As Integer
+        Dim intIDProject As Integer
+        Dim strModePay As String
+        Dim strSQL As String
+        Dim dbConnection As MySqlConnection
+        Dim cmdCountAmort As MySqlCommand
+        Dim cmdInsAmort As MySqlCommand
+        Dim cmdUpdLoan As MySqlCommand
+
+        If MsgBox("This will Create Amortization Schedules of all Loans that have none." +
+                  Chr(13) + Chr(10) + Chr(13) + Chr(10) +
+                  "Do you want to continue?",
+                  MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
+
+        sbAmortProcessing(True, "Creating Amortizations...")
+
+        dbConnection = New MySqlConnection
+        dbConnection.ConnectionString = My.Settings.citrussldbConnectionString
+        dbConnection.Open()
+
+        strSQL = "SELECT COUNT(*) FROM amort WHERE idloan = @idloan"
+        cmdCountAmort = New MySqlCommand(strSQL, dbConnection)
+        cmdCountAmort.Parameters.Add("@idloan", MySqlDbType.Int32)
+
+        strSQL = "INSERT INTO amort " &
+                 "(idproject, idloan, pay_order, date_payment, amount, " &
+                 "service, interest, principal, balance) " &
+         "VALUES (@idproject, @idloan, @pay_order, @date_payment, @amount, " &
+         "@service, @interest, @principal, @balance)"
+        cmdInsAmort = New MySqlCommand(strSQL, dbConnection)
+        cmdInsAmort.Parameters.Add("@idproject", MySqlDbType.Int32)
+        cmdInsAmort.Parameters.Add("@idloan", MySqlDbType.Int32)
+        cmdInsAmort.Parameters.Add("@pay_order", MySqlDbType.Int32)
+        cmdInsAmort.Parameters.Add("@date_payment", MySqlDbType.Date)
+        cmdInsAmort.Parameters.Add("@amount", MySqlDbType.Decimal)
+        cmdInsAmort.Parameters.Add("@service", MySqlDbType.Decimal)
+        cmdInsAmort.Parameters.Add("@interest", MySqlDbType.Decimal)
+        cmdInsAmort.Parameters.Add("@principal", MySqlDbType.Decimal)
+        cmdInsAmort.Parameters.Add("@balance", MySqlDbType.Decimal)
+
+        strSQL = "UPDATE loan SET amortization = @amortization, principal = @principal, " &
+                 "interest = @interest, maturity = @maturity WHERE idloan = @idloan"
+        cmdUpdLoan = New MySqlCommand(strSQL, dbConnection)
+        cmdUpdLoan.Parameters.Add("@amortization", MySqlDbType.Decimal)
+        cmdUpdLoan.Parameters.Add("@principal", MySqlDbType.Decimal)
+        cmdUpdLoan.Parameters.Add("@interest", MySqlDbType.Decimal)
+        cmdUpdLoan.Parameters.Add("@maturity", MySqlDbType.Date)
+        cmdUpdLoan.Parameters.Add("@idloan", MySqlDbType.Int32)
+
+        intIDProject = SelProjectComboBox.SelectedValue
+        TotalRecs = fnAmortLoansFill(intIDProject)
+        For llRowIndx = 0 To TotalRecs - 1
+            rLoan = DirectCast(CType(LoanBindingSource1.Current, DataRowView).Row, LoansDataSet.loanRow)
+            With rLoan
+                If fnAmortLoopCancelled(llRowIndx, TotalRecs) Then Exit For
+
+                ' A loan that already has amort rows keeps them as they are.
+                intLoanID = .idloan
+                cmdCountAmort.Parameters("@idloan").Value = intLoanID
+                If Convert.ToInt32(cmdCountAmort.ExecuteScalar()) > 0 Then GoTo NextLoan
+
+                strModePay = fnShowAmortLoan(rLoan)
+                AddOnIntCheckBox.Checked = .addon
+                sbAmortSchedule(CDbl(.loan_amount), CDbl(.interest_rate), .terms, strModePay,
+                                .date_granted, .first_paydate, .diminishing, .addon)
+
+                ProcStatusLabel.Text = "Saving..."
+                My.Application.DoEvents()
+
+                'WRITE DETAILS to amort table in CITRUS
+                For intRow = 0 To AmortDataGridView.Rows.Count - 1
+                    cmdInsAmort.Parameters("@idproject").Value = intIDProject
+                    cmdInsAmort.Parameters("@idloan").Value = intLoanID
+                    cmdInsAmort.Parameters("@pay_order").Value = intRow
+                    cmdInsAmort.Parameters("@date_payment").Value = AmortDataGridView(2, intRow).Value
+                    cmdInsAmort.Parameters("@amount").Value = AmortDataGridView(3, intRow).Value
+                    cmdInsAmort.Parameters("@service").Value = 0
+                    cmdInsAmort.Parameters("@principal").Value = AmortDataGridView(4, intRow).Value
+                    cmdInsAmort.Parameters("@interest").Value = AmortDataGridView(5, intRow).Value
+                    cmdInsAmort.Parameters("@balance").Value = AmortDataGridView(6, intRow).Value
+                    Try
+                        cmdInsAmort.ExecuteNonQuery()
+                    Catch mySQLErr As MySqlException
+                        MsgBox(mySQLErr.Message, MsgBoxStyle.OkOnly)
+                    End Try
+                Next
+
+                ' As the import: a diminishing loan stores only its first total payment, an add-on
+                ' loan the first row's split, any other loan its principal alone.
+                If .diminishing Then
+                    cmdUpdLoan.Parameters("@amortization").Value = AmortDataGridView(3, 1).Value
+                    cmdUpdLoan.Parameters("@principal").Value = 0
+                    cmdUpdLoan.Parameters("@interest").Value = 0
+                ElseIf .addon Then
+                    cmdUpdLoan.Parameters("@amortization").Value = AmortDataGridView(3, 1).Value
+                    cmdUpdLoan.Parameters("@principal").Value = AmortDataGridView(4, 1).Value
+                    cmdUpdLoan.Parameters("@interest").Value = AmortDataGridView(5, 1).Value
+                Else
+                    cmdUpdLoan.Parameters("@amortization").Value = AmortDataGridView(4, 1).Value
+                    cmdUpdLoan.Parameters("@principal").Value = AmortDataGridView(4, 1).Value
+                    cmdUpdLoan.Parameters("@interest").Value = 0
+                End If
+                cmdUpdLoan.Parameters("@maturity").Value = AmortDataGridView(2, AmortDataGridView.Rows.Count - 1).Value
+                cmdUpdLoan.Parameters("@idloan").Value = intLoanID
+                Try
+                    cmdUpdLoan.ExecuteNonQuery()
+                Catch mySQLErr As MySqlException
+                    MsgBox(mySQLErr.Message, MsgBoxStyle.OkOnly)
+                End Try
+            End With
+NextLoan:
+            Me.LoanBindingSource1.MoveNext()
+        Next
+        dbConnection.Close()
+
+        If Not mbCancel Then
+            AppStatusLabel.Text = "Create Amortization Completed!"
+            MsgBox("Create Amortization completed successfully!", MsgBoxStyle.Information)
+            AppStatusLabel.Text = "Ready"
+        End If
+        sbAmortProcessing(False, "")
+        ChangeDateOnlyButton.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Sets the maturity of each loan of the selected project to the date of its last amort
+    ''' payment. Loans without amort rows are left as they are.
+    ''' </summary>
+    Private Sub UpdateMaturityDateOnlyButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMaturityDateOnlyButton.Click
+        Dim rLoan As LoansDataSet.loanRow
+        Dim llRowIndx As Integer
+        Dim TotalRecs As Integer
+        Dim objLastPayDate As Object
+        Dim bolChangeDate As Boolean = ChangeDateOnlyButton.Enabled
+        Dim strSQL As String
+        Dim myOLEDBconn As MySqlConnection
+        Dim objLookupLastPay As MySqlCommand
+        Dim objUpdate As MySqlCommand
+
+        If MsgBox("This will Update Maturity Date Only of All Loan Applications." +
+                  Chr(13) + Chr(10) + Chr(13) + Chr(10) +
+                  "Do you want to continue?",
+                  MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
+
+        sbAmortProcessing(True, "Updating Maturity Dates...")
+
+        myOLEDBconn = New MySqlConnection
+        myOLEDBconn.ConnectionString = My.Settings.citrussldbConnectionString
+        myOLEDBconn.Open()
+
+        strSQL = "SELECT date_payment FROM amort WHERE idloan = @idloan ORDER BY pay_order DESC LIMIT 1"
+        objLookupLastPay = New MySqlCommand(strSQL, myOLEDBconn)
+        objLookupLastPay.Parameters.Add("@idloan", MySqlDbType.Int32)
+        strSQL = "UPDATE loan SET maturity = @maturity WHERE idloan = @idloan"
+        objUpdate = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdate.Parameters.Add("@maturity", MySqlDbType.Date)
+        objUpdate.Parameters.Add("@idloan", MySqlDbType.Int32)
+
+        TotalRecs = fnAmortLoansFill(SelProjectComboBox.SelectedValue)
+        For llRowIndx = 0 To TotalRecs - 1
+            rLoan = DirectCast(CType(LoanBindingSource1.Current, DataRowView).Row, LoansDataSet.loanRow)
+            With rLoan
+                If fnAmortLoopCancelled(llRowIndx, TotalRecs) Then Exit For
+                fnShowAmortLoan(rLoan)
+
+                objLookupLastPay.Parameters("@idloan").Value = .idloan
+                objLastPayDate = objLookupLastPay.ExecuteScalar()
+                If objLastPayDate IsNot Nothing Then
+                    Me.MaturityDateTextBox.Text = Format(objLastPayDate, "MM/dd/yyyy")
+                    objUpdate.Parameters("@maturity").Value = objLastPayDate
+                    objUpdate.Parameters("@idloan").Value = .idloan
+                    Try
+                        objUpdate.ExecuteNonQuery()
+                    Catch ex As MySqlException
+                        MsgBox(ex.Message)
+                    End Try
+                End If
+            End With
+            Me.LoanBindingSource1.MoveNext()
+        Next
+        myOLEDBconn.Close()
+
+        If Not mbCancel Then
+            AppStatusLabel.Text = "Update of Maturity Dates Completed!"
+            MsgBox("Update of Maturity Dates completed successfully!", MsgBoxStyle.Information)
+            AppStatusLabel.Text = "Ready"
+        End If
+        sbAmortProcessing(False, "")
+        ChangeDateOnlyButton.Enabled = bolChangeDate
+    End Sub
+
+    ''' <summary>
+    ''' Steps the amort payment dates of each loan of the selected project again from its first
+    ''' payment date by its mode of payment, leaving the amounts and the opening row (pay order 0)
+    ''' as they are, and sets its maturity to the last payment date.
+    ''' </summary>
+    Private Sub ChangeDateOnlyButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDateOnlyButton.Click
+        Dim rLoan As LoansDataSet.loanRow
+        Dim llRowIndx As Integer
+        Dim TotalRecs As Integer
+        Dim intPayOrder As Integer
+        Dim intLastPayOrder As Integer
+        Dim objLastPayOrder As Object
+        Dim dtPayDate As Date
+        Dim strModePay As String
+        Dim strSQL As String
+        Dim myOLEDBconn As MySqlConnection
+        Dim objLookupLastPay As MySqlCommand
+        Dim objUpdAmort As MySqlCommand
+        Dim objUpdate As MySqlCommand
+
+        If MsgBox("This will Change the Payment Dates Only of All Loan Amortizations." +
+                  Chr(13) + Chr(10) + Chr(13) + Chr(10) +
+                  "Do you want to continue?",
+                  MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
+
+        sbAmortProcessing(True, "Changing Payment Dates...")
+
+        myOLEDBconn = New MySqlConnection
+        myOLEDBconn.ConnectionString = My.Settings.citrussldbConnectionString
+        myOLEDBconn.Open()
+
+        strSQL = "SELECT MAX(pay_order) FROM amort WHERE idloan = @idloan"
+        objLookupLastPay = New MySqlCommand(strSQL, myOLEDBconn)
+        objLookupLastPay.Parameters.Add("@idloan", MySqlDbType.Int32)
+        strSQL = "UPDATE amort SET date_payment = @date_payment WHERE idloan = @idloan AND pay_order = @pay_order"
+        objUpdAmort = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdAmort.Parameters.Add("@date_payment", MySqlDbType.Date)
+        objUpdAmort.Parameters.Add("@idloan", MySqlDbType.Int32)
+        objUpdAmort.Parameters.Add("@pay_order", MySqlDbType.Int32)
+        strSQL = "UPDATE loan SET maturity = @maturity WHERE idloan = @idloan"
+        objUpdate = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdate.Parameters.Add("@maturity", MySqlDbType.Date)
+        objUpdate.Parameters.Add("@idloan", MySqlDbType.Int32)
+
+        TotalRecs = fnAmortLoansFill(SelProjectComboBox.SelectedValue)
+        For llRowIndx = 0 To TotalRecs - 1
+            rLoan = DirectCast(CType(LoanBindingSource1.Current, DataRowView).Row, LoansDataSet.loanRow)
+            With rLoan
+                If fnAmortLoopCancelled(llRowIndx, TotalRecs) Then Exit For
+
+                objLookupLastPay.Parameters("@idloan").Value = .idloan
+                objLastPayOrder = objLookupLastPay.ExecuteScalar()
+                If IsDBNull(objLastPayOrder) Then GoTo NextLoan
+                intLastPayOrder = objLastPayOrder
+                If intLastPayOrder < 1 Then GoTo NextLoan
+
+                strModePay = fnShowAmortLoan(rLoan)
+                ' Pay order 1 falls on the first payment date, each later one a period after it.
+                For intPayOrder = 1 To intLastPayOrder
+                    dtPayDate = fnAmortPayDate(strModePay, .first_paydate, intPayOrder - 1)
+                    objUpdAmort.Parameters("@date_payment").Value = dtPayDate
+                    objUpdAmort.Parameters("@idloan").Value = .idloan
+                    objUpdAmort.Parameters("@pay_order").Value = intPayOrder
+                    Try
+                        objUpdAmort.ExecuteNonQuery()
+                    Catch ex As MySqlException
+                        MsgBox(ex.Message)
+                    End Try
+                Next
+                Me.MaturityDateTextBox.Text = Format(dtPayDate, "MM/dd/yyyy")
+                objUpdate.Parameters("@maturity").Value = dtPayDate
+                objUpdate.Parameters("@idloan").Value = .idloan
+                Try
+                    objUpdate.ExecuteNonQuery()
+                Catch ex As MySqlException
+                    MsgBox(ex.Message)
+                End Try
+            End With
+NextLoan:
+            Me.LoanBindingSource1.MoveNext()
+        Next
+        myOLEDBconn.Close()
+
+        If Not mbCancel Then
+            AppStatusLabel.Text = "Change of Payment Dates Completed!"
+            MsgBox("Change of Payment Dates completed successfully!", MsgBoxStyle.Information)
+            AppStatusLabel.Text = "Ready"
+        End If
+        sbAmortProcessing(False, "")
+        ChangeDateOnlyButton.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Starts or ends a long action of the Create Amortization tab: the status and progress bar,
+    ''' the Cancel button, and the buttons kept disabled while it runs.
+    ''' </summary>
+    Private Sub sbAmortProcessing(ByVal bolStart As Boolean, ByVal strStatus As String)
+        If bolStart Then AppStatusLabel.Text = strStatus
+        AppProgressBar.Value = 0
+        AppProgressBar.Visible = bolStart
+        mbProcessing = bolStart
+        mbCancel = False
+        Me.CancelButton.Visible = bolStart
+        Me.SaveSettingsButton.Enabled = Not bolStart
+        Me.ImportExcelButton.Enabled = Not bolStart
+        Me.AddNewMembersButton.Enabled = Not bolStart
+        Me.ProcessSaveCitrusButton.Enabled = Not bolStart
+        Me.CloseButton.Enabled = Not bolStart
+        Me.ImportAmortExcelButton.Enabled = Not bolStart
+        Me.CreateAmortizationButton.Enabled = Not bolStart
+        Me.UpdateMaturityDateOnlyButton.Enabled = Not bolStart
+        Me.ChangeDateOnlyButton.Enabled = False
+        Me.ProcStatusLabel.Text = ""
+        Me.ProcStatusLabel.Visible = bolStart
+        My.Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the loans of the project and moves to the first; returns their count. With none it
+    ''' says so and sets mbCancel, which suppresses the completion message.
+    ''' </summary>
+    Private Function fnAmortLoansFill(ByVal ProjectId As Integer) As Integer
+        Me.LoanTableAdapter1.Fill(Me.LoansDataSet.loan, ProjectId)
+        fnAmortLoansFill = LoanBindingSource1.Count
+        If fnAmortLoansFill > 0 Then
+            LoanBindingSource1.MoveFirst()
+        Else
+            MsgBox("No Loan Records to process!", MsgBoxStyle.Exclamation)
+            mbCancel = True
+        End If
+        Me.TotalRecsLabel.Text = Format(fnAmortLoansFill, "N0")
+    End Function
+
+    ''' <summary>
+    ''' Shows the progress of loan llRowIndx of TotalRecs, lets a click on Cancel through, and
+    ''' returns whether the run is cancelled.
+    ''' </summary>
+    Private Function fnAmortLoopCancelled(ByVal llRowIndx As Integer, ByVal TotalRecs As Integer) As Boolean
+        Dim progress As Integer = Int((llRowIndx + 1) / TotalRecs * 100)
+        Me.RecProcsLabel.Text = Format(llRowIndx + 1, "N0")
+        AppStatusLabel.Text = "Processing Loans...  " & CStr(progress) & "%"
+        AppProgressBar.Step = progress - AppProgressBar.Value
+        AppProgressBar.PerformStep()
+        ProcStatusLabel.Text = "Updating..."
+        My.Application.DoEvents()
+        Return mbCancel
+    End Function
+
+    ''' <summary>
+    ''' Shows a loan on the Create Amortization tab and returns the name of its mode of payment.
+    ''' </summary>
+    Private Function fnShowAmortLoan(ByVal rLoan As LoansDataSet.loanRow) As String
+        Dim rMode As ModePaymentDataSet.modepaymentRow
+        Me.NameTextBox.Text = rLoan.client_code + " - " + rLoan.account_name
+        Me.LoanTextBox.Text = rLoan.gl4_code + " - " + rLoan.gl4_name
+        Me.LoanAmtTextBox.Text = Format(rLoan.loan_amount, "N2")
+        SelModePayComboBox.SelectedValue = rLoan.idmodepayment
+        Me.LoanTermTextBox.Text = Format(rLoan.terms, "N0")
+        Me.InterestRateTextBox.Text = Format(rLoan.interest_rate, "N4")
+        Me.DateGrantedTextBox.Text = Format(rLoan.date_granted, "MM/dd/yyyy")
+        Me.FirstPayDateTextBox.Text = Format(rLoan.first_paydate, "MM/dd/yyyy")
+        Me.MaturityDateTextBox.Text = Format(rLoan.maturity, "MM/dd/yyyy")
+        Me.DiminishingCheckBox.Checked = rLoan.diminishing
+        rMode = ModePaymentDataSet.modepayment.FindByidmodepayment(rLoan.idmodepayment)
+        If rMode Is Nothing Then Return ""
+        Return rMode.modepayment
+    End Function
+
+    ''' <summary>
+    ''' Payments a year of a mode of payment (LUMPSUM: 0, one payment), and the date of payment
+    ''' intPayNo (0 = the first) stepped from the first payment date. An unknown mode is MONTHLY.
+    ''' </summary>
+    Private Function fnAmortPayDate(ByVal strModePay As String, ByVal dtFirstPayDate As Date, ByVal intPayNo As Integer,
+                                   Optional ByRef intPaysPerYear As Integer = 0) As Date
+        Select Case UCase(Replace(Replace(Trim(strModePay), "-", ""), " ", ""))
+            Case "DAILY" : intPaysPerYear = 365 : Return dtFirstPayDate.AddDays(intPayNo)
+            Case "WEEKLY" : intPaysPerYear = 52 : Return dtFirstPayDate.AddDays(7 * intPayNo)
+            Case "BIWEEKLY" : intPaysPerYear = 26 : Return dtFirstPayDate.AddDays(14 * intPayNo)
+            Case "SEMIMONTHLY" : intPaysPerYear = 24 : Return dtFirstPayDate.AddMonths(intPayNo \ 2).AddDays(15 * (intPayNo Mod 2))
+            Case "QUARTERLY" : intPaysPerYear = 4 : Return dtFirstPayDate.AddMonths(3 * intPayNo)
+            Case "SEMIANNUAL", "SEMIANNUALLY" : intPaysPerYear = 2 : Return dtFirstPayDate.AddMonths(6 * intPayNo)
+            Case "ANNUAL", "ANNUALLY", "YEARLY" : intPaysPerYear = 1 : Return dtFirstPayDate.AddMonths(12 * intPayNo)
+            Case "LUMPSUM" : intPaysPerYear = 0 : Return dtFirstPayDate
+            Case Else : intPaysPerYear = 12 : Return dtFirstPayDate.AddMonths(intPayNo)
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Fills the grid with a loan's schedule as the import lays it out (an opening row, then one
+    ''' row per payment) and shows its first payment, maturity and totals. The payments are the
+    ''' term in months times the payments a year of the mode, over 12. Add-on interest is
+    ''' principal x annual rate x term in years, spread evenly; diminishing interest is on the
+    ''' balance at the rate of one period, with equal payments; otherwise no interest. Amounts are
+    ''' rounded to centavos and the last payment takes what is left.
+    ''' </summary>
+    Private Sub sbAmortSchedule(ByVal dblLoanAmt As Double, ByVal dblIntRate As Double, ByVal intTerms As Integer,
+                                ByVal strModePay As String, ByVal dtDateGranted As Date, ByVal dtFirstPayDate As Date,
+                                ByVal bolDiminishing As Boolean, ByVal bolAddOn As Boolean)
+        Dim intPaysPerYear As Integer
+        Dim intPays As Integer
+        Dim intRow As Integer
+        Dim dblPeriodRate As Double
+        Dim dblTotalInt As Double
+        Dim dblAmort As Double
+        Dim dblPrin As Double
+        Dim dblInt As Double
+        Dim dblBal As Double
+        Dim dblTotalPrin As Double
+        Dim dblTotalIntPaid As Double
+
+        fnAmortPayDate(strModePay, dtFirstPayDate, 0, intPaysPerYear)
+        intPays = If(intPaysPerYear = 0, 1, Math.Max(1, CInt(Math.Round(intTerms * intPaysPerYear / 12))))
+        ' The rate of one period: the annual rate over the term in years, shared by the payments.
+        dblPeriodRate = dblIntRate / 100 * intTerms / 12 / intPays
+        dblTotalInt = Math.Round(dblLoanAmt * dblIntRate / 100 * intTerms / 12, 2)
+        If bolDiminishing And dblPeriodRate > 0 Then
+            dblAmort = Math.Round(dblLoanAmt * dblPeriodRate / (1 - (1 + dblPeriodRate) ^ (-intPays)), 2)
+        End If
+
+        AmortDataGridView.Rows.Clear()
+        AmortDataGridView.Rows.Add("     ", 0, dtDateGranted, 0, 0, 0, dblLoanAmt, "     ")
+        dblBal = dblLoanAmt
+        For intRow = 1 To intPays
+            If bolDiminishing Then
+                dblInt = Math.Round(dblBal * dblPeriodRate, 2)
+                dblPrin = If(dblAmort = 0, Math.Round(dblLoanAmt / intPays, 2), Math.Round(dblAmort - dblInt, 2))
+            ElseIf bolAddOn Then
+                dblInt = Math.Round(dblTotalInt / intPays, 2)
+                dblPrin = Math.Round(dblLoanAmt / intPays, 2)
+            Else
+                dblInt = 0
+                dblPrin = Math.Round(dblLoanAmt / intPays, 2)
+            End If
+            If intRow = intPays Then
+                dblPrin = Math.Round(dblBal, 2)
+                If bolAddOn And Not bolDiminishing Then dblInt = Math.Round(dblTotalInt - dblTotalIntPaid, 2)
+            End If
+            dblBal = Math.Round(dblBal - dblPrin, 2)
+            dblTotalPrin = dblTotalPrin + dblPrin
+            dblTotalIntPaid = Math.Round(dblTotalIntPaid + dblInt, 2)
+            AmortDataGridView.Rows.Add("     ", intRow, fnAmortPayDate(strModePay, dtFirstPayDate, intRow - 1),
+                                       Math.Round(dblPrin + dblInt, 2), dblPrin, dblInt, dblBal, "     ")
+        Next
+
+        TotalAmortTextBox.Text = Format(dblTotalPrin + dblTotalIntPaid, "N2")
+        TotalPrincipalTextBox.Text = Format(dblTotalPrin, "N2")
+        TotalInterestTextBox.Text = Format(dblTotalIntPaid, "N2")
+        AmortAmtTextBox.Text = Format(AmortDataGridView(3, 1).Value, "N2")
+        PrincipalAmtTextBox.Text = Format(AmortDataGridView(4, 1).Value, "N2")
+        InterestAmtTextBox.Text = Format(AmortDataGridView(5, 1).Value, "N2")
+        MaturityDateTextBox.Text = Format(AmortDataGridView(2, intPays).Value, "MM/dd/yyyy")
+        AmortDataGridView(6, intPays).Selected = True
+        My.Application.DoEvents()
+    End Sub
+
 End Class
