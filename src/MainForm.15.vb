@@ -299,6 +299,8 @@ Partial Public Class MainForm
         Dim strSQL As String
         Dim dbConnection As MySqlConnection
         Dim cmdCountAmort As MySqlCommand
+        Dim cmdSelAddOn As MySqlCommand
+        Dim bolAddOn As Boolean
         Dim cmdInsAmort As MySqlCommand
         Dim cmdUpdLoan As MySqlCommand
 
@@ -316,6 +318,10 @@ Partial Public Class MainForm
         strSQL = "SELECT COUNT(*) FROM amort WHERE idloan = @idloan"
         cmdCountAmort = New MySqlCommand(strSQL, dbConnection)
         cmdCountAmort.Parameters.Add("@idloan", MySqlDbType.Int32)
+        ' The loans list carries the diminishing flag but not the add-on one.
+        strSQL = "SELECT addon FROM loan WHERE idloan = @idloan"
+        cmdSelAddOn = New MySqlCommand(strSQL, dbConnection)
+        cmdSelAddOn.Parameters.Add("@idloan", MySqlDbType.Int32)
 
         strSQL = "INSERT INTO amort " &
                  "(idproject, idloan, pay_order, date_payment, amount, " &
@@ -349,15 +355,19 @@ Partial Public Class MainForm
             With rLoan
                 If fnAmortLoopCancelled(llRowIndx, TotalRecs) Then Exit For
 
-                ' A loan that already has amort rows keeps them as they are.
+                ' A loan that already has amort rows keeps them as they are; one without a grant
+                ' or first payment date has nothing to step its payments from.
                 intLoanID = .idloan
                 cmdCountAmort.Parameters("@idloan").Value = intLoanID
                 If Convert.ToInt32(cmdCountAmort.ExecuteScalar()) > 0 Then GoTo NextLoan
+                If .IsNull("date_granted") Or .IsNull("first_paydate") Then GoTo NextLoan
+                cmdSelAddOn.Parameters("@idloan").Value = intLoanID
+                bolAddOn = Convert.ToBoolean(cmdSelAddOn.ExecuteScalar())
 
                 strModePay = fnShowAmortLoan(rLoan)
-                AddOnIntCheckBox.Checked = .addon
+                AddOnIntCheckBox.Checked = bolAddOn
                 sbAmortSchedule(CDbl(.loan_amount), CDbl(.interest_rate), .terms, strModePay,
-                                .date_granted, .first_paydate, .diminishing, .addon)
+                                .date_granted, .first_paydate, .diminishing, bolAddOn)
 
                 ProcStatusLabel.Text = "Saving..."
                 My.Application.DoEvents()
@@ -386,7 +396,7 @@ Partial Public Class MainForm
                     cmdUpdLoan.Parameters("@amortization").Value = AmortDataGridView(3, 1).Value
                     cmdUpdLoan.Parameters("@principal").Value = 0
                     cmdUpdLoan.Parameters("@interest").Value = 0
-                ElseIf .addon Then
+                ElseIf bolAddOn Then
                     cmdUpdLoan.Parameters("@amortization").Value = AmortDataGridView(3, 1).Value
                     cmdUpdLoan.Parameters("@principal").Value = AmortDataGridView(4, 1).Value
                     cmdUpdLoan.Parameters("@interest").Value = AmortDataGridView(5, 1).Value
@@ -536,7 +546,7 @@ NextLoan:
 
                 objLookupLastPay.Parameters("@idloan").Value = .idloan
                 objLastPayOrder = objLookupLastPay.ExecuteScalar()
-                If IsDBNull(objLastPayOrder) Then GoTo NextLoan
+                If IsDBNull(objLastPayOrder) Or .IsNull("first_paydate") Then GoTo NextLoan
                 intLastPayOrder = objLastPayOrder
                 If intLastPayOrder < 1 Then GoTo NextLoan
 
@@ -640,13 +650,14 @@ NextLoan:
         Me.NameTextBox.Text = rLoan.client_code + " - " + rLoan.account_name
         Me.LoanTextBox.Text = rLoan.gl4_code + " - " + rLoan.gl4_name
         Me.LoanAmtTextBox.Text = Format(rLoan.loan_amount, "N2")
-        SelModePayComboBox.SelectedValue = rLoan.idmodepayment
+        SelModePayComboBox.SelectedValue = rLoan("idmodepayment")
         Me.LoanTermTextBox.Text = Format(rLoan.terms, "N0")
         Me.InterestRateTextBox.Text = Format(rLoan.interest_rate, "N4")
-        Me.DateGrantedTextBox.Text = Format(rLoan.date_granted, "MM/dd/yyyy")
-        Me.FirstPayDateTextBox.Text = Format(rLoan.first_paydate, "MM/dd/yyyy")
-        Me.MaturityDateTextBox.Text = Format(rLoan.maturity, "MM/dd/yyyy")
+        Me.DateGrantedTextBox.Text = Format(rLoan("date_granted"), "MM/dd/yyyy")
+        Me.FirstPayDateTextBox.Text = Format(rLoan("first_paydate"), "MM/dd/yyyy")
+        Me.MaturityDateTextBox.Text = Format(rLoan("maturity"), "MM/dd/yyyy")
         Me.DiminishingCheckBox.Checked = rLoan.diminishing
+        If rLoan.IsNull("idmodepayment") Then Return ""
         rMode = ModePaymentDataSet.modepayment.FindByidmodepayment(rLoan.idmodepayment)
         If rMode Is Nothing Then Return ""
         Return rMode.modepayment
