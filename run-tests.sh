@@ -4,6 +4,8 @@
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
+# One run at a time on this machine: the program logs in to the one database citrussldb.
+exec 9>/tmp/citrus-tests.lock && flock -w 1200 9
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:99
     pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
@@ -32,7 +34,7 @@ fi
 dotnet build tests/CitrusExcelTransactionImporter.Tests.vbproj -c Release -v q -nologo || { echo "0 passed, 1 failed"; exit 1; }
 runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 mkdir -p tests/results/home
-HOME="$PWD/tests/results/home" mono "$runner" tests/bin/Release/CitrusExcelTransactionImporter.Tests.dll -noshadow -parallel none -xml tests/results/results.xml
+HOME="$PWD/tests/results/home" mono "$runner" tests/bin/Release/CitrusExcelTransactionImporter.Tests.dll -noshadow -parallel none -xml tests/results/results.xml "$@"
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
