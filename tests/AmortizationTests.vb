@@ -4,13 +4,6 @@
 ''' </summary>
 Public Class AmortizationTests
 
-    ''' <summary>Starts the program with the Create Amortization tab in front, as a user must.</summary>
-    Private Shared Function StartOnTab() As MainForm
-        Dim f = StartMainForm()
-        RunUi(Sub() f.TabControl1.SelectedTab = f.TabPage7)
-        Return f
-    End Function
-
     Private Shared Sub AddLoan(ByVal idloan As Integer, ByVal idmodepayment As Integer, ByVal diminishing As Integer, ByVal addon As Integer,
                                ByVal firstPayDate As String, ByVal maturity As String)
         TestDb.Exec("INSERT INTO loan (idloan, idproject, iddoc_num, idgl4, idclient, idmodepayment, date_granted, first_paydate, maturity, " &
@@ -32,7 +25,7 @@ Public Class AmortizationTests
 
     <Fact>
     Public Sub CreateAmortizationWritesAddOnAndDiminishingSchedulesAndLeavesScheduledLoans()
-        Dim f = StartOnTab()
+        Dim f = StartMainForm()
         AddLoan(2, 4, 1, 0, "2024-04-01", "2025-03-01")
         AddLoan(3, 4, 0, 1, "2024-04-01", "2025-03-01")
         TestDb.Exec("INSERT INTO amort (idproject, idloan, pay_order, date_payment, amount, principal, interest, balance) VALUES (1, 3, 1, '2024-04-01', 12000, 12000, 0, 0)")
@@ -65,7 +58,7 @@ Public Class AmortizationTests
 
     <Fact>
     Public Sub MaturityIsTheLastPaymentAndChangeDateStepsFromTheFirstPaymentDate()
-        Dim f = StartOnTab()
+        Dim f = StartMainForm()
         AddLoan(2, 2, 0, 1, "2024-04-01", "2030-01-01")
         TestDb.Exec("INSERT INTO amort (idproject, idloan, pay_order, date_payment, amount, principal, interest, balance) VALUES " &
                     "(1, 2, 0, '2024-03-01', 0, 0, 0, 10000), (1, 2, 1, '2024-05-01', 5000, 5000, 0, 5000), (1, 2, 2, '2024-06-01', 5000, 5000, 0, 0)")
