@@ -52,18 +52,6 @@ Public Class LoanJobsTests
         Return f
     End Function
 
-    ' Shows the button's tab, as the user picks it, and clicks the button.
-    Private Shared Sub Press(b As Button)
-        RunUi(Sub()
-                  Dim p As Control = b.Parent
-                  While p IsNot Nothing AndAlso TypeOf p IsNot TabPage
-                      p = p.Parent
-                  End While
-                  If p IsNot Nothing Then DirectCast(p.Parent, TabControl).SelectedTab = p
-              End Sub)
-        Click(b)
-    End Sub
-
     Private Shared Function Row(sql As String) As String
         Return CStr(TestDb.Scalar(sql))
     End Function
@@ -82,7 +70,7 @@ Public Class LoanJobsTests
                   f.LIBDateGrantedDateTimePicker.Value = #6/30/2024#
                   f.LIBLoanAcctComboBox.SelectedIndex = f.LIBLoanAcctComboBox.FindString("1-03-001")
               End Sub)
-        Press(f.LIBImportLoanIntBalancesButton)
+        Click(f.LIBImportLoanIntBalancesButton)
         Assert.Equal("Importing of Loan and Interest Beg. Balances completed successfully!", Messages.Last())
         Assert.Equal("5000.00 300.00", Row("SELECT CONCAT_WS(' ', loan_balance, interest_forward) FROM loan WHERE idloan = 1"))
         Assert.Equal("1 18 3 2000.00 0.00 2024-06-30 1 1", Row("SELECT CONCAT_WS(' ', idproject, iddoc_num, idgl4, loan_balance, interest_forward, date_granted, idloan_charges_type, (SELECT used FROM doc_num WHERE iddoc_num = 18)) FROM loan WHERE idclient = 2"))
@@ -97,7 +85,7 @@ Public Class LoanJobsTests
                   f.LIBLoanAcctColTextBox.Text = "C" : f.LIBIntRecvColTextBox.Text = "D"
                   f.LIBLoanAcctComboBox.SelectedIndex = 0
               End Sub)
-        Press(f.LIBImportLoanIntBalancesButton)
+        Click(f.LIBImportLoanIntBalancesButton)
         Assert.Equal({"Please select a Loan Account first!"}, Messages)
         Assert.Equal(1L, TestDb.Scalar("SELECT COUNT(*) FROM loan"))
     End Sub
@@ -109,7 +97,7 @@ Public Class LoanJobsTests
                   f.LoanApplicationIDTextBox.Text = "A" : f.LoanBalColTextBox.Text = "B" : f.InterestBalColTextBox.Text = "C"
               End Sub)
         AddLoans()
-        Press(f.ImportByLoanIDButton)
+        Click(f.ImportByLoanIDButton)
         Assert.Equal("Importing of Loan and Interest Beg. Balances completed successfully!", Messages.Last())
         Assert.Equal("7500.25 150.00 0.00 0.00", Row("SELECT CONCAT_WS(' ', a.loan_balance, a.interest_forward, b.loan_balance, b.interest_forward) FROM loan a, loan b WHERE a.idloan = 1 AND b.idloan = 2"))
     End Sub
@@ -120,12 +108,12 @@ Public Class LoanJobsTests
         AddLoans()
         Answer = Function(t, b) If(b = MessageBoxButtons.YesNo, DialogResult.No, DialogResult.OK)
         Try
-            Press(f.ClearLoanIntBalsButton)
+            Click(f.ClearLoanIntBalsButton)
         Finally
             Answer = AddressOf DefaultAnswer
         End Try
         Assert.Equal("8000.00", Row("SELECT loan_balance FROM loan WHERE idloan = 1"))
-        Press(f.ClearLoanIntBalsButton)
+        Click(f.ClearLoanIntBalsButton)
         Assert.Equal("Clear Loans/Interest Beg. Balances completed successfully!", Messages.Last())
         Assert.Equal("0.00 0.00 500.00 40.00", Row("SELECT CONCAT_WS(' ', SUM(IF(idproject = 1, loan_balance, 0)), SUM(IF(idproject = 1, interest_forward, 0)), SUM(IF(idproject = 2, loan_balance, 0)), SUM(IF(idproject = 2, interest_forward, 0))) FROM loan"))
     End Sub
@@ -135,7 +123,7 @@ Public Class LoanJobsTests
         Dim f = Start(Workbook(), 2)
         AddLoans()
         TestDb.Exec("UPDATE loan SET idloan_charges_type = NULL")
-        Press(f.SetLoanChargesTypeOnlyButton)
+        Click(f.SetLoanChargesTypeOnlyButton)
         Assert.Equal("Update of Loan Charges Type completed successfully!", Messages.Last())
         Assert.Equal("1 2 NULL", Row("SELECT CONCAT_WS(' ', a.idloan_charges_type, b.idloan_charges_type, IFNULL(c.idloan_charges_type, 'NULL')) FROM loan a, loan b, loan c WHERE a.idloan = 1 AND b.idloan = 2 AND c.idloan = 3"))
         Assert.Equal("2", f.TotalRecsLabel.Text)
@@ -148,7 +136,7 @@ Public Class LoanJobsTests
         RunUi(Sub()
                   f.txtColRLUpdMemCode.Text = "A" : f.txtColRLUpdLoanAcct.Text = "B" : f.txtColRLUpdDateGranted.Text = "C"
               End Sub)
-        Press(f.UpdateRetructuredLoansButton)
+        Click(f.UpdateRetructuredLoansButton)
         Assert.Equal({"This will Update Restructured Loans from Excel File." & vbNewLine & vbNewLine & "Do you want to continue?",
                       "Row = 3  -  Member Not Found!  Code = 0009",
                       "Updating Restructured Loans completed successfully!"}, Messages)
@@ -165,7 +153,7 @@ Public Class LoanJobsTests
                                {"", "0009", "1-03-001", #3/15/2024#, 1000, 0, g1},
                                {"", "0002", "1-03-002", #3/1/2024#, 500, 0, g2}, {"", "0002", "1-03-002", #4/1/2024#, 600, 0, g2}), 6)
         AddLoans()
-        Press(f.ImportAmortExcelButton)
+        Click(f.ImportAmortExcelButton)
         Assert.Equal({"Member Not Found!  Code = 0009", "Import Amortizations completed successfully!"}, Messages.Skip(1))
         Assert.Equal("0 2024-01-15 0.00 12000.00|1 2024-02-15 1120.00 11000.00|2 2024-03-15 1120.00 10000.00",
                      Row("SELECT GROUP_CONCAT(CONCAT_WS(' ', pay_order, date_payment, amount, balance) ORDER BY pay_order SEPARATOR '|') FROM amort WHERE idloan = 1"))
@@ -185,7 +173,7 @@ Public Class LoanJobsTests
               End Sub)
         For Each b In {f.LIBImportLoanIntBalancesButton, f.ImportByLoanIDButton, f.UpdateRetructuredLoansButton, f.ImportAmortExcelButton}
             Messages.Clear()
-            Press(b)
+            Click(b)
             Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
             RunUi(Sub() Assert.True(f.CloseButton.Enabled AndAlso f.ImportExcelButton.Enabled AndAlso b.Enabled AndAlso Not f.CancelButton.Visible, b.Name))
         Next
@@ -206,13 +194,13 @@ Public Class LoanJobsTests
         Dim f = Start(Workbook({"0001", "DELA CRUZ", 100, 20}), 2)
         Dim g = f.SalDedAcctsDataGridView
         Try
-            Press(f.AddSDAccountButton)
+            Click(f.AddSDAccountButton)
             RunUi(Sub() f.AddSDAccountToolStripMenuItem.PerformClick())
             RunUi(Sub()
                       Pick(g, 0, 2, "2-01-001") : Pick(g, 0, 3, "SAVINGS") : Pick(g, 0, 4, "C")
                       Pick(g, 1, 2, "4-01-001") : Pick(g, 1, 3, "INTEREST") : Pick(g, 1, 4, "D")
                   End Sub)
-            Press(f.SaveSDAccountButton)
+            Click(f.SaveSDAccountButton)
             Assert.Equal({"Changes Saved Successfully!", "Please select a Loan Account for the Interest Account!"}, Messages)
             RunUi(Sub() Pick(g, 1, 6, "1-03-001"))
             Messages.Clear()
@@ -220,23 +208,23 @@ Public Class LoanJobsTests
             Assert.Equal({"Changes Saved Successfully!"}, Messages)
             Assert.Equal("7 SAVINGS C 0|5 INTEREST D 3", SDAccounts())
             ' A placeholder row, added and not filled, is left out of the import.
-            Press(f.AddSDAccountButton)
+            Click(f.AddSDAccountButton)
             RunUi(Sub()
                       f.SelDocTypeComboBox.SelectedIndex = f.SelDocTypeComboBox.FindStringExact("JV - JOURNAL VOUCHER")
                       f.SelDocNumComboBox.SelectedIndex = 0
                   End Sub)
             Messages.Clear()
-            Press(f.ImportSDExcelButton)
+            Click(f.ImportSDExcelButton)
             Assert.Equal("Import completed successfully!", Messages.Last())
             RunUi(Sub() Assert.Equal("0001 2-01-001 0 100 0|0001 4-01-001 0 20 3| 2-01-001 100 0 0| 4-01-001 20 0 0",
                                      String.Join("|", f.DataImportsDataSet.ExcelData.Select(Function(r) String.Join(" ", r.MemCode, r.AccountCode, r.Debit, r.Credit, r.LoanAccountID)))))
             ' Delete asks first: No keeps the row, Yes deletes the current one.
             Answer = Function(t, b) If(b = MessageBoxButtons.YesNo, DialogResult.No, DialogResult.OK)
-            Press(f.DeleteSDAccountButton)
+            Click(f.DeleteSDAccountButton)
             Answer = AddressOf DefaultAnswer
             Assert.Equal("Delete this Account record?", Messages.Last())
             RunUi(Sub() g.CurrentCell = g.Rows(0).Cells(2))
-            Press(f.DeleteSDAccountButton)
+            Click(f.DeleteSDAccountButton)
             Assert.Equal("5 INTEREST D 3|0   0", SDAccounts())
         Finally
             Answer = AddressOf DefaultAnswer
@@ -271,9 +259,9 @@ Public Class LoanJobsTests
         Dim f = Start(Workbook(), 2)
         AddTranLines()
         RunUi(Sub() f.SelSLAcctComboBox.SelectedIndex = f.SelSLAcctComboBox.FindString("2-01-001"))
-        Press(f.ReadTxnNoAccRefsButton)
+        Click(f.ReadTxnNoAccRefsButton)
         Assert.Equal("2", f.TotRecLabel.Text)
-        Press(f.CreateAccRefsButton)
+        Click(f.CreateAccRefsButton)
         Assert.Empty(Messages)
         Assert.Equal("0", f.TotRecLabel.Text)
         Assert.Equal("1 1|2 3", Row("SELECT GROUP_CONCAT(CONCAT_WS(' ', idtrandet, idaccount_register) ORDER BY idtrandet SEPARATOR '|') FROM trandet_account"))
@@ -286,8 +274,8 @@ Public Class LoanJobsTests
         AddTranLines()
         TestDb.Exec("CREATE TRIGGER refuse BEFORE INSERT ON trandet_account FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'refused'")
         RunUi(Sub() f.SelSLAcctComboBox.SelectedIndex = f.SelSLAcctComboBox.FindString("2-01-001"))
-        Press(f.ReadTxnNoAccRefsButton)
-        Press(f.CreateAccRefsButton)
+        Click(f.ReadTxnNoAccRefsButton)
+        Click(f.CreateAccRefsButton)
         Assert.Equal({"refused"}, Messages)
         RunUi(Sub() Assert.True(f.CreateAccRefsButton.Enabled AndAlso f.ReadTxnNoAccRefsButton.Enabled))
         Assert.Equal("2", f.TotRecLabel.Text)
@@ -298,7 +286,7 @@ Public Class LoanJobsTests
     <Fact>
     Public Sub ImportCoMakersAsksThenShowsItsConnectionError()
         Dim f = Start(Workbook(), 2)
-        Press(f.SJCImportComakersButton)
+        Click(f.SJCImportComakersButton)
         Assert.Equal("You are now ready to Import LANNELIO Co-Makers!" & vbNewLine & "Continue with Importing Co-Makers?", Messages(0))
         Assert.StartsWith("Error while connecting to database.", Messages(1))
         Assert.Equal(2, Messages.Count)
