@@ -290,6 +290,18 @@ Partial Public Class MainForm
             xlWorkSheet.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            ' As the G/L Beg. Balance import: Excel is closed and the buttons are given back.
+            xlWorkBook.Close(False)
+            xlApp.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            SaveSettingsButton.Enabled = True
+            ImportExcelButton.Enabled = True
+            ImportSDExcelButton.Enabled = True
+            CheckSLAccountsButton.Enabled = True
+            ProcessSaveCitrusButton.Enabled = True
+            CloseButton.Enabled = True
             Exit Sub
         End Try
 
@@ -317,7 +329,7 @@ Partial Public Class MainForm
 
         ' The grid is unbound while rows are added and is rebound to ExcelDataBindingSource once
         ' all lines are built.
-        ImportDataGridView.DataSource = DBNull.Value
+        ImportDataGridView.DataSource = Nothing
         ImportDataGridView.Refresh()
 
         My.Application.DoEvents()
@@ -648,6 +660,7 @@ Partial Public Class MainForm
         ImportExcelButton.Enabled = True
         ImportSDExcelButton.Enabled = True
         CheckSLAccountsButton.Enabled = True
+        AddNewMembersButton.Enabled = True
         ProcessSaveCitrusButton.Enabled = True
         CloseButton.Enabled = True
         My.Application.DoEvents()

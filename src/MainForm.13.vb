@@ -212,7 +212,7 @@ Partial Public Class MainForm
 
         'Refresh DataGridView View
         ExcelDataBindingSource.ResetBindings(False)
-        ImportDataGridView.DataSource = DBNull.Value
+        ImportDataGridView.DataSource = Nothing
         ImportDataGridView.Refresh()
         My.Application.DoEvents()
 

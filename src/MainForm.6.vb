@@ -458,6 +458,17 @@ Partial Public Class MainForm
             wsXL.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            ' As the G/L Beg. Balance import: Excel is closed and the buttons are given back.
+            wbXL.Close(False)
+            appXL.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            SaveSettingsButton.Enabled = True
+            ImportExcelButton.Enabled = True
+            AddNewMembersButton.Enabled = True
+            ProcessSaveCitrusButton.Enabled = True
+            CloseButton.Enabled = True
             Exit Sub
         End Try
 
@@ -499,7 +510,7 @@ Partial Public Class MainForm
         ExcelDataBindingSource.ResetBindings(False)
         ' The grid is detached while rows are added and bound again to ExcelDataBindingSource
         ' after the loop.
-        ImportDataGridView.DataSource = DBNull.Value
+        ImportDataGridView.DataSource = Nothing
         ImportDataGridView.Refresh()
 
         My.Application.DoEvents()
@@ -732,7 +743,7 @@ Partial Public Class MainForm
                         End If
 
                         ' dblDiff is kept as the size of the gap and is never negative here. After
-                        ' the loop it becomes the amount of the single balancing debit. For
+                        ' the loop it becomes the amount of the single balancing entry. For
                         ' example, credits of 5,000 and debits of 800 give 4,200.
                         If dblTotalCredit > dblTotalDebit Then dblDiff = dblTotalCredit - dblTotalDebit Else dblDiff = dblTotalDebit - dblTotalCredit
 
@@ -740,8 +751,8 @@ Partial Public Class MainForm
                         DataImportRow.MemberID = nMemID
                         DataImportRow.AccountID = nAcctID
                         ' Loan and savings lookups run only when the Ref. No. cell is not blank.
-                        ' With a blank cell they are skipped, and the loan and register IDs are
-                        ' not set on the row.
+                        ' With a blank cell they are skipped, and the loan and register IDs stay
+                        ' 0.
                         If Not sExcelRowNo = "" Then
                             'Check Billing Import
                             sSQL = "SELECT iddoc_num FROM doc_num where idproject = @idproject and iddoc_type = 8 and used and doc_num = @doc_num;"
@@ -838,11 +849,12 @@ Partial Public Class MainForm
 
                             DataImportRow.IsSavingsAcct = bIsSavingsAcct
                             DataImportRow.IsLoanAcct = bIsLoanAcct
-
-                            ' Stores the loan and register IDs found above; 0 means no match.
-                            DataImportRow.LoanAccountID = nLoanAccountID
-                            DataImportRow.AccountRegID = nAcctRegID
                         End If
+
+                        ' Stores the loan and register IDs found above; 0 means no match or no
+                        ' Ref. No.
+                        DataImportRow.LoanAccountID = nLoanAccountID
+                        DataImportRow.AccountRegID = nAcctRegID
 
                         DataImportRow.IsDebit = bIsDebit
                         DataImportRow.IsCredit = bIsCredit
@@ -2190,27 +2202,39 @@ CreditEntries:
                                     End If
                                 End If
 
-                                Dim DataImportRow As DataImportsDataSet.ExcelDataRow
-                                DataImportRow = Me.DataImportsDataSet.ExcelData.NewExcelDataRow
+                                ' As credit slots 1 to 4: a G/L slot adds member rows only with one document
+                                ' per member; otherwise its TOTAL row alone carries the amount.
+                                If OneDocPerMemberCheckBox.Checked Or Not bIsGLEntry Then
+                                    Dim DataImportRow As DataImportsDataSet.ExcelDataRow
+                                    DataImportRow = Me.DataImportsDataSet.ExcelData.NewExcelDataRow
 
-                                DataImportRow.RowNo = nRowCount.ToString
-                                DataImportRow.MemCode = sMemCode
-                                DataImportRow.MemName = sMemName
-                                DataImportRow.AccountCode = sAcctCode
-                                DataImportRow.AccountName = sAcctName
-                                DataImportRow.Debit = dblDebitAmt
-                                DataImportRow.Credit = dblCreditAmt
-                                DataImportRow.Status = sStatus
-                                DataImportRow.MemberID = nMemID
-                                DataImportRow.AccountID = nAcctID
-                                DataImportRow.IsDebit = bIsDebit
-                                DataImportRow.IsCredit = bIsCredit
-                                DataImportRow.IsGLEntry = bIsGLEntry
-                                DataImportRow.IsSavingsAcct = bIsSavingsAcct
-                                DataImportRow.IsLoanAcct = bIsLoanAcct
-                                DataImportRow.IsInterestAcct = False
+                                    DataImportRow.RowNo = nRowCount.ToString
+                                    DataImportRow.MemCode = sMemCode
+                                    DataImportRow.MemName = sMemName
+                                    DataImportRow.AccountCode = sAcctCode
+                                    DataImportRow.AccountName = sAcctName
+                                    DataImportRow.Debit = dblDebitAmt
+                                    DataImportRow.Credit = dblCreditAmt
+                                    DataImportRow.Status = sStatus
+                                    DataImportRow.MemberID = nMemID
+                                    DataImportRow.AccountID = nAcctID
+                                    DataImportRow.IsDebit = bIsDebit
+                                    DataImportRow.IsCredit = bIsCredit
+                                    DataImportRow.IsGLEntry = bIsGLEntry
+                                    DataImportRow.IsSavingsAcct = bIsSavingsAcct
+                                    DataImportRow.IsLoanAcct = bIsLoanAcct
+                                    DataImportRow.IsInterestAcct = False
 
-                                Me.DataImportsDataSet.ExcelData.Rows.Add(DataImportRow)
+                                    If OneDocPerMemberCheckBox.Checked And UseTxnDateColCheckBox.Checked Then
+                                        sDateString = CStr(wsXL.Range(TxnDateColTextBox.Text & CStr(nRowCount)).Text)
+                                        If IsDate(sDateString) Then DataImportRow.TxnDate = CDate(sDateString)
+                                    End If
+                                    If OneDocPerMemberCheckBox.Checked And UseTxnExpColCheckBox.Checked Then
+                                        DataImportRow.Explanation = Trim(Mid(CStr(wsXL.Range(TxnExpColTextBox.Text & CStr(nRowCount)).Text), 1, 300))
+                                    End If
+
+                                    Me.DataImportsDataSet.ExcelData.Rows.Add(DataImportRow)
+                                End If
                             End If
                         End If
                     End If
@@ -2229,7 +2253,7 @@ NextRow:
             My.Application.DoEvents()
         Next
 
-        ' Billing lists close with one debit that balances them, on the member and G/L account
+        ' Billing lists close with one entry that balances them, on the member and G/L account
         ' chosen in the IBL fields.
         If ImportBillingListCheckBox.Checked = True Then
             sMemCode = Trim(IBLDebitAccountNoTextBox.Text)
@@ -2246,16 +2270,18 @@ NextRow:
             DataImportRow.MemName = sMemName
             DataImportRow.AccountCode = sAcctCode
             DataImportRow.AccountName = sAcctName
-            ' The debit is the running gap from the loop. For example, with credits of 5,000 and
-            ' debits of 800, this debit is 4,200, and adding it below brings debits to 5,000.
-            DataImportRow.Debit = dblDiff
-            DataImportRow.Credit = 0
+            ' The entry is the running gap from the loop, on the side that is short. For example,
+            ' with credits of 5,000 and debits of 800 it is a debit of 4,200, and adding it below
+            ' brings debits to 5,000; with debits above credits it is a credit.
+            Dim bBalancingDebit As Boolean = dblTotalCredit >= dblTotalDebit
+            DataImportRow.Debit = If(bBalancingDebit, dblDiff, 0)
+            DataImportRow.Credit = If(bBalancingDebit, 0, dblDiff)
             DataImportRow.Status = ""
             ' CInt needs these labels to hold whole numbers; any other text throws here.
             DataImportRow.MemberID = CInt(SelectedMemberIDLabel.Text)
             DataImportRow.AccountID = CInt(SelectedAccountIDLabel.Text)
-            DataImportRow.IsDebit = True
-            DataImportRow.IsCredit = False
+            DataImportRow.IsDebit = bBalancingDebit
+            DataImportRow.IsCredit = Not bBalancingDebit
             DataImportRow.IsGLEntry = True
             DataImportRow.IsSavingsAcct = False
             DataImportRow.IsLoanAcct = False
@@ -2266,9 +2292,8 @@ NextRow:
 
             Me.DataImportsDataSet.ExcelData.Rows.Add(DataImportRow)
 
-            ' Keeps the debit total in step with the balancing row. The credit total stays as
-            ' summed in the loop.
-            dblTotalDebit += dblDiff
+            ' Keeps the totals in step with the balancing row.
+            If bBalancingDebit Then dblTotalDebit += dblDiff Else dblTotalCredit += dblDiff
         Else 'not ImportBillingListCheckBox.Checked
             ' These slot sums include amounts moved by the slot 1 sign rule. So a negative cell in
             ' debit slot 1 counts in the credit total, not the debit total.
@@ -3314,6 +3339,7 @@ NextRow:
 
         SaveSettingsButton.Enabled = True
         ImportExcelButton.Enabled = True
+        AddNewMembersButton.Enabled = True
         ProcessSaveCitrusButton.Enabled = True
         CloseButton.Enabled = True
 

@@ -432,7 +432,7 @@ Partial Class MainForm
         AddNewMembersButton.Text = "  Add New Members"
         AddNewMembersButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         AddNewMembersButton.UseVisualStyleBackColor = True
-        AddNewMembersButton.Visible = False
+        AddNewMembersButton.Visible = True
         CancelButton.Image = My.Resources.Resources.cancel
         CancelButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         CancelButton.Location = New System.Drawing.Point(150, 8)

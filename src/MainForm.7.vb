@@ -99,9 +99,9 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the account lists for the newly chosen project. Every debit, credit, cash on hand
-    ''' and loan account pick is reset to the blank first item, so a project change always discards
-    ''' earlier account choices.
+    ''' Rebuilds the account lists for the newly chosen project. Every debit, credit, cash on hand,
+    ''' revolving fund and loan account pick is reset to the blank first item, so a project change
+    ''' always discards earlier account choices.
     ''' </summary>
     Private Sub SelProjectComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelProjectComboBox.SelectedIndexChanged
 
@@ -133,6 +133,7 @@ Partial Public Class MainForm
         SelCreditAcct5ComboBox.Items.Clear()
 
         SelCOHAcctComboBox.Items.Clear()
+        SelRVFAcctComboBox.Items.Clear()
         LIBLoanAcctComboBox.Items.Clear()
 
         ' The blank item at index 0 stands for no account. It also keeps SelectedIndex = 0 valid
@@ -151,11 +152,12 @@ Partial Public Class MainForm
         SelCreditAcct5ComboBox.Items.Add("")
 
         SelCOHAcctComboBox.Items.Add("")
+        SelRVFAcctComboBox.Items.Add("")
         LIBLoanAcctComboBox.Items.Add("")
 
         If Gl4BindingSource.Count > 0 Then
             Gl4BindingSource.MoveFirst()
-            ' Each account is added to all twelve combo boxes, so with 40 accounts each box ends
+            ' Each account is added to all thirteen combo boxes, so with 40 accounts each box ends
             ' up holding 41 items, the blank one included.
             For Each gl_drv In Gl4BindingSource.List
                 SelDebitAcct1ComboBox.Items.Add(gl_drv("display_account"))
@@ -171,6 +173,7 @@ Partial Public Class MainForm
                 SelCreditAcct5ComboBox.Items.Add(gl_drv("display_account"))
 
                 SelCOHAcctComboBox.Items.Add(gl_drv("display_account"))
+                SelRVFAcctComboBox.Items.Add(gl_drv("display_account"))
                 LIBLoanAcctComboBox.Items.Add(gl_drv("display_account"))
             Next
         End If
@@ -187,6 +190,7 @@ Partial Public Class MainForm
         SelCreditAcct5ComboBox.SelectedIndex = 0
 
         SelCOHAcctComboBox.SelectedIndex = 0
+        SelRVFAcctComboBox.SelectedIndex = 0
 
         ' The savings, loan, bank and subsidiary ledger tables are refilled for the same project.
         ' The cash in bank loop reads Gl4BindingSource3, so the bank fill must come before it.

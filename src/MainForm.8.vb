@@ -37,7 +37,7 @@ Partial Public Class MainForm
         End If
 
         If MembersCountLabel.Text = "0" Then
-            TabControl1.SelectedIndex = 1
+            TabControl1.SelectedIndex = 2
             MsgBox("Nothing to Process!", MsgBoxStyle.Information)
             ImportDataGridView.Focus()
             Exit Sub
@@ -45,7 +45,7 @@ Partial Public Class MainForm
 
         ''---- check doc_type selection
         If SelDocTypeComboBox.SelectedIndex = -1 Then
-            TabControl1.SelectedIndex = 2
+            TabControl1.SelectedIndex = 1
             MsgBox("Please select Document Type!", MsgBoxStyle.Information)
             SelDocTypeComboBox.Focus()
             Exit Sub
@@ -53,7 +53,7 @@ Partial Public Class MainForm
 
         ''---- check doc_num selection
         If SelDocNumComboBox.SelectedIndex = -1 Then
-            TabControl1.SelectedIndex = 2
+            TabControl1.SelectedIndex = 1
             MsgBox("Please select Document Number!", MsgBoxStyle.Information)
             SelDocNumComboBox.Focus()
             Exit Sub
@@ -66,7 +66,7 @@ Partial Public Class MainForm
 
         ' The grid is unbound while the binding source is walked, and bound again when nothing is
         ' found or posting ends.
-        ImportDataGridView.DataSource = DBNull.Value
+        ImportDataGridView.DataSource = Nothing
         ImportDataGridView.Refresh()
 
         ''---- check for members with errors
@@ -177,7 +177,7 @@ Partial Public Class MainForm
         ExcelPostedTableAdapter.Update(ExcelPostedDataSet)
         ExcelPostedBindingSource.ResetBindings(False)
 
-        MembersDataGridView.DataSource = DBNull.Value
+        MembersDataGridView.DataSource = Nothing
         MembersDataGridView.Refresh()
         My.Application.DoEvents()
 
@@ -329,8 +329,8 @@ Partial Public Class MainForm
 
         ' Without one document per member, a single tran header is made now and every detail line
         ' below attaches to lnTranID. With it, headers are made inside the loop whenever the
-        ' member code changes.
-        If OneDocPerMemberCheckBox.Checked = False Then
+        ' member code changes. Schedule-update mode writes no transaction.
+        If OneDocPerMemberCheckBox.Checked = False And UpdateARSchedAmtCheckBox.Checked = False Then
             txn_mysql_cmnd_1.Parameters("@idproject").Value = lnProjIdx
             txn_mysql_cmnd_1.Parameters("@iddoc_num").Value = lnDocNum
             txn_mysql_cmnd_1.Parameters("@idusers").Value = giUserID
@@ -393,7 +393,7 @@ Partial Public Class MainForm
         txn_mysql_cmnd_13.Parameters.Add("@idtran", MySqlDbType.Int32)
         txn_mysql_cmnd_13.Parameters.Add("@idexplanation", MySqlDbType.Int32)
 
-        If OneDocPerMemberCheckBox.Checked = False Then
+        If OneDocPerMemberCheckBox.Checked = False And UpdateARSchedAmtCheckBox.Checked = False Then
             If SelCollectorComboBox.SelectedIndex >= 0 Then
                 txn_mysql_cmnd_11.Parameters("@idtran").Value = lnTranID
                 txn_mysql_cmnd_11.Parameters("@idcollector").Value = SelCollectorComboBox.SelectedValue
@@ -934,18 +934,19 @@ ErrLine5a:
 
                             ''----- add new loan
 ErrLine5b:
-                            ' A created loan takes the row's TxnDate for every date column, with
-                            ' released and posted both set to 1.
+                            ' A created loan takes the row's TxnDate, else the document date, for
+                            ' every date column, with released and posted both set to 1.
+                            Dim ldLoanDate As Date = If(lo_row.IsTxnDateNull(), DocDateTimePicker.Value.Date, lo_row.TxnDate)
                             txn_mysql_cmnd_6.Parameters("@idproject").Value = lnProjIdx
                             txn_mysql_cmnd_6.Parameters("@iddoc_num").Value = lnNewDocNum
                             txn_mysql_cmnd_6.Parameters("@idgl4").Value = lnGLIdx
                             txn_mysql_cmnd_6.Parameters("@idclient").Value = lnMemberID
                             txn_mysql_cmnd_6.Parameters("@idusers").Value = giUserID
                             txn_mysql_cmnd_6.Parameters("@idmodepayment").Value = lnMODIdx
-                            txn_mysql_cmnd_6.Parameters("@doc_date").Value = lo_row.TxnDate
-                            txn_mysql_cmnd_6.Parameters("@date_granted").Value = lo_row.TxnDate
-                            txn_mysql_cmnd_6.Parameters("@first_paydate").Value = lo_row.TxnDate
-                            txn_mysql_cmnd_6.Parameters("@maturity").Value = lo_row.TxnDate
+                            txn_mysql_cmnd_6.Parameters("@doc_date").Value = ldLoanDate
+                            txn_mysql_cmnd_6.Parameters("@date_granted").Value = ldLoanDate
+                            txn_mysql_cmnd_6.Parameters("@first_paydate").Value = ldLoanDate
+                            txn_mysql_cmnd_6.Parameters("@maturity").Value = ldLoanDate
                             txn_mysql_cmnd_6.Parameters("@date_created").Value = Now
                             Try
                                 lnLoanRegID = Convert.ToInt32(txn_mysql_cmnd_6.ExecuteScalar())
@@ -1045,7 +1046,8 @@ finish:
             My.Application.DoEvents()
         End If
 
-        If mbCancel = True Then
+        ' The error paths above clear mbProcessing before leaving the loop.
+        If mbCancel = True Or mbProcessing = False Then
             MembersDataGridView.Focus()
         Else
             AppStatusLabel.Text = "Processing completed!"
