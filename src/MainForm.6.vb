@@ -859,7 +859,7 @@ Partial Public Class MainForm
                         DataImportRow.IsDebit = bIsDebit
                         DataImportRow.IsCredit = bIsCredit
                         ' Billing detail rows are never G/L entries. The only G/L row in billing
-                        ' mode is the balancing debit added after the loop.
+                        ' mode is the balancing entry added after the loop.
                         DataImportRow.IsGLEntry = False
                         DataImportRow.RefNumber = sExcelRowNo
 
