@@ -323,7 +323,6 @@ Public Class TransactionJobsTests
                   f.SDAccountsDataSet.SDAccounts.AddSDAccountsRow(1, 7, "SAVINGS", "C", SAV, 0, "")
                   f.SDAccountsDataSet.SDAccounts.AddSDAccountsRow(2, 3, "LOAN", "D", LOAN, 0, "")
                   f.SDAccountsDataSet.SDAccounts.AddSDAccountsRow(3, 5, "INTEREST", "E", INTEREST, 3, LOAN)
-                  f.TabControl1.SelectedTab = f.TabPage10
               End Sub)
         Click(f.ImportSDExcelButton)
         Assert.Equal({"2 0001 2-01-001 0/100", "2 0001 1-03-001 0/500", "2 0001 4-01-001 0/50", "3 0002 2-01-001 0/200", "3 0002 1-03-001 0/30",
@@ -341,7 +340,6 @@ Public Class TransactionJobsTests
         RunUi(Sub()
                   Sheet(f, Book({"CODE", "TITLE", "DEBIT", "CREDIT"}, {"1-01-001", "CASH", 5000, Nothing}, {"2-02-001", "AP", Nothing, 3000}, {"9-99-999", "NONE", 10, Nothing}, {"3-01-001", "SC", "-", 2000}), 5, "JV - JOURNAL VOUCHER", "JV-0002")
                   f.GLBegAcctCodeColTextBox.Text = "A" : f.GLBegDebitColTextBox.Text = "C" : f.GLBegCreditColTextBox.Text = "D"
-                  f.TabControl1.SelectedTab = f.TabPage11
               End Sub)
         Click(f.ImportGLBEGJVButton)
         Assert.Equal({"2 1-01-001 5000/0", "3 2-02-001 0/3000", "5 3-01-001 0/2000"}, Step3(f))
@@ -400,10 +398,8 @@ Public Class TransactionJobsTests
                   Sheet(f, sPath, 2, "OR - OFFICIAL RECEIPT", "OR-0002")
                   f.SDAccountsDataSet.SDAccounts.Clear()
                   f.SDAccountsDataSet.SDAccounts.AddSDAccountsRow(1, 7, "SAVINGS", "C", SAV, 0, "")
-                  f.TabControl1.SelectedTab = f.TabPage10
               End Sub)
         Click(f.ImportSDExcelButton)
-        RunUi(Sub() f.TabControl1.SelectedTab = f.TabPage11)
         Click(f.ImportGLBEGJVButton)
         RunUi(Sub()
                   Pick(f.SelDocTypeComboBox, "JV - JOURNAL VOUCHER")
@@ -429,7 +425,6 @@ Public Class TransactionJobsTests
               End Sub)
         For Each b In {f.ImportExcelButton, f.ImportSDExcelButton}
             Messages.Clear()
-            RunUi(Sub() f.TabControl1.SelectedTab = f.TabPage10)
             Click(b)
             Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
             RunUi(Sub() Assert.True(f.ImportExcelButton.Enabled And f.ImportSDExcelButton.Enabled And f.ProcessSaveCitrusButton.Enabled And f.CloseButton.Enabled And Not f.CancelButton.Visible))
