@@ -285,8 +285,11 @@ Public Class TransactionJobsTests
         RunUi(Sub()
                   Sheet(f, Book({"CODE", "NAME", "SAV"}, {"0001", "DELA CRUZ", 100}, {"7777", "NEW ONE", 200}), 3, "JV - JOURNAL VOUCHER", "JV-0002")
                   Slot(f.SelCreditAcct1ComboBox, SAV, f.CreditAcctCol1TextBox, "C")
+                  ' Debit slot 1 takes credit slot 1's total.
+                  Slot(f.SelDebitAcct1ComboBox, COH, f.DebitAcctCol1TextBox, "Z", f.DebitEntriesTotalsCheckBox)
               End Sub)
         Click(f.ImportExcelButton)
+        Assert.Equal({"2 0001 2-01-001 0/100", "3 7777 0/0 NOT FOUND", "TOTAL 1-01-001 100/0"}, Step3(f))
         Messages.Clear()
         Click(f.AddNewMembersButton)
         Assert.StartsWith("You have a Total of 1 New Member Codes", Messages(0))
@@ -303,7 +306,8 @@ Public Class TransactionJobsTests
     Public Sub ScheduleAmountModeUpdatesRegistersOnly()
         Dim f = StartMainForm()
         RunUi(Sub()
-                  Sheet(f, Book({"CODE", "NAME", "SAV"}, {"0001", "DELA CRUZ", 250}), 2, "JV - JOURNAL VOUCHER", "JV-0002")
+                  Sheet(f, Book({"CODE", "NAME", "SAV"}, {Nothing, "DELA CRUZ", 250}), 2, "JV - JOURNAL VOUCHER", "JV-0002")
+                  f.SearchByMemNameCheckBox.Checked = True
                   Slot(f.SelDebitAcct1ComboBox, SAV, f.DebitAcctCol1TextBox, "C")
                   f.UpdateARSchedAmtCheckBox.Checked = True
               End Sub)
