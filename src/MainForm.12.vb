@@ -290,6 +290,18 @@ Partial Public Class MainForm
             xlWorkSheet.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            ' As the G/L Beg. Balance import: Excel is closed and the buttons are given back.
+            xlWorkBook.Close(False)
+            xlApp.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            SaveSettingsButton.Enabled = True
+            ImportExcelButton.Enabled = True
+            ImportSDExcelButton.Enabled = True
+            CheckSLAccountsButton.Enabled = True
+            ProcessSaveCitrusButton.Enabled = True
+            CloseButton.Enabled = True
             Exit Sub
         End Try
 
@@ -650,6 +662,7 @@ Partial Public Class MainForm
         ImportExcelButton.Enabled = True
         ImportSDExcelButton.Enabled = True
         CheckSLAccountsButton.Enabled = True
+        AddNewMembersButton.Enabled = True
         ProcessSaveCitrusButton.Enabled = True
         CloseButton.Enabled = True
         My.Application.DoEvents()
