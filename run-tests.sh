@@ -34,12 +34,16 @@ fi
 dotnet build tests/CitrusExcelTransactionImporter.Tests.vbproj -c Release -v q -nologo || { echo "0 passed, 1 failed"; exit 1; }
 runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 mkdir -p tests/results/home
+rm -f tests/results/results.xml
 HOME="$PWD/tests/results/home" mono "$runner" tests/bin/Release/CitrusExcelTransactionImporter.Tests.dll -noshadow -parallel none -xml tests/results/results.xml "$@"
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
-a = ET.parse("tests/results/results.xml").getroot().find("assembly")
-p, f, s = int(a.get("passed")), int(a.get("failed")) + int(a.get("errors", "0")), int(a.get("skipped"))
+try:
+    a = ET.parse("tests/results/results.xml").getroot().find("assembly")
+    p, f, s = int(a.get("passed")), int(a.get("failed")) + int(a.get("errors", "0")), int(a.get("skipped"))
+except Exception:
+    p, f, s = 0, 1, 0   # the runner wrote no results
 print(f"{p} passed, {f} failed" + (f", {s} skipped" if s else ""))
 PY
 exit $rc

@@ -48,6 +48,17 @@ Public Module ProgramHarness
             UiThread.IsBackground = True
             UiThread.SetApartmentState(ApartmentState.STA)
             UiThread.Start()
+            ' Mono's forms must be finalized while their display connection is still up, not
+            ' during the unload of the tests' domain.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                 RunUi(Sub()
+                                                                           For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
+                                                                               If Not f.InvokeRequired Then f.Dispose()
+                                                                           Next
+                                                                       End Sub)
+                                                                 GC.Collect()
+                                                                 GC.WaitForPendingFinalizers()
+                                                             End Sub
         End If
         Dim err As Exception = Nothing
         Dim done As New ManualResetEventSlim
