@@ -757,7 +757,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To CategoryValuesComboBox.Items.Count - 1
                             If lsTempName = CategoryValuesComboBox.Items(iComboPosition).ToString Then
                                 CategoryComboBox.SelectedIndex = iComboPosition
-                                liClientId = CategoryComboBox.SelectedValue
+                                liClientId = CategoryComboBox.Items(iComboPosition)(CategoryComboBox.ValueMember)
                                 cmdInsert.Parameters("@idclient_category").Value = liClientId
                                 Exit For
                             End If
@@ -775,7 +775,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To ClientTypesValuesComboBox.Items.Count - 1
                             If lsTempName.Trim = ClientTypesValuesComboBox.Items(iComboPosition).ToString Then
                                 ClientTypesComboBox.SelectedIndex = iComboPosition
-                                liClientId = ClientTypesComboBox.SelectedValue
+                                liClientId = ClientTypesComboBox.Items(iComboPosition)(ClientTypesComboBox.ValueMember)
                                 cmdInsert.Parameters("@idclient_type").Value = liClientId
                                 Exit For
                             End If
@@ -793,7 +793,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To ClientGroupValuesComboBox.Items.Count - 1
                             If lsTempName = ClientGroupValuesComboBox.Items(iComboPosition).ToString Then
                                 ClientGroupsComboBox.SelectedIndex = iComboPosition
-                                liClientId = ClientGroupsComboBox.SelectedValue
+                                liClientId = ClientGroupsComboBox.Items(iComboPosition)(ClientGroupsComboBox.ValueMember)
                                 cmdInsert.Parameters("@idgroup_area").Value = liClientId
                                 Exit For
                             End If
@@ -811,7 +811,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To ClientClusterValuesComboBox.Items.Count - 1
                             If lsTempName = ClientClusterValuesComboBox.Items(iComboPosition).ToString Then
                                 ClientClusterComboBox.SelectedIndex = iComboPosition
-                                liClientId = ClientClusterComboBox.SelectedValue
+                                liClientId = ClientClusterComboBox.Items(iComboPosition)(ClientClusterComboBox.ValueMember)
                                 cmdInsert.Parameters("@idcluster").Value = liClientId
                                 Exit For
                             End If
@@ -829,7 +829,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To ClientBranchValuesComboBox.Items.Count - 1
                             If lsTempName = ClientBranchValuesComboBox.Items(iComboPosition).ToString Then
                                 ClientBranchComboBox.SelectedIndex = iComboPosition
-                                liClientId = ClientBranchComboBox.SelectedValue
+                                liClientId = ClientBranchComboBox.Items(iComboPosition)(ClientBranchComboBox.ValueMember)
                                 cmdInsert.Parameters("@idclient_branch").Value = liClientId
                                 Exit For
                             End If
@@ -847,7 +847,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To ClientRankValuesComboBox.Items.Count - 1
                             If lsTempName = ClientRankValuesComboBox.Items(iComboPosition).ToString Then
                                 ClientRankComboBox.SelectedIndex = iComboPosition
-                                liClientId = ClientRankComboBox.SelectedValue
+                                liClientId = ClientRankComboBox.Items(iComboPosition)(ClientRankComboBox.ValueMember)
                                 cmdInsert.Parameters("@idrank").Value = liClientId
                                 Exit For
                             End If
@@ -934,7 +934,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To GenderValuesComboBox.Items.Count - 1
                             If lsTempName = GenderValuesComboBox.Items(iComboPosition).ToString Then
                                 GenderComboBox.SelectedIndex = iComboPosition
-                                liClientId = GenderComboBox.SelectedValue
+                                liClientId = GenderComboBox.Items(iComboPosition)(GenderComboBox.ValueMember)
                                 cmdInsert.Parameters("@idgender").Value = liClientId
                                 Exit For
                             End If
@@ -952,7 +952,7 @@ Partial Public Class MainForm
                         For iComboPosition = 0 To CivilStatusValuesComboBox.Items.Count - 1
                             If lsTempName = CivilStatusValuesComboBox.Items(iComboPosition).ToString Then
                                 CivilStatusComboBox.SelectedIndex = iComboPosition
-                                liClientId = CivilStatusComboBox.SelectedValue
+                                liClientId = CivilStatusComboBox.Items(iComboPosition)(CivilStatusComboBox.ValueMember)
                                 cmdInsert.Parameters("@idcivil_status").Value = liClientId
                                 Exit For
                             End If
@@ -1360,7 +1360,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To CategoryValuesComboBox.Items.Count - 1
                         If lsTempName = CategoryValuesComboBox.Items(iComboPosition).ToString Then
                             CategoryComboBox.SelectedIndex = iComboPosition
-                            liClientId = CategoryComboBox.SelectedValue
+                            liClientId = CategoryComboBox.Items(iComboPosition)(CategoryComboBox.ValueMember)
                             cmdUpdate.Parameters("@idclient_category").Value = liClientId
                             Exit For
                         End If
@@ -1380,7 +1380,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To ClientTypesValuesComboBox.Items.Count - 1
                         If lsTempName.Trim = ClientTypesValuesComboBox.Items(iComboPosition).ToString Then
                             ClientTypesComboBox.SelectedIndex = iComboPosition
-                            liClientId = ClientTypesComboBox.SelectedValue
+                            liClientId = ClientTypesComboBox.Items(iComboPosition)(ClientTypesComboBox.ValueMember)
                             cmdUpdate.Parameters("@idclient_type").Value = liClientId
                             Exit For
                         End If
@@ -1400,7 +1400,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To ClientGroupValuesComboBox.Items.Count - 1
                         If lsTempName = ClientGroupValuesComboBox.Items(iComboPosition).ToString Then
                             ClientGroupsComboBox.SelectedIndex = iComboPosition
-                            liClientId = ClientGroupsComboBox.SelectedValue
+                            liClientId = ClientGroupsComboBox.Items(iComboPosition)(ClientGroupsComboBox.ValueMember)
                             cmdUpdate.Parameters("@idgroup_area").Value = liClientId
                             Exit For
                         End If
@@ -1420,7 +1420,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To ClientClusterValuesComboBox.Items.Count - 1
                         If lsTempName = ClientClusterValuesComboBox.Items(iComboPosition).ToString Then
                             ClientClusterComboBox.SelectedIndex = iComboPosition
-                            liClientId = ClientClusterComboBox.SelectedValue
+                            liClientId = ClientClusterComboBox.Items(iComboPosition)(ClientClusterComboBox.ValueMember)
                             cmdUpdate.Parameters("@idcluster").Value = liClientId
                             Exit For
                         End If
@@ -1440,7 +1440,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To ClientBranchValuesComboBox.Items.Count - 1
                         If lsTempName = ClientBranchValuesComboBox.Items(iComboPosition).ToString Then
                             ClientBranchComboBox.SelectedIndex = iComboPosition
-                            liClientId = ClientBranchComboBox.SelectedValue
+                            liClientId = ClientBranchComboBox.Items(iComboPosition)(ClientBranchComboBox.ValueMember)
                             cmdUpdate.Parameters("@idclient_branch").Value = liClientId
                             Exit For
                         End If
@@ -1460,7 +1460,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To ClientRankValuesComboBox.Items.Count - 1
                         If lsTempName = ClientRankValuesComboBox.Items(iComboPosition).ToString Then
                             ClientRankComboBox.SelectedIndex = iComboPosition
-                            liClientId = ClientRankComboBox.SelectedValue
+                            liClientId = ClientRankComboBox.Items(iComboPosition)(ClientRankComboBox.ValueMember)
                             cmdUpdate.Parameters("@idrank").Value = liClientId
                             Exit For
                         End If
@@ -1556,7 +1556,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To GenderValuesComboBox.Items.Count - 1
                         If lsTempName = GenderValuesComboBox.Items(iComboPosition).ToString Then
                             GenderComboBox.SelectedIndex = iComboPosition
-                            liClientId = GenderComboBox.SelectedValue
+                            liClientId = GenderComboBox.Items(iComboPosition)(GenderComboBox.ValueMember)
                             cmdUpdate.Parameters("@idgender").Value = liClientId
                             Exit For
                         End If
@@ -1576,7 +1576,7 @@ Partial Public Class MainForm
                     For iComboPosition = 0 To CivilStatusValuesComboBox.Items.Count - 1
                         If lsTempName = CivilStatusValuesComboBox.Items(iComboPosition).ToString Then
                             CivilStatusComboBox.SelectedIndex = iComboPosition
-                            liClientId = CivilStatusComboBox.SelectedValue
+                            liClientId = CivilStatusComboBox.Items(iComboPosition)(CivilStatusComboBox.ValueMember)
                             cmdUpdate.Parameters("@idcivil_status").Value = liClientId
                             Exit For
                         End If
