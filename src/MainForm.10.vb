@@ -445,7 +445,7 @@ Partial Public Class MainForm
                 "idgroup_area, idcluster, idclient_branch, idrank, membership, occupation, " & _
                 "employee_id, birthdate, idgender, idcivil_status, closed, street, " & _
                 "town, city, country, zipcode, telephonehome, mobilephone, email, " & _
-                "atm_number, damayan_member, businesstype, idno_sss, idno_philhealth, " & _
+                "atm_number, damayan_member, businesstype, idno_tin, password, idno_sss, idno_philhealth, " & _
                 "date_closed FROM client " & _
                 "WHERE idclient = @idclient"
         cmdFindClient = New MySqlCommand(lsSQL, conn)
@@ -1042,7 +1042,7 @@ Partial Public Class MainForm
                     If AddressCheckBox.Checked Then
                         ' Get the Member's City from Excel
                         If Trim(CityColTextBox.Text) = "" Then
-                            cmdInsert.Parameters("@city").Value = ""
+                            If ExtractCityAlsoCheckBox.Checked = False Then cmdInsert.Parameters("@city").Value = ""
                         Else
                             temp = CityColTextBox.Text    ' column
                             temp = temp & i               ' row
@@ -1612,6 +1612,7 @@ Partial Public Class MainForm
                 Else
                     ' Update the row even if closed is not empty on our Excel Sheet
                     cmdUpdate.Parameters("@closed").Value = reader("closed")
+                    cmdUpdate.Parameters("@date_closed").Value = reader("date_closed")
                 End If
 
                 If AddressCheckBox.Checked Then
@@ -1790,6 +1791,8 @@ Partial Public Class MainForm
                         lsTempName = Mid(lsTempName, 1, 45)
                     End If
                     cmdUpdate.Parameters("@idno_tin").Value = lsTempName
+                Else
+                    cmdUpdate.Parameters("@idno_tin").Value = reader("idno_tin")
                 End If
 
                 If PasswordCheckBox.Checked Then
@@ -1802,6 +1805,8 @@ Partial Public Class MainForm
                         lsTempName = Mid(lsTempName, 1, 20)
                     End If
                     cmdUpdate.Parameters("@password").Value = lsTempName
+                Else
+                    cmdUpdate.Parameters("@password").Value = reader("password")
                 End If
 
                 If SSSIDNOCheckBox.Checked Then
@@ -1814,6 +1819,8 @@ Partial Public Class MainForm
                         lsTempName = Mid(lsTempName, 1, 45)
                     End If
                     cmdUpdate.Parameters("@idno_sss").Value = lsTempName
+                Else
+                    cmdUpdate.Parameters("@idno_sss").Value = reader("idno_sss")
                 End If
 
                 If PHILHEALTHIDNOCheckBox.Checked Then
@@ -1826,6 +1833,8 @@ Partial Public Class MainForm
                         lsTempName = Mid(lsTempName, 1, 45)
                     End If
                     cmdUpdate.Parameters("@idno_philhealth").Value = lsTempName
+                Else
+                    cmdUpdate.Parameters("@idno_philhealth").Value = reader("idno_philhealth")
                 End If
 
                 If BeneficiaryCheckBox.Checked Then
@@ -1863,11 +1872,11 @@ Partial Public Class MainForm
                         End Try
                     End If
 
-                Else
+                End If
 
                     reader.Close()  ' close reader object to prevent Fatal Error (Error Severity 101)
 
-                    ' If BENEFICIARY field is NOT getting updated, just set the @idusers value here
+                    ' Set the @idusers value here
                     ' and Update Existing WtClient in Citrus database
                     cmdUpdate.Parameters("@idusers").Value = giUserID
                     Try
@@ -1877,8 +1886,6 @@ Partial Public Class MainForm
                     Catch exU As MySqlException
                         MsgBox(exU.Message)
                     End Try
-
-                End If
 
             End If
 

@@ -9,6 +9,13 @@ Imports NPOI.XSSF.UserModel
 ''' numbers, the Setup ... Values dialogs and the Select Member / Select Account dialogs.
 ''' </summary>
 Public Class ClientJobsTests
+    Implements IDisposable
+
+    ' The window is closed after each test: Mono's status-bar progress bar, once shown, would
+    ' otherwise be finalized after the display is gone and end the test run.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RunUi(Sub() MyProject.Forms.MainForm.Dispose())
+    End Sub
 
     ' A workbook with sheet "Clients" holding the rows from row 2, one text per column from A.
     Private Shared Function Book(ParamArray rows As String()()) As String
@@ -27,23 +34,14 @@ Public Class ClientJobsTests
         Return p
     End Function
 
-    ' A control of the main window by name, its tab page brought to the front as a user does.
     Private Shared Function Ctl(Of T As Control)(f As MainForm, name As String) As T
-        Dim c = f.Controls.Find(name, True)(0)
-        Dim p = c.Parent
-        Do Until TypeOf p Is TabPage OrElse p Is f
-            p = p.Parent
-        Loop
-        If TypeOf p Is TabPage Then f.TabControl1.SelectedTab = p
-        Return CType(c, T)
+        Return CType(f.Controls.Find(name, True)(0), T)
     End Function
 
-    ' Starts the program with STEP 1 on the workbook: project 1, codes in A, names in B, n rows;
-    ' the Import Clients Information tab shown.
+    ' Starts the program with STEP 1 on the workbook: project 1, codes in A, names in B, n rows.
     Private Shared Function Start(sBook As String, n As Integer) As MainForm
         Dim f = StartMainForm()
         RunUi(Sub()
-                  Ctl(Of Button)(f, "ImportClientsInfoButton")
                   f.ExcelFileTextBox.Text = sBook
                   f.WorksheetNameTextBox.Text = "Clients"
                   f.StartDataRowTextBox.Text = "2"
@@ -129,7 +127,7 @@ Public Class ClientJobsTests
               End Sub)
         Click(f.ImportClientsInfoButton)
         Assert.Equal("1/1/0", Totals(f))
-        Assert.Equal("LIM|ANA|SY|2|2|2|2|2|2|2|2|TEACHER|2020-01-15|E-010|1990-02-03|1|2023-04-05|12 Rizal St.|Quezon City|Philippines|555-1234|0917|a@b.c|ATM1|1",
+        Assert.Equal("LIM|ANA|SY|2|2|2|2|2|2|2|2|TEACHER|2020-01-15|E-010|1990-02-03|True|2023-04-05|12 Rizal St.|Quezon City|Philippines|555-1234|0917|a@b.c|ATM1|True",
                      Row("SELECT lastname, firstname, midname, idclient_category, idclient_type, idgroup_area, idcluster, idclient_branch, idrank, " &
                          "idgender, idcivil_status, occupation, membership, employee_id, birthdate, closed, date_closed, street, city, country, " &
                          "telephonehome, mobilephone, email, atm_number, damayan_member FROM client WHERE client_code = '0010'"))
@@ -148,7 +146,7 @@ Public Class ClientJobsTests
               End Sub)
         Click(f.ImportClientsInfoButton)
         Assert.Equal("1/0/1", Totals(f))
-        Assert.Equal("REYES, PEDRO C.|0919|T-3|S-3|P-3|pw3|1|2023-05-06",
+        Assert.Equal("REYES, PEDRO C.|0919|T-3|S-3|P-3|pw3|True|2023-05-06",
                      Row("SELECT account_name, mobilephone, idno_tin, idno_sss, idno_philhealth, password, closed, date_closed FROM client WHERE idclient = 3"))
         Assert.Equal("LUZ REYES|WIFE", Row("SELECT name, relation FROM beneficiary WHERE idclient = 3"))
     End Sub
