@@ -109,12 +109,13 @@ Public Class ClientJobsTests
     Public Sub NewClientTakesAllFieldsMappedValuesAndCityFromStreet()
         Dim f = Start(Book({"0010", "LIM, ANA", "LIM", "ANA", "SY", "two", "two", "two", "two", "two", "two", "two", "two",
                             "TEACHER", "2020-01-15", "E-010", "1990-02-03", "YES", "2023-04-05", "12 Rizal St. Quezon City",
-                            "555-1234", "0917", "a@b.c", "ATM1", "Y"}), 1)
+                            "555-1234", "0917", "a@b.c", "ATM1", "Y", "T-10"}), 1)
         RunUi(Sub()
                   f.SelectAllFieldsCheckBox.Checked = True
+                  f.TINIDNoCheckBox.Checked = True
                   Dim cols = {"LastName", "FirstName", "MidName", "ClientCateg", "ClientType", "ClientGrp", "ClientCluster", "ClientBranch",
                               "ClientRanks", "Gender", "CivilStatus", "Occupation", "DateMem", "EmpNum", "Birthday", "CloseAcct", "DateClosed",
-                              "Street", "TelNo", "MobileNo", "EmailAddress", "ATMNumber", "DamayanMember"}
+                              "Street", "TelNo", "MobileNo", "EmailAddress", "ATMNumber", "DamayanMember", "TINIDNo"}
                   For i = 0 To cols.Length - 1
                       Ctl(Of TextBox)(f, cols(i) & "ColTextBox").Text = Chr(Asc("C") + i)
                   Next
@@ -127,10 +128,10 @@ Public Class ClientJobsTests
               End Sub)
         Click(f.ImportClientsInfoButton)
         Assert.Equal("1/1/0", Totals(f))
-        Assert.Equal("LIM|ANA|SY|2|2|2|2|2|2|2|2|TEACHER|2020-01-15|E-010|1990-02-03|True|2023-04-05|12 Rizal St.|Quezon City|Philippines|555-1234|0917|a@b.c|ATM1|True",
+        Assert.Equal("LIM|ANA|SY|2|2|2|2|2|2|2|2|TEACHER|2020-01-15|E-010|1990-02-03|True|2023-04-05|12 Rizal St.|Quezon City|Philippines|555-1234|0917|a@b.c|ATM1|True|T-10",
                      Row("SELECT lastname, firstname, midname, idclient_category, idclient_type, idgroup_area, idcluster, idclient_branch, idrank, " &
                          "idgender, idcivil_status, occupation, membership, employee_id, birthdate, closed, date_closed, street, city, country, " &
-                         "telephonehome, mobilephone, email, atm_number, damayan_member FROM client WHERE client_code = '0010'"))
+                         "telephonehome, mobilephone, email, atm_number, damayan_member, idno_tin FROM client WHERE client_code = '0010'"))
     End Sub
 
     ' Found by employee number; the beneficiary is added and the client still updated, and the
