@@ -9,13 +9,6 @@ Imports NPOI.XSSF.UserModel
 ''' numbers, the Setup ... Values dialogs and the Select Member / Select Account dialogs.
 ''' </summary>
 Public Class ClientJobsTests
-    Implements IDisposable
-
-    ' The window is closed after each test: Mono's status-bar progress bar, once shown, would
-    ' otherwise be finalized after the display is gone and end the test run.
-    Public Sub Dispose() Implements IDisposable.Dispose
-        RunUi(Sub() MyProject.Forms.MainForm.Dispose())
-    End Sub
 
     ' A workbook with sheet "Clients" holding the rows from row 2, one text per column from A.
     Private Shared Function Book(ParamArray rows As String()()) As String

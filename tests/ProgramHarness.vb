@@ -48,6 +48,9 @@ Public Module ProgramHarness
             UiThread.IsBackground = True
             UiThread.SetApartmentState(ApartmentState.STA)
             UiThread.Start()
+            ' The last main window is closed while the display is still there: Mono would
+            ' otherwise finalize its shown progress bar after the display is gone and end the run.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() RunUi(Sub() MyProject.Forms.m_MainForm?.Dispose())
         End If
         Dim err As Exception = Nothing
         Dim done As New ManualResetEventSlim
