@@ -241,6 +241,11 @@ Public Class ClientJobsTests
     <Fact>
     Public Sub SelectMemberAndAccountFillTheIblBoxes()
         Dim f = StartMainForm()
+        ' Opened first in this program run, as their Load connects only then.
+        RunUi(Sub()
+                  MyProject.Forms.m_SelectMemberDialog?.Dispose()
+                  MyProject.Forms.m_SelectAccountDialog?.Dispose()
+              End Sub)
         Dim raise = Sub(grid As DataGridView, name As String, arg As EventArgs)
                         GetType(DataGridView).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {arg.GetType()}, Nothing).Invoke(grid, {arg})
                     End Sub
