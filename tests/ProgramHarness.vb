@@ -25,7 +25,7 @@ Public Module ProgramHarness
     Private ReadOnly Work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private UiThread As Thread
     Private WithEvents Ticker As System.Windows.Forms.Timer
-    Private mbSaving As Boolean
+    Private mbSaveHooked As Boolean
 
     Public Function DefaultAnswer(text As String, buttons As MessageBoxButtons) As DialogResult
         Select Case buttons
@@ -89,9 +89,9 @@ Public Module ProgramHarness
     ''' Puts the program past the licence gate in memory; a save writes the licence values blank.
     ''' </summary>
     Public Sub PassLicenceGate()
-        If Not mbSaving Then
+        If Not mbSaveHooked Then
             AddHandler MySettings.Default.SettingsSaving, AddressOf SaveWithoutLicence
-            mbSaving = True
+            mbSaveHooked = True
         End If
         MySettings.Default.InstallationDate = "01012026000000"
         MySettings.Default.LicenseStatus = "ACTIVATED"
@@ -125,7 +125,7 @@ Public Module ProgramHarness
         LoginStatuses.Clear()
         Dim f As MainForm = Nothing
         RunUi(Sub()
-                  If MyProject.Forms.MainForm IsNot Nothing Then MyProject.Forms.MainForm.Dispose()
+                  ' Setting the default instance to Nothing disposes the previous test's form.
                   MyProject.Forms.MainForm = Nothing
                   f = MyProject.Forms.MainForm
                   Dim shown As Boolean = False
