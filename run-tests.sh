@@ -5,17 +5,18 @@ set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 # One run at a time on this machine: the program logs in to the one database citrussldb.
+# Xvfb and MariaDB, where started here, outlive the run: they start without the lock's descriptor.
 exec 9>/tmp/citrus-tests.lock && flock -w 1200 9
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:99
-    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
+    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 9>&- & sleep 1; }
 fi
 # MariaDB: started where it is not running; then the logins and the database the tests use.
 # root@localhost keeps its unix socket login (this script) and takes the password the Select
 # dialogs send. The test logins' passwords are the login ID followed by DB_PASSWORD_SUFFIX, as
 # the program sends them; each has all rights on the databases named citrus*.
 if ! mariadb-admin ping >/dev/null 2>&1; then
-    service mariadb start >/dev/null 2>&1 || { mysqld_safe >/dev/null 2>&1 & }
+    service mariadb start >/dev/null 2>&1 9>&- || { mysqld_safe >/dev/null 2>&1 9>&- & }
     for i in $(seq 60); do mariadb-admin ping >/dev/null 2>&1 && break; sleep 1; done
 fi
 {
