@@ -12,7 +12,7 @@ CREATE TABLE ExcelData (
     AccountName NVARCHAR(70),
     Debit FLOAT,
     Credit FLOAT,
-    Status NVARCHAR(20),
+    Status NVARCHAR(30),
     MemberID INT,
     AccountID INT,
     IsDebit BIT,

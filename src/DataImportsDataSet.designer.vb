@@ -640,7 +640,7 @@ Public Class DataImportsDataSet
             Me.columnMemName.MaxLength = 60
             Me.columnAccountCode.MaxLength = 8
             Me.columnAccountName.MaxLength = 70
-            Me.columnStatus.MaxLength = 20
+            Me.columnStatus.MaxLength = 30
             Me.columnDataID.AutoIncrement = true
             Me.columnDataID.AutoIncrementSeed = -1
             Me.columnDataID.AutoIncrementStep = -1

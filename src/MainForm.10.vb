@@ -425,6 +425,18 @@ Partial Public Class MainForm
             ExcelWS.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
+            ExcelApp.Application.ActiveWorkbook.Close(False)
+            ExcelApp.Quit()
+            AppProgressBar.Visible = False
+            mbProcessing = False
+            CancelButton.Visible = False
+            SaveSettingsButton.Enabled = True
+            ImportExcelButton.Enabled = True
+            AddNewMembersButton.Enabled = True
+            ProcessSaveCitrusButton.Enabled = True
+            CloseButton.Enabled = True
+            ImportClientsInfoButton.Enabled = True
+            AppStatusLabel.Text = "Ready"
             Exit Sub
         End Try
 
@@ -1009,6 +1021,9 @@ Partial Public Class MainForm
                                         liSearchPos = liSearchPos - 2
                                         lsTempName = Mid(lsTempName, 1, liSearchPos)
                                     End If
+                                Else
+                                    ' No space to cut at: this row has no city (not the row before's)
+                                    cmdInsert.Parameters("@city").Value = ""
                                 End If
                             End If
                             If Len(lsTempName) > 30 Then    ' make sure we cut it to fit our citrus db street field

@@ -653,9 +653,9 @@ NextLoan:
         SelModePayComboBox.SelectedValue = rLoan("idmodepayment")
         Me.LoanTermTextBox.Text = Format(rLoan.terms, "N0")
         Me.InterestRateTextBox.Text = Format(rLoan.interest_rate, "N4")
-        Me.DateGrantedTextBox.Text = Format(rLoan("date_granted"), "MM/dd/yyyy")
-        Me.FirstPayDateTextBox.Text = Format(rLoan("first_paydate"), "MM/dd/yyyy")
-        Me.MaturityDateTextBox.Text = Format(rLoan("maturity"), "MM/dd/yyyy")
+        Me.DateGrantedTextBox.Text = fnAmortDateText(rLoan("date_granted"))
+        Me.FirstPayDateTextBox.Text = fnAmortDateText(rLoan("first_paydate"))
+        Me.MaturityDateTextBox.Text = fnAmortDateText(rLoan("maturity"))
         Me.DiminishingCheckBox.Checked = rLoan.diminishing
         If rLoan.IsNull("idmodepayment") Then Return ""
         rMode = ModePaymentDataSet.modepayment.FindByidmodepayment(rLoan.idmodepayment)
@@ -663,21 +663,23 @@ NextLoan:
         Return rMode.modepayment
     End Function
 
+    ''' <summary>A loan's date as the tab shows it: blank where the loan has none.</summary>
+    Private Function fnAmortDateText(ByVal objDate As Object) As String
+        If IsDBNull(objDate) Then Return ""
+        Return Format(objDate, "MM/dd/yyyy")
+    End Function
+
     ''' <summary>
-    ''' Payments a year of a mode of payment (LUMPSUM: 0, one payment), and the date of payment
-    ''' intPayNo (0 = the first) stepped from the first payment date. An unknown mode is MONTHLY.
+    ''' Payments a year of a mode of payment, and the date of payment intPayNo (0 = the first)
+    ''' stepped from the first payment date: the one table of the modes in modepayment, used by
+    ''' Import Loan Details and Create Amortization alike. An unknown mode is MONTHLY.
     ''' </summary>
     Private Function fnAmortPayDate(ByVal strModePay As String, ByVal dtFirstPayDate As Date, ByVal intPayNo As Integer,
                                    Optional ByRef intPaysPerYear As Integer = 0) As Date
-        Select Case UCase(Replace(Replace(Trim(strModePay), "-", ""), " ", ""))
-            Case "DAILY" : intPaysPerYear = 365 : Return dtFirstPayDate.AddDays(intPayNo)
+        Select Case UCase(Trim(strModePay))
+            Case "DAILY" : intPaysPerYear = 360 : Return dtFirstPayDate.AddDays(intPayNo)
             Case "WEEKLY" : intPaysPerYear = 52 : Return dtFirstPayDate.AddDays(7 * intPayNo)
-            Case "BIWEEKLY" : intPaysPerYear = 26 : Return dtFirstPayDate.AddDays(14 * intPayNo)
-            Case "SEMIMONTHLY" : intPaysPerYear = 24 : Return dtFirstPayDate.AddMonths(intPayNo \ 2).AddDays(15 * (intPayNo Mod 2))
-            Case "QUARTERLY" : intPaysPerYear = 4 : Return dtFirstPayDate.AddMonths(3 * intPayNo)
-            Case "SEMIANNUAL", "SEMIANNUALLY" : intPaysPerYear = 2 : Return dtFirstPayDate.AddMonths(6 * intPayNo)
-            Case "ANNUAL", "ANNUALLY", "YEARLY" : intPaysPerYear = 1 : Return dtFirstPayDate.AddMonths(12 * intPayNo)
-            Case "LUMPSUM" : intPaysPerYear = 0 : Return dtFirstPayDate
+            Case "SEMI-MONTHLY" : intPaysPerYear = 24 : Return dtFirstPayDate.AddMonths(intPayNo \ 2).AddDays(15 * (intPayNo Mod 2))
             Case Else : intPaysPerYear = 12 : Return dtFirstPayDate.AddMonths(intPayNo)
         End Select
     End Function
@@ -706,7 +708,7 @@ NextLoan:
         Dim dblTotalIntPaid As Double
 
         fnAmortPayDate(strModePay, dtFirstPayDate, 0, intPaysPerYear)
-        intPays = If(intPaysPerYear = 0, 1, Math.Max(1, CInt(Math.Round(intTerms * intPaysPerYear / 12))))
+        intPays = Math.Max(1, CInt(Math.Round(intTerms * intPaysPerYear / 12)))
         ' The rate of one period: the annual rate over the term in years, shared by the payments.
         dblPeriodRate = dblIntRate / 100 * intTerms / 12 / intPays
         dblTotalInt = Math.Round(dblLoanAmt * dblIntRate / 100 * intTerms / 12, 2)
@@ -720,7 +722,11 @@ NextLoan:
         For intRow = 1 To intPays
             If bolDiminishing Then
                 dblInt = Math.Round(dblBal * dblPeriodRate, 2)
-                dblPrin = If(dblAmort = 0, Math.Round(dblLoanAmt / intPays, 2), Math.Round(dblAmort - dblInt, 2))
+                If dblAmort = 0 Then
+                    dblPrin = Math.Round(dblLoanAmt / intPays, 2)
+                Else
+                    dblPrin = Math.Round(dblAmort - dblInt, 2)
+                End If
             ElseIf bolAddOn Then
                 dblInt = Math.Round(dblTotalInt / intPays, 2)
                 dblPrin = Math.Round(dblLoanAmt / intPays, 2)

@@ -586,10 +586,10 @@ ExitProcedure:
 
         sSQL = "INSERT INTO loan (idproject, iddoc_num, idgl4, idclient, idusers, idmodepayment, released, posted, doc_date, date_granted, first_paydate, maturity, date_created, loan_balance, " + _
               "interest_forward, idloan_charges_type, loan_amount, total_loan_amount, interest_rate, terms, numberpayment, diminishing, declining, service_add_on, " + _
-              "addon, deducted, loan_status, payroll, service_amount, restructured, doc_no) VALUES " + _
+              "addon, deducted, loan_status, payroll, service_amount, restructured, doc_no, amortization, principal, interest) VALUES " + _
               "(@idproject, @iddoc_num, @idgl4, @idclient, @idusers, @idmodepayment, 1, 1, @doc_date, @date_granted, @first_paydate, @maturity, @date_created, @loan_balance, " + _
               "@interest_forward, @idloan_charges_type, @loan_amount, @total_loan_amount, @interest_rate, @terms, @numberpayment, @diminishing, 0, 0, " + _
-              "@addon, @deducted, 'R', 1, @service_amount, @restructured, @doc_no)"
+              "@addon, @deducted, 'R', 1, @service_amount, @restructured, @doc_no, @amortization, @principal, @interest)"
         cmdLoan = New MySqlCommand(sSQL, cn)
         cmdLoan.Parameters.Add("@idproject", MySqlDbType.Int32)
         cmdLoan.Parameters.Add("@iddoc_num", MySqlDbType.Int32)
@@ -616,6 +616,9 @@ ExitProcedure:
         cmdLoan.Parameters.Add("@service_amount", MySqlDbType.Double)
         cmdLoan.Parameters.Add("@restructured", MySqlDbType.Bit)
         cmdLoan.Parameters.Add("@doc_no", MySqlDbType.VarChar)
+        cmdLoan.Parameters.Add("@amortization", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@principal", MySqlDbType.Double)
+        cmdLoan.Parameters.Add("@interest", MySqlDbType.Double)
 
         nStartRow = StartDataRowTextBox.Text
         nEndRow = EndDataRowTextBox.Text
@@ -711,15 +714,8 @@ ExitProcedure:
                     Exit For
                 End If
             Next
-            Select Case UCase(Trim(sModePay))
-                Case "DAILY" : nPayPerYear = 360
-                Case "WEEKLY" : nPayPerYear = 52
-                Case "SEMI-MONTHLY" : nPayPerYear = 24
-                Case "QUARTERLY" : nPayPerYear = 4
-                Case "SEMI-ANNUAL" : nPayPerYear = 2
-                Case "ANNUAL", "LUMPSUM" : nPayPerYear = 1
-                Case Else : nPayPerYear = 12
-            End Select
+            ' Payments a year as Create Amortization counts them, so the schedule matches numberpayment.
+            fnAmortPayDate(sModePay, dFirstPayDate, 0, nPayPerYear)
 
             bDiminishing = (SetCompMethodComboBox.SelectedIndex = 1)
             sColValue = UCase(Trim(fnLoanColText(Sh, CompMethodColTextBox, iRow)))
@@ -794,6 +790,11 @@ ExitProcedure:
             cmdLoan.Parameters.Item("@service_amount").Value = nServiceAmt
             cmdLoan.Parameters.Item("@restructured").Value = IIf(bRestructured, 1, 0)
             cmdLoan.Parameters.Item("@doc_no").Value = IIf(sLoanRefNo = "", System.DBNull.Value, sLoanRefNo)
+            ' The amortization is the payment's principal, interest and service fee together.
+            cmdLoan.Parameters.Item("@principal").Value = fnLoanColAmount(Sh, PrincipalAmortAmtColTextBox, iRow)
+            cmdLoan.Parameters.Item("@interest").Value = fnLoanColAmount(Sh, IntAmortAmtColTextBox, iRow)
+            cmdLoan.Parameters.Item("@amortization").Value = cmdLoan.Parameters.Item("@principal").Value + cmdLoan.Parameters.Item("@interest").Value + _
+                                                             fnLoanColAmount(Sh, ServiceFeeAmortColTextBox, iRow)
             cmdUsed.Parameters.Item("@iddoc_num").Value = nDocNumID
             Try
                 cmdLoan.ExecuteNonQuery()
@@ -1026,10 +1027,11 @@ UpdateExit:
     End Sub
 
     ''' <summary>
-    ''' The text of a loan detail cell in the given row, or "" when no column letter is given.
+    ''' The text of a loan detail cell in the given row, or "" when no column letter is given or
+    ''' its box is greyed out (a Set... combo's default stands in for the column).
     ''' </summary>
     Private Function fnLoanColText(ByVal Sh As EXCEL.Worksheet, ByVal ColTextBox As TextBox, ByVal iRow As Integer) As String
-        If Trim(ColTextBox.Text) = "" Then Return ""
+        If Trim(ColTextBox.Text) = "" Or ColTextBox.Enabled = False Then Return ""
         Return CStr(Sh.Range(Trim(ColTextBox.Text) & CStr(iRow)).Text)
     End Function
 

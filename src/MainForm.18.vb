@@ -477,8 +477,8 @@ ImportExit:
     End Sub
 
     ''' <summary>
-    ''' For each sheet row, the loan whose reference number (doc_no) is in the Original Loan RefNo.
-    ''' column gets the Correct Loan RefNo. and the row's loan and interest balances. A reference
+    ''' For each sheet row, the loan of STEP 1's project whose reference number (doc_no) is in the
+    ''' Original Loan RefNo. column gets the Correct Loan RefNo. and the row's loan and interest balances. A reference
     ''' that no loan carries is skipped and listed in the completion message.
     ''' </summary>
     Private Sub SetCorrectLoanRefNoBalButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetCorrectLoanRefNoBalButton.Click
@@ -609,7 +609,9 @@ ImportExit:
 
         oConn.Open()
 
-        oFindLoanCommand = New MySqlCommand("SELECT idloan FROM loan WHERE doc_no = @doc_no", oConn)
+        ' Loan numbers restart in each project: the loan is found within STEP 1's project.
+        oFindLoanCommand = New MySqlCommand("SELECT idloan FROM loan WHERE idproject = @idproject AND doc_no = @doc_no", oConn)
+        oFindLoanCommand.Parameters.AddWithValue("@idproject", Me.SelProjectComboBox.SelectedValue)
         oFindLoanCommand.Parameters.Add("@doc_no", MySqlDbType.VarChar)
 
         oLoanCommand = New MySqlCommand("UPDATE loan SET doc_no = @doc_no, loan_balance = @loan_balance, interest_forward = @interest_forward WHERE idloan = @idloan", oConn)

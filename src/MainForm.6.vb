@@ -2274,8 +2274,13 @@ NextRow:
             ' with credits of 5,000 and debits of 800 it is a debit of 4,200, and adding it below
             ' brings debits to 5,000; with debits above credits it is a credit.
             Dim bBalancingDebit As Boolean = dblTotalCredit >= dblTotalDebit
-            DataImportRow.Debit = If(bBalancingDebit, dblDiff, 0)
-            DataImportRow.Credit = If(bBalancingDebit, 0, dblDiff)
+            If bBalancingDebit Then
+                DataImportRow.Debit = dblDiff
+                DataImportRow.Credit = 0
+            Else
+                DataImportRow.Debit = 0
+                DataImportRow.Credit = dblDiff
+            End If
             DataImportRow.Status = ""
             ' CInt needs these labels to hold whole numbers; any other text throws here.
             DataImportRow.MemberID = CInt(SelectedMemberIDLabel.Text)

@@ -936,7 +936,8 @@ ErrLine5a:
 ErrLine5b:
                             ' A created loan takes the row's TxnDate, else the document date, for
                             ' every date column, with released and posted both set to 1.
-                            Dim ldLoanDate As Date = If(lo_row.IsTxnDateNull(), DocDateTimePicker.Value.Date, lo_row.TxnDate)
+                            Dim ldLoanDate As Date = DocDateTimePicker.Value.Date
+                            If lo_row.IsTxnDateNull() = False Then ldLoanDate = lo_row.TxnDate
                             txn_mysql_cmnd_6.Parameters("@idproject").Value = lnProjIdx
                             txn_mysql_cmnd_6.Parameters("@iddoc_num").Value = lnNewDocNum
                             txn_mysql_cmnd_6.Parameters("@idgl4").Value = lnGLIdx
@@ -1083,24 +1084,28 @@ finish:
     ''' </summary>
     Private Sub ExportDataErrorsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportDataErrorsButton.Click
         Dim lsStatus As String
-        Dim lsLine As String
-        Dim loErrorLines As New List(Of String)
+        Dim lsErrors As String
+        Dim lnErrors As Integer
 
+        lsErrors = ""
+        lnErrors = 0
         For Each lo_row As DataImportsDataSet.ExcelDataRow In DataImportsDataSet.ExcelData.Rows
             lsStatus = lo_row("Status").ToString
             If lsStatus = "MEMBER NOT FOUND" Or lsStatus = "G/L ACCOUNT NOT FOUND" Or lsStatus = "NOT FOUND" Or lsStatus = "LOAN NOT FOUND" Then
+                lnErrors = lnErrors + 1
                 ' Every field is quoted, so commas in names and amounts stay in their column.
-                lsLine = ""
-                For Each lsField As String In New String() {lo_row("RowNo").ToString, lo_row("MemCode").ToString, lo_row("MemName").ToString, _
-                                                            lo_row("AccountCode").ToString, lo_row("AccountName").ToString, _
-                                                            lo_row("Debit").ToString, lo_row("Credit").ToString, lsStatus}
-                    lsLine = lsLine & ",""" & Replace(lsField, """", """""") & """"
-                Next
-                loErrorLines.Add(Mid(lsLine, 2))
+                lsErrors = lsErrors & vbNewLine & _
+                           """" & Replace(lo_row("RowNo").ToString, """", """""") & """," & _
+                           """" & Replace(lo_row("MemCode").ToString, """", """""") & """," & _
+                           """" & Replace(lo_row("MemName").ToString, """", """""") & """," & _
+                           """" & Replace(lo_row("AccountCode").ToString, """", """""") & """," & _
+                           """" & Replace(lo_row("AccountName").ToString, """", """""") & """," & _
+                           """" & lo_row("Debit").ToString & """,""" & lo_row("Credit").ToString & """," & _
+                           """" & lsStatus & """"
             End If
         Next
 
-        If loErrorLines.Count = 0 Then
+        If lnErrors = 0 Then
             MsgBox("There are no Data Errors to export!", MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -1114,18 +1119,14 @@ finish:
 
         Try
             ' The byte order mark lets Excel read the names as UTF-8.
-            Using loWriter As New System.IO.StreamWriter(loSaveFileDialog.FileName, False, New System.Text.UTF8Encoding(True))
-                loWriter.WriteLine("Row No.,Member Code,Member Name,Account Code,Account Title,Debit,Credit,Status")
-                For Each lsLine In loErrorLines
-                    loWriter.WriteLine(lsLine)
-                Next
-            End Using
+            My.Computer.FileSystem.WriteAllText(loSaveFileDialog.FileName, "Row No.,Member Code,Member Name,Account Code,Account Title,Debit,Credit,Status" & _
+                                                lsErrors & vbNewLine, False, New System.Text.UTF8Encoding(True))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
 
-        MsgBox("Export Data Errors completed successfully!" & vbNewLine & vbNewLine & "Data Errors: " & Format(loErrorLines.Count, "N0"), MsgBoxStyle.Information)
+        MsgBox("Export Data Errors completed successfully!" & vbNewLine & vbNewLine & "Data Errors: " & Format(lnErrors, "N0"), MsgBoxStyle.Information)
 
     End Sub
 
@@ -1196,10 +1197,11 @@ finish:
             If lo_row.IsGLEntry = True Then Continue For
 
             lbFound = True
-            If lo_row.IsSavingsAcct = True Then
+            ' A billing row without a Ref. No. has neither flag set (DBNull): neither savings nor loan.
+            If lo_row("IsSavingsAcct").ToString = "True" Then
                 Account_registerTableAdapter.Fill(AcctRegsDataSet.account_register, lnProjIdx, lo_row.AccountID, lo_row.MemberID)
                 lbFound = (Account_registerBindingSource.Count > 0)
-            ElseIf lo_row.IsLoanAcct = True Then
+            ElseIf lo_row("IsLoanAcct").ToString = "True" Then
                 LoanTableAdapter.Fill(LoanRefNoDataSet.loan, lnProjIdx, lo_row.AccountID, lo_row.MemberID)
                 lbFound = (LoanBindingSource.Count > 0)
             End If
