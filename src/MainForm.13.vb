@@ -535,7 +535,6 @@ GetNextRow:
         Dim lsAcctCode, lsAcctName As String
         Dim lbDebit As Boolean
 
-        'Check for Required Fields
         If Trim(ExcelFileTextBox.Text) = "" Then
             MsgBox("Please select an Excel File first!", MsgBoxStyle.Exclamation)
             BrowseButton.Focus()
@@ -608,7 +607,6 @@ GetNextRow:
             Exit Sub
         End If
 
-        'Ready for import!
         If MsgBox("You are now ready to Import your Chart of Accounts Excel File." & vbNewLine & _
                   "For best performance, please close Excel Application running." & vbNewLine & vbNewLine & _
                   "Continue Excel Data Importing now?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
@@ -622,7 +620,6 @@ GetNextRow:
         mbCancel = False
         CancelButton.Visible = True
 
-        'Disable Navigation and Action Buttons
         SaveSettingsButton.Enabled = False
         ImportExcelButton.Enabled = False
         ImportGLBEGJVButton.Enabled = False
@@ -632,15 +629,12 @@ GetNextRow:
         CloseButton.Enabled = False
         My.Application.DoEvents()
 
-        'Setup Excel
         Dim objExcel As New Excel.Application
         Dim owb As Excel.Workbook
         Dim wshname As Excel.Worksheet
 
-        'Open the Excel Workbook
         owb = objExcel.Workbooks.Open(ExcelFileTextBox.Text)
 
-        'Set the Working Sheet
         Try
             wshname = owb.Worksheets.Item(WorksheetNameTextBox.Text)
             wshname.Activate()
@@ -684,7 +678,6 @@ GetNextRow:
         lnAdded = 0
         lnSkipped = 0
 
-        'Ready to Loop and Process each Excel Row
         For lnCurRow = lnStartRow To lnEndRow
 
             lnPctProgress = Int(lnCurRow / lnEndRow * 100)
@@ -693,7 +686,6 @@ GetNextRow:
             AppProgressBar.PerformStep()
             My.Application.DoEvents()
 
-            'Check for Cancellation
             If mbCancel Then Exit For
 
             'Get the Account Code; a row without one is passed over
@@ -745,12 +737,10 @@ GetNextRow:
 
         oConn.Close()
 
-        'Release References for both Workbook and Application before quitting the Application
         objExcel.Application.ActiveWorkbook.Close(False)
         objExcel.Quit()
         objExcel = Nothing
 
-        'Refill the account lists with the new accounts
         SelProjectComboBox_SelectedIndexChanged(sender, e)
 
         If Not mbCancel Then
@@ -761,14 +751,12 @@ GetNextRow:
             AppStatusLabel.Text = "Ready"
         End If
 
-        'Hide the ProgressBar
         AppProgressBar.Value = 0
         AppProgressBar.Visible = False
         mbProcessing = False
         mbCancel = False
         CancelButton.Visible = False
 
-        'Enable Navigation and Action Buttons
         SaveSettingsButton.Enabled = True
         ImportExcelButton.Enabled = True
         ImportGLBEGJVButton.Enabled = True

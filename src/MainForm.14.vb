@@ -917,7 +917,6 @@ ImportEnd:
         End Try
         End If
 
-        ' Close(False) closes the workbook without saving it.
         myExcel.Application.ActiveWorkbook.Close(False)
         myExcel.Quit()
         myExcel = Nothing

@@ -372,7 +372,6 @@ Partial Public Class MainForm
                 ProcStatusLabel.Text = "Saving..."
                 My.Application.DoEvents()
 
-                'WRITE DETAILS to amort table in CITRUS
                 For intRow = 0 To AmortDataGridView.Rows.Count - 1
                     cmdInsAmort.Parameters("@idproject").Value = intIDProject
                     cmdInsAmort.Parameters("@idloan").Value = intLoanID

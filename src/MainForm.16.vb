@@ -815,7 +815,6 @@ NextLoanRow:
         Next iRow
 
         cn.Close()
-        ' The starting number list is refilled, so it now begins at the next unused number.
         Me.Doc_numTableAdapter1.Fill(Me.LoanDocNumDataSet.doc_num, nProj, nDocType, 0)
 
 ImportExit:

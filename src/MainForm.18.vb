@@ -643,7 +643,6 @@ ImportExit:
             sOrigRefNo = Trim(objWS.Range(OrigLoanRefNoColTextBox.Text & j).Text)
             sCorrectRefNo = Trim(objWS.Range(CorrectLoanRefNoColTextBox.Text & j).Text)
 
-            ' A row without both reference numbers writes nothing.
             If sOrigRefNo = "" Or sCorrectRefNo = "" Then
                 Continue For
             End If
