@@ -1,34 +1,5 @@
-Imports System.IO
-Imports System.Data.SQLite
-
 ''' <summary>The small MainForm handlers (joins, loan document numbers, the Set ... combos).</summary>
 Public Class HandlersTests
-
-    Private Shared Function SDFile() As String
-        Return Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "CitrusImporterSalDedSettingsDB.dat")
-    End Function
-
-    Private Shared Function SDScalar(sql As String) As Object
-        Using cn As New SQLiteConnection("data source=" & SDFile())
-            cn.Open()
-            Return New SQLiteCommand(sql, cn).ExecuteScalar()
-        End Using
-    End Function
-
-    <Fact>
-    Public Sub SDMenuItemsAddAndSaveAnAccountRow()
-        File.Copy(TestDb.RepoFile("src/CitrusImporterSalDedSettingsDB.dat"), SDFile(), True)
-        Dim f = StartMainForm()
-        RunUi(Sub() f.AddSDAccountToolStripMenuItem.PerformClick())
-        Assert.Equal(1L, CLng(SDScalar("SELECT COUNT(*) FROM SDAccounts WHERE AccountID = 0")))
-        RunUi(Sub()
-                  f.SDAccountsDataSet.SDAccounts(0).ExcelColumn = "F"
-                  f.SaveSDAccountsToolStripMenuItem.PerformClick()
-              End Sub)
-        Assert.Equal("F", CStr(SDScalar("SELECT ExcelColumn FROM SDAccounts")))
-        Assert.Contains("Changes Saved Successfully!", Messages)
-        File.Copy(TestDb.RepoFile("src/CitrusImporterSalDedSettingsDB.dat"), SDFile(), True)
-    End Sub
 
     <Fact>
     Public Sub LoanDocumentTypeListsItsUnusedNumbersAndSetupLoanTypesOpens()

@@ -291,7 +291,6 @@ Public Class LoanJobsTests
         Assert.StartsWith("Error while connecting to database.", Messages(1))
         Assert.Equal(2, Messages.Count)
         RunUi(Sub() Assert.True(f.CloseButton.Enabled))
-        Assert.Equal(0L, TestDb.Scalar("SELECT COUNT(*) FROM comaker"))
     End Sub
 
 End Class

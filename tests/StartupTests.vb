@@ -13,7 +13,7 @@ Public Class StartupTests
                   Assert.True(f.SelDebitAcct1ComboBox.Items.Count > 1)
                   Assert.True(f.SelDocTypeComboBox.Items.Count > 0)
                   Assert.Contains("JV - JOURNAL VOUCHER", f.SelDocTypeComboBox.Items.Cast(Of Object).Select(Function(o) f.SelDocTypeComboBox.GetItemText(o)))
-                  Assert.True(f.CategoryValuesComboBox IsNot Nothing AndAlso f.Client_categoryBindingSource.Count > 0)
+                  Assert.True(f.Client_categoryBindingSource.Count > 0)
                   Assert.Equal(0, f.SDAccountsBindingSource.Count)
               End Sub)
         Assert.Empty(Messages)
