@@ -3,8 +3,10 @@ Imports System.Reflection
 Imports NPOI.SS.UserModel
 Imports NPOI.XSSF.UserModel
 
-' The handlers of issue 13 clicked on the running program (past the licence gate, logged in on the
-' tests' database), on small workbooks made here: sheet "Data", rows from 2.
+' The jobs Import Chart of Accounts, Refresh GL3, Set Correct Loan RefNo. and Balances, Update ALL
+' Doc. Nos. with Txn = USED, Export Data Errors, Check SL Accounts and Update Excel with Codes,
+' clicked on the running program (past the licence gate, logged in on the tests' database), on
+' small workbooks made here: sheet "Data", rows from 2.
 Public Class Handlers4Tests
 
     Private Shared Function Workbook(ParamArray rows As String()()) As String

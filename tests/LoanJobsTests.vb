@@ -3,9 +3,11 @@ Imports System.IO
 Imports NPOI.SS.UserModel
 Imports NPOI.XSSF.UserModel
 
-' The loan, salary-deduction account and account-reference jobs (issue 16) clicked on the running
-' program, past the licence gate, logged in on the tests' database; workbooks made here: sheet
-' "Data", rows from 2, Date values as short-date cells.
+' The jobs Import Loan and Interest Beginning Balances (by member and by Loan ID), Clear All Loan
+' Interest Balances, Set Loan Charges Type Only, Update Restructured Loans, Import Amortizations,
+' the salary-deduction accounts, READ / CREATE Account Ref. Nos. and Import Loan Co-Makers,
+' clicked on the running program, past the licence gate, logged in on the tests' database;
+' workbooks made here: sheet "Data", rows from 2, Date values as short-date cells.
 Public Class LoanJobsTests
 
     Private Shared Function Workbook(ParamArray rows As Object()()) As String
