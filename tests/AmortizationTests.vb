@@ -1,3 +1,5 @@
+Imports MySql.Data.MySqlClient
+
 ''' <summary>
 ''' The Create Amortization tab's buttons as the program runs them, on the tests' data: loan 1 of
 ''' project 1 is 12,000.00 at 12% a year for 12 months, monthly, add-on, first paid 2024-02-15.
@@ -6,14 +8,26 @@ Public Class AmortizationTests
 
     Private Shared Sub AddLoan(ByVal idloan As Integer, ByVal idmodepayment As Integer, ByVal diminishing As Integer, ByVal addon As Integer,
                                ByVal firstPayDate As String, ByVal maturity As String)
-        TestDb.Exec("INSERT INTO loan (idloan, idproject, iddoc_num, idgl4, idclient, idmodepayment, date_granted, first_paydate, maturity, " &
-                    "loan_amount, interest_rate, terms, diminishing, addon) VALUES (" & idloan & ", 1, 18, 3, 2, " & idmodepayment & ", " &
-                    "'2024-03-01', '" & firstPayDate & "', '" & maturity & "', 10000, 12, 12, " & diminishing & ", " & addon & ")")
+        Using cn As New MySqlConnection(TestDb.Login(TestDb.Name()))
+            cn.Open()
+            Dim cmd As New MySqlCommand("INSERT INTO loan (idloan, idproject, iddoc_num, idgl4, idclient, idmodepayment, date_granted, first_paydate, maturity, " &
+                                        "loan_amount, interest_rate, terms, diminishing, addon) VALUES (@idloan, 1, 18, 3, 2, @idmodepayment, " &
+                                        "'2024-03-01', @first_paydate, @maturity, 10000, 12, 12, @diminishing, @addon)", cn)
+            cmd.Parameters.AddWithValue("@idloan", idloan)
+            cmd.Parameters.AddWithValue("@idmodepayment", idmodepayment)
+            cmd.Parameters.AddWithValue("@first_paydate", firstPayDate)
+            cmd.Parameters.AddWithValue("@maturity", maturity)
+            cmd.Parameters.AddWithValue("@diminishing", diminishing)
+            cmd.Parameters.AddWithValue("@addon", addon)
+            cmd.ExecuteNonQuery()
+        End Using
     End Sub
 
+    ' The column named (principal or interest) of the loan's payments, in order.
     Private Shared Function Amounts(ByVal idloan As Integer, ByVal column As String) As Decimal()
         Dim dt As New DataTable
-        Using da As New MySql.Data.MySqlClient.MySqlDataAdapter("SELECT " & column & " FROM amort WHERE idloan = " & idloan & " AND pay_order > 0 ORDER BY pay_order", TestDb.Login(TestDb.Name()))
+        Using da As New MySqlDataAdapter("SELECT " & column & " FROM amort WHERE idloan = @idloan AND pay_order > 0 ORDER BY pay_order", TestDb.Login(TestDb.Name()))
+            da.SelectCommand.Parameters.AddWithValue("@idloan", idloan)
             da.Fill(dt)
         End Using
         Return dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray()
