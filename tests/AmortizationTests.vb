@@ -42,6 +42,8 @@ Public Class AmortizationTests
         Dim f = StartMainForm()
         AddLoan(2, 4, 1, 0, "2024-04-01", "2025-03-01")
         AddLoan(3, 4, 0, 1, "2024-04-01", "2025-03-01")
+        ' A loan with no maturity yet shows it blank and gets its schedule and maturity.
+        AddLoan(4, 4, 0, 1, "2024-04-01", Nothing)
         TestDb.Exec("INSERT INTO amort (idproject, idloan, pay_order, date_payment, amount, principal, interest, balance) VALUES (1, 3, 1, '2024-04-01', 12000, 12000, 0, 0)")
         Click(f.CreateAmortizationButton)
 
@@ -66,6 +68,7 @@ Public Class AmortizationTests
         Assert.Equal("2025-03-01", Value("SELECT maturity FROM loan WHERE idloan = 2"))
 
         Assert.Equal(1L, TestDb.Scalar("SELECT COUNT(*) FROM amort WHERE idloan = 3"))
+        Assert.Equal("2025-03-01", Value("SELECT maturity FROM loan WHERE idloan = 4"))
         RunUi(Sub() Assert.True(f.ChangeDateOnlyButton.Enabled))
         Assert.Contains("Create Amortization completed successfully!", Messages)
     End Sub

@@ -97,12 +97,15 @@ Public Class ClientJobsTests
     End Sub
 
     ' Select All Fields ticks the fields; the eight lookups go through their mapped values, and the
-    ' city is cut from the end of the street.
+    ' city is cut from the end of the street (none from a street without a space).
     <Fact>
     Public Sub NewClientTakesAllFieldsMappedValuesAndCityFromStreet()
-        Dim f = Start(Book({"0010", "LIM, ANA", "LIM", "ANA", "SY", "two", "two", "two", "two", "two", "two", "two", "two",
-                            "TEACHER", "2020-01-15", "E-010", "1990-02-03", "YES", "2023-04-05", "12 Rizal St. Quezon City",
-                            "555-1234", "0917", "a@b.c", "ATM1", "Y", "T-10"}), 1)
+        Dim cells = {"0010", "LIM, ANA", "LIM", "ANA", "SY", "two", "two", "two", "two", "two", "two", "two", "two",
+                     "TEACHER", "2020-01-15", "E-010", "1990-02-03", "YES", "2023-04-05", "12 Rizal St. Quezon City",
+                     "555-1234", "0917", "a@b.c", "ATM1", "Y", "T-10"}
+        Dim cells2 = DirectCast(cells.Clone(), String())
+        cells2(0) = "0011" : cells2(19) = "Poblacion"
+        Dim f = Start(Book(cells, cells2), 2)
         RunUi(Sub()
                   f.SelectAllFieldsCheckBox.Checked = True
                   f.TINIDNoCheckBox.Checked = True
@@ -120,7 +123,8 @@ Public Class ClientJobsTests
                   f.CountryDefCheckBox.Checked = True
               End Sub)
         Click(f.ImportClientsInfoButton)
-        Assert.Equal("1/1/0", Totals(f))
+        Assert.Equal("2/2/0", Totals(f))
+        Assert.Equal("Poblacion|", Row("SELECT street, city FROM client WHERE client_code = '0011'"))
         Assert.Equal("LIM|ANA|SY|2|2|2|2|2|2|2|2|TEACHER|2020-01-15|E-010|1990-02-03|True|2023-04-05|12 Rizal St.|Quezon City|Philippines|555-1234|0917|a@b.c|ATM1|True|T-10",
                      Row("SELECT lastname, firstname, midname, idclient_category, idclient_type, idgroup_area, idcluster, idclient_branch, idrank, " &
                          "idgender, idcivil_status, occupation, membership, employee_id, birthdate, closed, date_closed, street, city, country, " &

@@ -96,7 +96,10 @@ Public Class Handlers4Tests
     Public Sub SetCorrectLoanRefNoRenamesTheLoanWithItsBalancesAndReportsAnUnknownRefNo()
         Dim f = Start(Workbook({"LN-001", "LN-0001", "7500.50", "120"}, {"LN-999", "LN-1000", "1", "1"}), 3)
         TestDb.Exec("UPDATE loan SET doc_no = 'LN-001' WHERE idloan = 1")
+        ' BRANCH OFFICE's loan numbers are its own: its LN-999 is not MAIN OFFICE's.
+        TestDb.Exec("INSERT INTO loan (idloan, idproject, iddoc_num, idgl4, idclient, doc_no) VALUES (2, 2, 24, 11, 4, 'LN-999')")
         Click(f.SetCorrectLoanRefNoBalButton)
+        Assert.Equal("LN-999", TestDb.Scalar("SELECT doc_no FROM loan WHERE idloan = 2"))
         Assert.Equal("LN-0001 7500.50 120.00", TestDb.Scalar("SELECT CONCAT_WS(' ', doc_no, loan_balance, interest_forward) FROM loan WHERE idloan = 1"))
         Assert.Contains("Loans Updated: 1", Messages.Last())
         Assert.EndsWith("Loan RefNo. Not Found (skipped): 1" & vbNewLine & "Row 3: LN-999", Messages.Last())

@@ -68,6 +68,38 @@ Public Class LoanDetailsTests
         Assert.Equal("2", f.LoanAppRecsAddedLabel.Text)
     End Sub
 
+    ' Terms type and mode chosen in their Set... combos grey out their column boxes, so the combos
+    ' decide, not the cells; the amortization columns fill the loan's amortization, principal and
+    ' interest; and Create Amortization schedules as many payments as the import counted.
+    <Fact>
+    Public Sub ImportLoanDetailsTakesTheSetChoicesAndAmortizationColumnsAndCountsThePaymentsAsTheSchedule()
+        Dim f As MainForm = ProgramHarness.StartMainForm()
+        ' The loan tab's document type is its own list's and starts unselected.
+        ProgramHarness.RunUi(Sub() Assert.Equal(-1, f.LoanDocTypeComboBox.SelectedIndex))
+        Dim sPath As String = MakeWorkbook({"0002", "6000", "2", "YEAR", "WEEKLY", "200", "20", "5"})
+        ProgramHarness.RunUi(Sub()
+                                 PointAt(f, sPath, 1)
+                                 f.LoanAmountColTextBox.Text = "B"
+                                 f.TermsValueColTextBox.Text = "C"
+                                 f.TermsTypeColTextBox.Text = "D"
+                                 f.MOPColTextBox.Text = "E"
+                                 f.PrincipalAmortAmtColTextBox.Text = "F"
+                                 f.IntAmortAmtColTextBox.Text = "G"
+                                 f.ServiceFeeAmortColTextBox.Text = "H"
+                                 f.SetLoanTypeComboBox.SelectedIndex = 0
+                                 f.SetTermsTypeComboBox.SelectedIndex = -1
+                                 f.SetTermsTypeComboBox.SelectedIndex = f.SetTermsTypeComboBox.FindStringExact("MONTH")
+                                 f.SetMOPComboBox.SelectedIndex = f.SetMOPComboBox.FindStringExact("DAILY")
+                             End Sub)
+        ProgramHarness.Click(f.ImportLoanDetailsButton)
+
+        Assert.Equal("Importing of Loan Details completed successfully!", ProgramHarness.Messages.Last())
+        Assert.Equal("2|1|60|225.00|200.00|20.00", TestDb.Scalar("SELECT CONCAT_WS('|', terms, idmodepayment, numberpayment, amortization, principal, interest) FROM loan WHERE idloan = 2"))
+        ProgramHarness.RunUi(Sub() Assert.Null(f.DocTypesDataSet.doc_type.GetChanges()))
+        ProgramHarness.Click(f.CreateAmortizationButton)
+        Assert.Equal(60L, TestDb.Scalar("SELECT COUNT(*) FROM amort WHERE idloan = 2 AND pay_order > 0"))
+    End Sub
+
     <Fact>
     Public Sub ImportLoanDetailsRefusesAnEmptyPrincipalColumn()
         Dim f As MainForm = ProgramHarness.StartMainForm()

@@ -260,10 +260,11 @@ Public Class TransactionJobsTests
                          {"LA-0001", 1000, "1-03-001", "LOAN", "0001", "DELA CRUZ"},
                          {"AR-0001", 300, "2-01-001", "SAVINGS", "0001", "DELA CRUZ"},
                          {Nothing, -2000, "1-01-002", "BANK", "0002", "SANTOS"},
-                         {Nothing, 70, "4-01-002", "FINES", "9999", "NOBODY"})
+                         {Nothing, 70, "4-01-002", "FINES", "9999", "NOBODY"},
+                         {Nothing, 50, "9-99-999", "UNKNOWN", "0001", "DELA CRUZ"})
         RunUi(Sub()
                   Assert.Equal("0002|2|2-02-001|AP|9", f.IBLDebitAccountNoTextBox.Text & "|" & f.SelectedMemberIDLabel.Text & "|" & f.IBLDebitAccountCodeTextBox.Text & "|" & f.IBLDebitAccountNameTextBox.Text & "|" & f.SelectedAccountIDLabel.Text)
-                  Sheet(f, sPath, 5, "JV - JOURNAL VOUCHER", "JV-0002")
+                  Sheet(f, sPath, 6, "JV - JOURNAL VOUCHER", "JV-0002")
                   f.ImportBillingListCheckBox.Checked = True
                   f.IBLRefNoColTextBox.Text = "A" : f.IBLBillingAmtColTextBox.Text = "B" : f.IBLAccountCodeColTextBox.Text = "C"
                   f.IBLAccountNameColTextBox.Text = "D" : f.IBLAccountNoColTextBox.Text = "E" : f.IBLMemberNameColTextBox.Text = "F"
@@ -271,8 +272,11 @@ Public Class TransactionJobsTests
         Click(f.ImportExcelButton)
         ' The balancing entry takes the short side: a credit here.
         Assert.Equal({"2 0001 1-03-001 0/1000", "3 0001 2-01-001 0/300", "4 0002 1-01-002 2000/0",
-                      "5 9999 4-01-002 0/70 MEMBER NOT FOUND", "6 0002 2-02-001 0/700"}, Step3(f))
+                      "5 9999 4-01-002 0/70 MEMBER NOT FOUND", "6 0001 9-99-999 0/50 G/L ACCOUNT NOT FOUND", "7 0002 2-02-001 0/700"}, Step3(f))
         RunUi(Sub() Assert.Equal("2,000.00|2,000.00|0.00", f.TotalDebitTextBox.Text & "|" & f.TotalCreditTextBox.Text & "|" & f.DiffTextBox.Text))
+        ' Rows without a Ref. No. are neither savings nor loan rows: nothing to look up.
+        Click(f.CheckSLAccountsButton)
+        Assert.EndsWith("All SL Accounts found.", Messages.Last())
         Click(f.ProcessSaveCitrusButton)
         Assert.Equal("Processing completed successfully!", Messages.Last())
         Assert.Equal("1,3,1,0.00,1000.00 | 1,7,1,0.00,300.00 | 1,2,2,2000.00,0.00 | 1,9,2,0.00,700.00", Lines())
@@ -427,11 +431,12 @@ Public Class TransactionJobsTests
                   f.WorksheetNameTextBox.Text = "Sheet9"
                   Slot(f.SelCreditAcct1ComboBox, SAV, f.CreditAcctCol1TextBox, "C")
               End Sub)
-        For Each b In {f.ImportExcelButton, f.ImportSDExcelButton}
+        For Each b In {f.ImportExcelButton, f.ImportSDExcelButton, f.ImportClientsInfoButton}
             Messages.Clear()
             Click(b)
             Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
-            RunUi(Sub() Assert.True(f.ImportExcelButton.Enabled And f.ImportSDExcelButton.Enabled And f.ProcessSaveCitrusButton.Enabled And f.CloseButton.Enabled And Not f.CancelButton.Visible))
+            RunUi(Sub() Assert.True(f.ImportExcelButton.Enabled And f.ImportSDExcelButton.Enabled And f.ImportClientsInfoButton.Enabled And
+                                    f.ProcessSaveCitrusButton.Enabled And f.CloseButton.Enabled And Not f.CancelButton.Visible))
         Next
         RunUi(Sub()
                   f.CloseButton.PerformClick()
