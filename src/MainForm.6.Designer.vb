@@ -298,7 +298,6 @@ Partial Class MainForm
         '
         'LoanDocTypeComboBox
         '
-        LoanDocTypeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Doc_typeBindingSource1, "iddoc_type", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         LoanDocTypeComboBox.DataSource = Doc_typeBindingSource1
         LoanDocTypeComboBox.DisplayMember = "description"
         LoanDocTypeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList

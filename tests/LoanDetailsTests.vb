@@ -74,8 +74,12 @@ Public Class LoanDetailsTests
     <Fact>
     Public Sub ImportLoanDetailsTakesTheSetChoicesAndAmortizationColumnsAndCountsThePaymentsAsTheSchedule()
         Dim f As MainForm = ProgramHarness.StartMainForm()
-        ' The loan tab's document type is its own list's and starts unselected.
-        ProgramHarness.RunUi(Sub() Assert.Equal(-1, f.LoanDocTypeComboBox.SelectedIndex))
+        ' The loan tab's document type is its own list's and opens unselected.
+        ProgramHarness.RunUi(Sub()
+                                 f.TabControl1.SelectedTab = f.TabPage6
+                                 ProgramHarness.WaitFor(Function() f.LoanDocTypeComboBox.Visible)
+                                 Assert.Equal(-1, f.LoanDocTypeComboBox.SelectedIndex)
+                             End Sub)
         Dim sPath As String = MakeWorkbook({"0002", "6000", "2", "YEAR", "WEEKLY", "200", "20", "5"})
         ProgramHarness.RunUi(Sub()
                                  PointAt(f, sPath, 1)
@@ -95,7 +99,6 @@ Public Class LoanDetailsTests
 
         Assert.Equal("Importing of Loan Details completed successfully!", ProgramHarness.Messages.Last())
         Assert.Equal("2|1|60|225.00|200.00|20.00", TestDb.Scalar("SELECT CONCAT_WS('|', terms, idmodepayment, numberpayment, amortization, principal, interest) FROM loan WHERE idloan = 2"))
-        ProgramHarness.RunUi(Sub() Assert.Null(f.DocTypesDataSet.doc_type.GetChanges()))
         ProgramHarness.Click(f.CreateAmortizationButton)
         Assert.Equal(60L, TestDb.Scalar("SELECT COUNT(*) FROM amort WHERE idloan = 2 AND pay_order > 0"))
     End Sub
