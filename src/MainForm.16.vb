@@ -528,6 +528,7 @@ ExitProcedure:
         Dim nProj, nDocType, nDocNumID, nGL4ID, nClientID, nModePayID, nLoanChargeTypeID, nPos As Integer
         Dim iRow, nStartRow, nEndRow, nProgress, nAdded As Integer
         Dim nPrincipal, nTotalAmt, nTerms, nPayPerYear, nIntRate, nIntAmt, nServiceAmt As Double
+        Dim nPrinAmort, nIntAmort As Double
         Dim bDiminishing, bAddOn, bRestructured As Boolean
         Dim dTransDate, dDateGranted, dFirstPayDate, dMaturity As Date
 
@@ -791,10 +792,11 @@ ExitProcedure:
             cmdLoan.Parameters.Item("@restructured").Value = IIf(bRestructured, 1, 0)
             cmdLoan.Parameters.Item("@doc_no").Value = IIf(sLoanRefNo = "", System.DBNull.Value, sLoanRefNo)
             ' The amortization is the payment's principal, interest and service fee together.
-            cmdLoan.Parameters.Item("@principal").Value = fnLoanColAmount(Sh, PrincipalAmortAmtColTextBox, iRow)
-            cmdLoan.Parameters.Item("@interest").Value = fnLoanColAmount(Sh, IntAmortAmtColTextBox, iRow)
-            cmdLoan.Parameters.Item("@amortization").Value = cmdLoan.Parameters.Item("@principal").Value + cmdLoan.Parameters.Item("@interest").Value + _
-                                                             fnLoanColAmount(Sh, ServiceFeeAmortColTextBox, iRow)
+            nPrinAmort = fnLoanColAmount(Sh, PrincipalAmortAmtColTextBox, iRow)
+            nIntAmort = fnLoanColAmount(Sh, IntAmortAmtColTextBox, iRow)
+            cmdLoan.Parameters.Item("@principal").Value = nPrinAmort
+            cmdLoan.Parameters.Item("@interest").Value = nIntAmort
+            cmdLoan.Parameters.Item("@amortization").Value = nPrinAmort + nIntAmort + fnLoanColAmount(Sh, ServiceFeeAmortColTextBox, iRow)
             cmdUsed.Parameters.Item("@iddoc_num").Value = nDocNumID
             Try
                 cmdLoan.ExecuteNonQuery()
