@@ -222,8 +222,8 @@ Namespace DataImportsDataSetTableAdapters
             Me._commandCollection(0) = New Global.System.Data.SqlServerCe.SqlCeCommand()
             Me._commandCollection(0).Connection = Me.Connection
             Me._commandCollection(0).CommandText = "SELECT RowNo, MemCode, MemName, AccountCode, AccountName, Debit, Credit, Status,"& _ 
-                " MemberID, AccountID, IsDebit, IsCredit, IsGLEntry, IsSavingsAcct, IsLoanAcct, Is"& _ 
-                "InterestAcct, LoanAccountID, TxnDate, Explanation, DocNum FROM ExcelData"
+                " MemberID, AccountID, IsDebit, IsCredit, IsGLEntry, IsSavingsAcct, IsLoanAcct, Da"& _ 
+                "taID, IsInterestAcct, LoanAccountID, TxnDate, Explanation, DocNum FROM ExcelData"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
