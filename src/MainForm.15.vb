@@ -176,7 +176,7 @@ Partial Public Class MainForm
 
                 LeftOverOC = CDbl(Me.LoanAmtTextBox.Text)
                 Me.LoanAmtTextBox.Text = Format(LeftOverOC, "N2")
-                Me.LoanTermTextBox.Text = Format(InstNum, "N0")
+                Me.LoanTermTextBox.Text = Format(.terms, "N0")
                 '============= Get Charges Type from gl4 =============================
 
                 objLookupChargesType.Parameters("@idgl4").Value = loanIdGL4
@@ -191,6 +191,7 @@ Partial Public Class MainForm
                     ' updated keep their new charges type.
                     myOLEDBconn.Close()
                     mbProcessing = False
+                    mbCancel = True
                     Exit For
                 End Try
                 '============= Update Loan Charges Type ==============================
