@@ -69,7 +69,7 @@ Partial Public Class MainForm
         ExcelPostedDataSet.AcceptChanges()
         ExcelPostedTableAdapter.Update(ExcelPostedDataSet)
         ExcelPostedBindingSource.ResetBindings(False)
-        MembersDataGridView.DataSource = DBNull.Value
+        MembersDataGridView.DataSource = Nothing
         MembersDataGridView.Refresh()
         My.Application.DoEvents()
 
@@ -662,7 +662,7 @@ dolnacct1:
                     If lngAcctID = 0 Then
                         m.Status = "LOAN NOT FOUND"
                         r = r + 1
-                        GoTo nxtrec
+                        GoTo markok
                     End If
 
                     LoanTableAdapter.Fill(Me.LoanRefNoDataSet.loan, lng_idproject, lngAcctID, lngMemberID)
@@ -689,9 +689,9 @@ dolnacct1:
                     Else
                         m.Status = "LOAN NOT FOUND"
                         r = r + 1
-                        ' Jumping to nxtrec skips the OK assignment, so the row keeps the LOAN NOT
-                        ' FOUND status and will be retried on a rerun.
-                        GoTo nxtrec
+                        ' The detail line is already written, so the row is still marked OK below
+                        ' and a rerun does not post it again.
+                        GoTo markok
                     End If
 
                     If lngloanacctrefID > 0 Then
@@ -711,6 +711,7 @@ dolnacct1:
             End If
             ' Only rows that reach here, plus TOTAL and CANCELLED rows, are marked OK and skipped
             ' on later runs.
+markok:
             m.Status = "OK"
 nxtrec:
             ExcelDataBindingSource.MoveNext()
@@ -745,8 +746,10 @@ postingdone:
             Dim ExcelPostedDataRowView As DataRowView
             Dim PostedDataRow As ExcelPostedDataSet.ExcelPostedRow
             ExcelPostedDataRowView = ExcelPostedBindingSource.Current
-            PostedDataRow = ExcelPostedDataRowView.Row
-            ts = PostedDataRow.TransID
+            If ExcelPostedDataRowView IsNot Nothing Then
+                PostedDataRow = ExcelPostedDataRowView.Row
+                ts = PostedDataRow.TransID
+            End If
             TranTableAdapter.Fill(TransDataSet.tran, ts)
             TrandetTableAdapter.Fill(TransDetDataSet.trandet, ts)
 
