@@ -37,8 +37,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
-        ' SDCN is closed before Me.Close, which FormClosing may still cancel.
-        SDCN.Close()
+        ' SDCN is closed only when no import is running, since FormClosing cancels the close then.
+        If mbProcessing = False Then SDCN.Close()
         Me.Close()
     End Sub
 
