@@ -192,6 +192,7 @@ Partial Public Class MainForm
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
                 AppStatusLabel.Text = "Login Failed..."
+                conCitrus.Close()
                 ' Bad credentials are told apart from other failures by the server's message text,
                 ' so any change in that wording sends them to the generic branch.
                 If InStr(ex.Message, "Access denied") > 0 Then
@@ -227,8 +228,10 @@ ReInitLogin:
         ' A ProjectID of 0 means no project was saved, so the first one is picked. Otherwise the
         ' project is found by its saved name, and when no projects are loaded iProjID stays 0.
         If My.Settings.ProjectID = 0 Then
-            Me.SelProjectComboBox.SelectedIndex = 0
-            iProjID = SelProjectComboBox.SelectedValue
+            If ProjectBindingSource.Count > 0 Then
+                Me.SelProjectComboBox.SelectedIndex = 0
+                iProjID = SelProjectComboBox.SelectedValue
+            End If
         Else
             If ProjectBindingSource.Count > 0 Then
                 lSelProjectIndex = SelProjectComboBox.FindStringExact(My.Settings.ProjectName)
