@@ -87,7 +87,7 @@ Public Class SelectAccountDialog
     Private ConnStr As String
 
     Private Sub SelectAccountDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Only an error containing "Unable to connect" retries; any other error is shown and the
+        ' Only an error containing "Unable to connect" offers a retry; any other error is shown and the
         ' dialog closes as cancelled.
         Do
             Select Case CN.State
@@ -111,12 +111,18 @@ Public Class SelectAccountDialog
 
             Catch ex As Exception
                 If InStr(ex.Message, "Unable to connect") > 0 Then
-                    Continue Do
+                    If MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.RetryCancel) = MsgBoxResult.Retry Then
+                        Continue Do
+                    End If
+                    Cancel_Button_Click(sender, e)
+                    Exit Sub
                 Else
                     MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                     Cancel_Button_Click(sender, e)
                     Exit Sub
                 End If
+            Finally
+                CN.Close()
             End Try
             Exit Do
         Loop
