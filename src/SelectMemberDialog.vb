@@ -30,7 +30,7 @@ Public Class SelectMemberDialog
         Else
             ' Doubling single quotes keeps an apostrophe in the search text from ending the
             ' filter's string literal.
-            Dim SearchString As String = TextBoxSearchFor.Text.Replace("'", "''")
+            Dim SearchString As String = EscapeLikeBrackets(TextBoxSearchFor.Text).Replace("'", "''")
             ClientBindingSource.Filter = "client_code like '" & SearchString & "%'"
             ' Matching on name is tried only when no account number starts with the typed text.
             If ClientBindingSource.Count = 0 Then
@@ -38,6 +38,18 @@ Public Class SelectMemberDialog
             End If
         End If
     End Sub
+
+    Private Function EscapeLikeBrackets(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In value
+            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
     Dim CN As New MySqlConnection
     Dim ConnStr As String
 
@@ -64,18 +76,23 @@ Tryagain:
 
         Catch ex As Exception
 
-            ' Only connection failures loop back, with no retry count or pause, so Load does not
-            ' return until the server answers.
+            ' Only connection failures loop back, and only when the user chooses to retry.
             If InStr(ex.Message, "Unable to connect") > 0 Then
 
-                ' keep trying until the connection is made
+                ' try again while the user asks for it
 
-                GoTo Tryagain
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Exclamation) = MsgBoxResult.Retry Then
+                    GoTo Tryagain
+                End If
+                Me.Cancel_Button_Click(sender, e)
+                Exit Sub
             End If
 
             ' Any other error shows the message and closes the dialog as cancelled.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Me.Cancel_Button_Click(sender, e)
+        Finally
+            CN.Close()
         End Try
 
     End Sub
