@@ -83,8 +83,12 @@ Public Class SetupCategoriesDialog
         If MainForm.CategoryValuesComboBox.Items.Count > 0 Then
             ' erst die Current Values abfüllen
             ListBox2.Items.Clear()
-            For I = 0 To MainForm.CategoryValuesComboBox.Items.Count - 1
-                ListBox2.Items.Add(MainForm.CategoryValuesComboBox.Items(I))
+            For I = 0 To ListBox1.Items.Count - 1
+                If I > MainForm.CategoryValuesComboBox.Items.Count - 1 Then
+                    ListBox2.Items.Add(ListBox1.Items(I))
+                Else
+                    ListBox2.Items.Add(MainForm.CategoryValuesComboBox.Items(I))
+                End If
             Next
         Else
             ListBox2.Items.Clear()
