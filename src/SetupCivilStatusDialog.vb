@@ -16,8 +16,12 @@ Public Class SetupCivilStatusDialog
     ' its database value.
     If MainForm.CivilStatusValuesComboBox.Items.Count > 0 Then
       ListBox2.Items.Clear()
-      For I As Integer = 0 To MainForm.CivilStatusValuesComboBox.Items.Count - 1
-				ListBox2.Items.Add(MainForm.CivilStatusValuesComboBox.Items(I))
+      For I As Integer = 0 To ListBox1.Items.Count - 1
+        If I < MainForm.CivilStatusValuesComboBox.Items.Count Then
+          ListBox2.Items.Add(MainForm.CivilStatusValuesComboBox.Items(I))
+        Else
+          ListBox2.Items.Add(ListBox1.Items(I))
+        End If
 			Next
     Else
       ListBox2.Items.Clear()
@@ -28,7 +32,9 @@ Public Class SetupCivilStatusDialog
 
     ValueTextBox.Text = ""
     ListBox2.Focus()
-    ListBox2.SelectedIndex = 0
+    If ListBox2.Items.Count > 0 Then
+      ListBox2.SelectedIndex = 0
+    End If
 
   End Sub 'SetupCivilStatusDialog_Shown
 
@@ -37,8 +43,12 @@ Public Class SetupCivilStatusDialog
     ' Reset goes back to the last saved mapping, not to the database values.
     If MainForm.CivilStatusValuesComboBox.Items.Count > 0 Then
       ListBox2.Items.Clear()
-      For I As Integer = 0 To MainForm.CivilStatusValuesComboBox.Items.Count - 1
-				ListBox2.Items.Add(MainForm.CivilStatusValuesComboBox.Items(I))
+      For I As Integer = 0 To ListBox1.Items.Count - 1
+        If I < MainForm.CivilStatusValuesComboBox.Items.Count Then
+          ListBox2.Items.Add(MainForm.CivilStatusValuesComboBox.Items(I))
+        Else
+          ListBox2.Items.Add(ListBox1.Items(I))
+        End If
 			Next
     Else
       ListBox2.Items.Clear()
@@ -49,7 +59,9 @@ Public Class SetupCivilStatusDialog
 
     ValueTextBox.Text = ""
     ListBox2.Focus()
-    ListBox2.SelectedIndex = 0
+    If ListBox2.Items.Count > 0 Then
+      ListBox2.SelectedIndex = 0
+    End If
 
   End Sub 'ResetValuesButton_Click
 
