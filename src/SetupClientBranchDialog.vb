@@ -47,13 +47,16 @@ Public Class SetupClientBranchDialog
 
     Private Sub ResetValuesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetValuesButton.Click
 
-        ' Unlike Shown, this copies every saved value without padding or cutting it to the branch
-        ' count.
+        ' Like Shown, this pads or cuts the saved values to the branch count.
         If MainForm.ClientBranchValuesComboBox.Items.Count > 0 Then
             ListBox2.Items.Clear()
             Dim i As Integer
-            For i = 0 To MainForm.ClientBranchValuesComboBox.Items.Count - 1
-                ListBox2.Items.Add(MainForm.ClientBranchValuesComboBox.Items(i))
+            For i = 0 To ListBox1.Items.Count - 1
+                If i > MainForm.ClientBranchValuesComboBox.Items.Count - 1 Then
+                    ListBox2.Items.Add(ListBox1.Items(i))
+                Else
+                    ListBox2.Items.Add(MainForm.ClientBranchValuesComboBox.Items(i))
+                End If
             Next
         Else
             ListBox2.Items.Clear()
