@@ -85,12 +85,17 @@ Public Class SetupClientGroupsDialog
     Private Sub ResetValuesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetValuesButton.Click
 
         Dim i As Integer
-        ' Reset restores the last committed values, and uses group names only when none exist.
+        ' Reset restores the last committed values paired with groups by position, and uses
+        ' group names where no value is stored.
         If MainForm.ClientGroupValuesComboBox.Items.Count > 0 Then
 
             Me.ListBox2.Items.Clear()
-            For i = 0 To MainForm.ClientGroupValuesComboBox.Items.Count - 1
-                Me.ListBox2.Items.Add(MainForm.ClientGroupValuesComboBox.Items.Item(i))
+            For i = 0 To Me.ListBox1.Items.Count - 1
+                If i > MainForm.ClientGroupValuesComboBox.Items.Count - 1 Then
+                    Me.ListBox2.Items.Add(Me.ListBox1.Items.Item(i))
+                Else
+                    Me.ListBox2.Items.Add(MainForm.ClientGroupValuesComboBox.Items.Item(i))
+                End If
             Next
 
         Else
