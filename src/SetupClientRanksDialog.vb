@@ -46,8 +46,12 @@ Public Class SetupClientRanksDialog
         ' were saved.
         If MainForm.ClientRankValuesComboBox.Items.Count > 0 Then
             ListBox2.Items.Clear()
-            For i = 0 To MainForm.ClientRankValuesComboBox.Items.Count - 1
-                ListBox2.Items.Add(MainForm.ClientRankValuesComboBox.Items(i))
+            For i = 0 To ListBox1.Items.Count - 1
+                If i > MainForm.ClientRankValuesComboBox.Items.Count - 1 Then
+                    ListBox2.Items.Add(ListBox1.Items(i))
+                Else
+                    ListBox2.Items.Add(MainForm.ClientRankValuesComboBox.Items(i))
+                End If
             Next
         Else
             ListBox2.Items.Clear()
