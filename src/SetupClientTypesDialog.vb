@@ -49,8 +49,12 @@ Public Class SetupClientTypesDialog
         If MainForm.ClientTypesValuesComboBox.Items.Count > 0 Then
             ' copy the tools combo box to be the listbox
             ListBox2.Items.Clear()
-            For i As Integer = 0 To MainForm.ClientTypesValuesComboBox.Items.Count - 1
-                ListBox2.Items.Add(MainForm.ClientTypesValuesComboBox.Items(i))
+            For i As Integer = 0 To ListBox1.Items.Count - 1
+                If i > MainForm.ClientTypesValuesComboBox.Items.Count - 1 Then
+                    ListBox2.Items.Add(ListBox1.Items(i))
+                Else
+                    ListBox2.Items.Add(MainForm.ClientTypesValuesComboBox.Items(i))
+                End If
             Next
         Else
             ListBox2.Items.Clear()
