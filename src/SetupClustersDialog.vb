@@ -58,8 +58,12 @@ Public Class SetupClustersDialog
         ' names only when none are saved.
         If MainForm.ClientClusterValuesComboBox.Items.Count > 0 Then
             ListBox2.Items.Clear()
-            For i = 0 To MainForm.ClientClusterValuesComboBox.Items.Count - 1
-                ListBox2.Items.Add(MainForm.ClientClusterValuesComboBox.Items(i))
+            For i = 0 To ListBox3.Items.Count - 1
+                If i > MainForm.ClientClusterValuesComboBox.Items.Count - 1 Then
+                    ListBox2.Items.Add(ListBox3.Items(i))
+                Else
+                    ListBox2.Items.Add(MainForm.ClientClusterValuesComboBox.Items(i))
+                End If
             Next
         Else
             ListBox2.Items.Clear()
