@@ -24,9 +24,17 @@ Public Class SetupGendersDialog
 
             ListBox2.Items.Clear()
 
-            For i = 0 To MainForm.GenderValuesComboBox.Items.Count - 1
+            For i = 0 To ListBox1.Items.Count - 1
 
-                ListBox2.Items.Add(MainForm.GenderValuesComboBox.Items(i))
+                If i > MainForm.GenderValuesComboBox.Items.Count - 1 Then
+
+                    ListBox2.Items.Add(ListBox1.Items(i))
+
+                Else
+
+                    ListBox2.Items.Add(MainForm.GenderValuesComboBox.Items(i))
+
+                End If
 
             Next
         Else
@@ -46,7 +54,7 @@ Public Class SetupGendersDialog
         ListBox2.Focus()
         ' Setting index 0 also fires SelectedIndexChanged, which refills ValueTextBox and selects
         ' the matching gender on the left.
-        ListBox2.SelectedIndex = 0
+        If ListBox2.Items.Count > 0 Then ListBox2.SelectedIndex = 0
 
     End Sub
 
@@ -58,9 +66,17 @@ Public Class SetupGendersDialog
 
             ListBox2.Items.Clear()
 
-            For i = 0 To MainForm.GenderValuesComboBox.Items.Count - 1
+            For i = 0 To ListBox1.Items.Count - 1
 
-                ListBox2.Items.Add(MainForm.GenderValuesComboBox.Items(i))
+                If i > MainForm.GenderValuesComboBox.Items.Count - 1 Then
+
+                    ListBox2.Items.Add(ListBox1.Items(i))
+
+                Else
+
+                    ListBox2.Items.Add(MainForm.GenderValuesComboBox.Items(i))
+
+                End If
 
             Next
         Else
@@ -77,7 +93,7 @@ Public Class SetupGendersDialog
         ValueTextBox.Text = ""
 
         ListBox2.Focus()
-        ListBox2.SelectedIndex = 0
+        If ListBox2.Items.Count > 0 Then ListBox2.SelectedIndex = 0
 
     End Sub
 
