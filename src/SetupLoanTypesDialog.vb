@@ -10,9 +10,17 @@ Public Class SetupLoanTypesDialog
 
             ListBox2.Items.Clear()
 
-            For i = 0 To MainForm.LoanTypesValuesComboBox.Items.Count - 1
+            For i = 0 To ListBox1.Items.Count - 1
 
-                ListBox2.Items.Add(MainForm.LoanTypesValuesComboBox.Items(i))
+                If i > (MainForm.LoanTypesValuesComboBox.Items.Count - 1) Then
+
+                    ListBox2.Items.Add(ListBox1.Items(i))
+
+                Else
+
+                    ListBox2.Items.Add(MainForm.LoanTypesValuesComboBox.Items(i))
+
+                End If
 
             Next
 
@@ -31,7 +39,7 @@ Public Class SetupLoanTypesDialog
         ValueTextBox.Text = ""
 
         ListBox2.Focus()
-        ListBox2.SelectedIndex = 0
+        If ListBox2.Items.Count > 0 Then ListBox2.SelectedIndex = 0
 
     End Sub
 
@@ -129,7 +137,7 @@ Public Class SetupLoanTypesDialog
         ValueTextBox.Text = ""
 
         ListBox2.Focus()
-        ListBox2.SelectedIndex = 0
+        If ListBox2.Items.Count > 0 Then ListBox2.SelectedIndex = 0
 
     End Sub
 
