@@ -190,6 +190,7 @@ Partial Public Class MainForm
                     Catch ex As MySqlException
                         MsgBox(ex.Message)
                         ctdb.Close()
+                        mbCancel = True
                         GoTo EndImport
                     End Try
 
@@ -212,6 +213,7 @@ Partial Public Class MainForm
                     Catch ex As MySqlException
                         MsgBox(ex.Message)
                         ctdb.Close()
+                        mbCancel = True
                         GoTo EndImport
                     End Try
 
