@@ -237,6 +237,27 @@ Public Class ClientJobsTests
         Assert.Equal(dbValues.Substring(dbValues.LastIndexOf("|") + 1), blank)
         Dim expected = dbValues.Substring(0, dbValues.LastIndexOf("|") + 1) & "LAST"
         RunUi(Sub() Assert.Equal(expected, String.Join("|", Ctl(Of ComboBox)(f, sCombo).Items.Cast(Of Object))))
+        ' A saved list longer than the database's (a value was removed since): Reset keeps one value
+        ' a row, so the last row can be chosen, and Close hands back no more values than rows.
+        RunUi(Sub() Ctl(Of ComboBox)(f, sCombo).Items.Add("GONE"))
+        Dim resetError As Exception = Nothing
+        OnDialog = Sub(d)
+                       Dim l2 = CType(d.Controls.Find("ListBox2", True)(0), ListBox)
+                       Try
+                           CType(d.Controls.Find("ResetValuesButton", True)(0), Button).PerformClick()
+                           l2.SelectedIndex = l2.Items.Count - 1
+                       Catch ex As ArgumentOutOfRangeException
+                           resetError = ex
+                       End Try
+                       CType(d.CancelButton, Button).PerformClick()
+                   End Sub
+        Try
+            Click(b)
+        Finally
+            OnDialog = Nothing
+        End Try
+        Assert.Null(resetError)
+        RunUi(Sub() Assert.Equal(expected, String.Join("|", Ctl(Of ComboBox)(f, sCombo).Items.Cast(Of Object))))
     End Sub
 
     ' ---- Select Member / Select Account (IBL buttons on STEP 1): search, then Enter or a
@@ -253,9 +274,16 @@ Public Class ClientJobsTests
         Dim raise = Sub(grid As DataGridView, name As String, arg As EventArgs)
                         GetType(DataGridView).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {arg.GetType()}, Nothing).Invoke(grid, {arg})
                     End Sub
+        Dim searchError As Exception = Nothing
         OnDialog = Sub(d)
                        If TypeOf d Is SelectMemberDialog Then
                            Dim m = CType(d, SelectMemberDialog)
+                           ' Characters that mean something in a filter pattern are searched for as typed.
+                           Try
+                               m.TextBoxSearchFor.Text = "[5*%"
+                           Catch ex As EvaluateException
+                               searchError = ex
+                           End Try
                            m.TextBoxSearchFor.Text = "SANTOS"
                            raise(m.ClientDataGridView, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                        ElseIf TypeOf d Is SelectAccountDialog Then
@@ -270,6 +298,7 @@ Public Class ClientJobsTests
         Finally
             OnDialog = Nothing
         End Try
+        Assert.Null(searchError)
         RunUi(Sub()
                   Assert.Equal("0002|SANTOS, MARIA B.|2", f.IBLDebitAccountNoTextBox.Text & "|" & f.IBLDebitMemberNameTextBox.Text & "|" & f.SelectedMemberIDLabel.Text)
                   Assert.Equal("1-03-002|LOANS RECEIVABLE - EMERGENCY|4", f.IBLDebitAccountCodeTextBox.Text & "|" & f.IBLDebitAccountNameTextBox.Text & "|" & f.SelectedAccountIDLabel.Text)

@@ -127,6 +127,7 @@ Public Class LoanJobsTests
         TestDb.Exec("UPDATE loan SET idloan_charges_type = NULL")
         Click(f.SetLoanChargesTypeOnlyButton)
         Assert.Equal("Update of Loan Charges Type completed successfully!", Messages.Last())
+        Assert.Equal("6", f.LoanTermTextBox.Text)
         Assert.Equal("1 2 NULL", Row("SELECT CONCAT_WS(' ', a.idloan_charges_type, b.idloan_charges_type, IFNULL(c.idloan_charges_type, 'NULL')) FROM loan a, loan b, loan c WHERE a.idloan = 1 AND b.idloan = 2 AND c.idloan = 3"))
         Assert.Equal("2", f.TotalRecsLabel.Text)
     End Sub

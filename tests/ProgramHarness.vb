@@ -116,10 +116,12 @@ Public Module ProgramHarness
 
     ''' <summary>
     ''' Starts a new MainForm as the program does (on the UI thread), past the gate, logged in on
-    ''' the tests' database, and returns it once MainForm_Shown has ended.
+    ''' the tests' database (changed first by prepare, where given), and returns it once
+    ''' MainForm_Shown has ended.
     ''' </summary>
-    Public Function StartMainForm() As MainForm
+    Public Function StartMainForm(Optional prepare As Action = Nothing) As MainForm
         TestDb.Reset()
+        If prepare IsNot Nothing Then prepare()
         PassLicenceGate()
         Messages.Clear()
         LoginStatuses.Clear()

@@ -20,6 +20,21 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub StartsOnADatabaseWithoutProjectsWhenNoneWasSaved()
+        Dim nSavedID = MySettings.Default.ProjectID
+        MySettings.Default.ProjectID = 0
+        Try
+            Dim f = StartMainForm(Sub() TestDb.Exec("DELETE FROM project"))
+            RunUi(Sub()
+                      Assert.Equal("Ready", f.AppStatusLabel.Text)
+                      Assert.Equal(0, f.ProjectBindingSource.Count)
+                  End Sub)
+        Finally
+            MySettings.Default.ProjectID = nSavedID
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ClosedBlockedAndNonAdminLoginsAreRefused()
         Logins.Enqueue("citrusclosed")
         Logins.Enqueue("citrusblocked")
