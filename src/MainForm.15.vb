@@ -40,7 +40,7 @@ Partial Public Class MainForm
         Dim idLoanCharges As Integer
         Dim dtDateGranted As Date
 
-        Dim myOLEDBconn As MySqlConnection
+        Dim myMySqlConn As MySqlConnection
         Dim objLookupChargesType As MySqlCommand 'Command Object for Looking up Charges Type
         Dim objUpdate As MySqlCommand 'Command Object for Updating Loan Charges Type
         Dim strSQL As String 'SQL Command String
@@ -80,18 +80,18 @@ Partial Public Class MainForm
         cashmodeopayment = 0
         idLoanCharges = 0
 
-        myOLEDBconn = New MySqlConnection
-        myOLEDBconn.ConnectionString = My.Settings.citrussldbConnectionString
-        myOLEDBconn.Open()
+        myMySqlConn = New MySqlConnection
+        myMySqlConn.ConnectionString = My.Settings.citrussldbConnectionString
+        myMySqlConn.Open()
 
         ' LIMIT 1 means only the first matching row the server returns is used when several
         ' charges types share one ledger account.
         strSQL = "SELECT idloan_charges_type FROM loan_charges_type where idgl4 = @idgl4 LIMIT 1"
-        objLookupChargesType = New MySqlCommand(strSQL, myOLEDBconn)
+        objLookupChargesType = New MySqlCommand(strSQL, myMySqlConn)
         objLookupChargesType.Parameters.Add("@idgl4", MySqlDbType.Int32)
         ' The update is keyed by loan id alone, so each loan row is written once per run.
         strSQL = "UPDATE loan SET idloan_charges_type = @idloan_charges_type WHERE idloan = @idloan"
-        objUpdate = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdate = New MySqlCommand(strSQL, myMySqlConn)
         objUpdate.Parameters.Add("@idloan_charges_type", MySqlDbType.Int32)
         objUpdate.Parameters.Add("@idloan", MySqlDbType.Int32)
 
@@ -189,7 +189,7 @@ Partial Public Class MainForm
                     MsgBox(ex.Message)
                     ' A failed lookup stops the whole run and closes the connection; loans already
                     ' updated keep their new charges type.
-                    myOLEDBconn.Close()
+                    myMySqlConn.Close()
                     mbProcessing = False
                     mbCancel = True
                     Exit For
@@ -206,7 +206,7 @@ Partial Public Class MainForm
             End With
             Me.LoanBindingSource1.MoveNext()
         Next
-        myOLEDBconn.Close()
+        myMySqlConn.Close()
         My.Application.DoEvents()
 
         If Not mbCancel Then
@@ -254,16 +254,16 @@ Partial Public Class MainForm
             Exit Sub
         End If
 
-        Dim OLEDBconn As New MySqlConnection
-        OLEDBconn.ConnectionString = My.Settings.citrussldbConnectionString
-        OLEDBconn.Open()
+        Dim MySqlConn As New MySqlConnection
+        MySqlConn.ConnectionString = My.Settings.citrussldbConnectionString
+        MySqlConn.Open()
 
         Dim strSQLSearch As String
         Dim objCmd As MySqlCommand
 
         ' Every loan of the project is changed, and the previous balances are not kept.
         strSQLSearch = "UPDATE loan SET loan_balance = 0, interest_forward = 0 WHERE idproject = @ProjectID"
-        objCmd = New MySqlCommand(strSQLSearch, OLEDBconn)
+        objCmd = New MySqlCommand(strSQLSearch, MySqlConn)
         objCmd.Parameters.Add("@ProjectID", MySqlDbType.Int32)
         objCmd.Parameters("@ProjectID").Value = llProjId
 
@@ -274,7 +274,7 @@ Partial Public Class MainForm
             MsgBox(ex.Message)
             Exit Sub
         Finally
-            OLEDBconn.Close()
+            MySqlConn.Close()
         End Try
 
     End Sub
@@ -438,7 +438,7 @@ NextLoan:
         Dim objLastPayDate As Object
         Dim bolChangeDate As Boolean = ChangeDateOnlyButton.Enabled
         Dim strSQL As String
-        Dim myOLEDBconn As MySqlConnection
+        Dim myMySqlConn As MySqlConnection
         Dim objLookupLastPay As MySqlCommand
         Dim objUpdate As MySqlCommand
 
@@ -449,15 +449,15 @@ NextLoan:
 
         sbAmortProcessing(True, "Updating Maturity Dates...")
 
-        myOLEDBconn = New MySqlConnection
-        myOLEDBconn.ConnectionString = My.Settings.citrussldbConnectionString
-        myOLEDBconn.Open()
+        myMySqlConn = New MySqlConnection
+        myMySqlConn.ConnectionString = My.Settings.citrussldbConnectionString
+        myMySqlConn.Open()
 
         strSQL = "SELECT date_payment FROM amort WHERE idloan = @idloan ORDER BY pay_order DESC LIMIT 1"
-        objLookupLastPay = New MySqlCommand(strSQL, myOLEDBconn)
+        objLookupLastPay = New MySqlCommand(strSQL, myMySqlConn)
         objLookupLastPay.Parameters.Add("@idloan", MySqlDbType.Int32)
         strSQL = "UPDATE loan SET maturity = @maturity WHERE idloan = @idloan"
-        objUpdate = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdate = New MySqlCommand(strSQL, myMySqlConn)
         objUpdate.Parameters.Add("@maturity", MySqlDbType.Date)
         objUpdate.Parameters.Add("@idloan", MySqlDbType.Int32)
 
@@ -483,7 +483,7 @@ NextLoan:
             End With
             Me.LoanBindingSource1.MoveNext()
         Next
-        myOLEDBconn.Close()
+        myMySqlConn.Close()
 
         If Not mbCancel Then
             AppStatusLabel.Text = "Update of Maturity Dates Completed!"
@@ -509,7 +509,7 @@ NextLoan:
         Dim dtPayDate As Date
         Dim strModePay As String
         Dim strSQL As String
-        Dim myOLEDBconn As MySqlConnection
+        Dim myMySqlConn As MySqlConnection
         Dim objLookupLastPay As MySqlCommand
         Dim objUpdAmort As MySqlCommand
         Dim objUpdate As MySqlCommand
@@ -521,20 +521,20 @@ NextLoan:
 
         sbAmortProcessing(True, "Changing Payment Dates...")
 
-        myOLEDBconn = New MySqlConnection
-        myOLEDBconn.ConnectionString = My.Settings.citrussldbConnectionString
-        myOLEDBconn.Open()
+        myMySqlConn = New MySqlConnection
+        myMySqlConn.ConnectionString = My.Settings.citrussldbConnectionString
+        myMySqlConn.Open()
 
         strSQL = "SELECT MAX(pay_order) FROM amort WHERE idloan = @idloan"
-        objLookupLastPay = New MySqlCommand(strSQL, myOLEDBconn)
+        objLookupLastPay = New MySqlCommand(strSQL, myMySqlConn)
         objLookupLastPay.Parameters.Add("@idloan", MySqlDbType.Int32)
         strSQL = "UPDATE amort SET date_payment = @date_payment WHERE idloan = @idloan AND pay_order = @pay_order"
-        objUpdAmort = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdAmort = New MySqlCommand(strSQL, myMySqlConn)
         objUpdAmort.Parameters.Add("@date_payment", MySqlDbType.Date)
         objUpdAmort.Parameters.Add("@idloan", MySqlDbType.Int32)
         objUpdAmort.Parameters.Add("@pay_order", MySqlDbType.Int32)
         strSQL = "UPDATE loan SET maturity = @maturity WHERE idloan = @idloan"
-        objUpdate = New MySqlCommand(strSQL, myOLEDBconn)
+        objUpdate = New MySqlCommand(strSQL, myMySqlConn)
         objUpdate.Parameters.Add("@maturity", MySqlDbType.Date)
         objUpdate.Parameters.Add("@idloan", MySqlDbType.Int32)
 
@@ -575,7 +575,7 @@ NextLoan:
 NextLoan:
             Me.LoanBindingSource1.MoveNext()
         Next
-        myOLEDBconn.Close()
+        myMySqlConn.Close()
 
         If Not mbCancel Then
             AppStatusLabel.Text = "Change of Payment Dates Completed!"
