@@ -771,7 +771,7 @@ postingdone:
 
         ' The message box is suppressed when this runs as part of a process-all sequence.
         If mbProcessAllMode = False Then
-            MsgBox("Processing completed successfully!", 64)
+            MsgBox("Processing completed successfully!", MsgBoxStyle.Information)
         End If
 
         MembersDataGridView.Focus()
