@@ -7,7 +7,7 @@ Imports NPOI.XSSF.UserModel
 ' Doc. Nos. with Txn = USED, Export Data Errors, Check SL Accounts and Update Excel with Codes,
 ' clicked on the running program (past the licence gate, logged in on the tests' database), on
 ' small workbooks made here: sheet "Data", rows from 2.
-Public Class Handlers4Tests
+Public Class AccountAndDataJobsTests
 
     Private Shared Function Workbook(ParamArray rows As String()()) As String
         Dim wb As New XSSFWorkbook()
