@@ -12,15 +12,13 @@ if [ -z "${DISPLAY:-}" ]; then
     pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 9>&- & sleep 1; }
 fi
 # MariaDB: started where it is not running; then the logins and the database the tests use.
-# root@localhost keeps its unix socket login (this script) and takes the password the Select
-# dialogs send. The test logins' passwords are the login ID followed by DB_PASSWORD_SUFFIX, as
+# The test logins' passwords are the login ID followed by DB_PASSWORD_SUFFIX, as
 # the program sends them; each has all rights on the databases named citrus*.
 if ! mariadb-admin ping >/dev/null 2>&1; then
     service mariadb start >/dev/null 2>&1 9>&- || { mysqld_safe >/dev/null 2>&1 9>&- & }
     for i in $(seq 60); do mariadb-admin ping >/dev/null 2>&1 && break; sleep 1; done
 fi
 {
-    echo "ALTER USER root@localhost IDENTIFIED VIA unix_socket OR mysql_native_password USING PASSWORD('YOUR_PASSWORD');"
     for u in citrustest citrusclosed citrusblocked citrusclerk; do
         for h in localhost 127.0.0.1; do
             echo "CREATE USER IF NOT EXISTS '$u'@'$h' IDENTIFIED BY '${u}DB_PASSWORD_SUFFIX';"

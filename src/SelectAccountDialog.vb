@@ -92,13 +92,7 @@ Public Class SelectAccountDialog
         Do
             Select Case CN.State
                 Case ConnectionState.Closed
-                    ConnStr = "server=" & My.Settings.ServerName.Trim
-
-                    ConnStr += ";User Id=root"
-                    ConnStr += ";password=YOUR_PASSWORD"
-                    ConnStr += ";Persist Security Info=True;database=citrussldb"
-                    My.Settings.UserDBConnectionString = ConnStr
-                    My.Settings.RunTimeConnectionString = My.Settings.UserDBConnectionString
+                    ' The dialog connects with the login typed at start-up.
                     CN.ConnectionString = My.Settings.citrussldbConnectionString
             End Select
             Try

@@ -56,13 +56,7 @@ Public Class SelectMemberDialog
     Private Sub SelectMemberDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 Tryagain:
         If CN.State = ConnectionState.Closed Then
-            ConnStr = "server=" & My.Settings.ServerName.Trim
-            ConnStr += ";User Id=root"
-            ConnStr += ";password=YOUR_PASSWORD"
-            ConnStr += ";Persist Security Info=True" & _
-            ";database=citrussldb"
-            My.Settings.UserDBConnectionString = ConnStr
-            My.Settings.RunTimeConnectionString = My.Settings.UserDBConnectionString
+            ' The dialog connects with the login typed at start-up.
             CN.ConnectionString = My.Settings.citrussldbConnectionString
         End If
 

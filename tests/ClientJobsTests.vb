@@ -261,7 +261,7 @@ Public Class ClientJobsTests
     End Sub
 
     ' ---- Select Member / Select Account (IBL buttons on STEP 1): search, then Enter or a
-    ' double-click picks the row; they connect as root, and the program goes on with that login.
+    ' double-click picks the row; they connect with the login typed at start-up, and keep it.
 
     <Fact>
     Public Sub SelectMemberAndAccountFillTheIblBoxes()
@@ -303,7 +303,8 @@ Public Class ClientJobsTests
                   Assert.Equal("0002|SANTOS, MARIA B.|2", f.IBLDebitAccountNoTextBox.Text & "|" & f.IBLDebitMemberNameTextBox.Text & "|" & f.SelectedMemberIDLabel.Text)
                   Assert.Equal("1-03-002|LOANS RECEIVABLE - EMERGENCY|4", f.IBLDebitAccountCodeTextBox.Text & "|" & f.IBLDebitAccountNameTextBox.Text & "|" & f.SelectedAccountIDLabel.Text)
               End Sub)
-        Assert.Contains("User Id=root", MySettings.Default.citrussldbConnectionString)
+        Assert.Contains("User Id=citrustest;", MySettings.Default.citrussldbConnectionString)
+        Assert.Contains("User Id=citrustest;", MySettings.Default.UserDBConnectionString)
     End Sub
 
 End Class
