@@ -114,7 +114,13 @@ Partial Public Class MainForm
         Dim strSQL As String
         Dim cmd_mop As MySqlCommand
 
-        cn.Open()
+        Try
+            cn.Open()
+        Catch myerror As MySqlException
+            MsgBox(myerror.Message)
+            mbCancel = True
+            GoTo EndAdding
+        End Try
 
         strSQL = "SELECT idmodepayment FROM modepayment WHERE modepayment = 'MONTHLY'"
 
@@ -127,7 +133,8 @@ Partial Public Class MainForm
             MsgBox(myerror.Message)
             cn.Close()
             mbProcessing = False
-            Exit Sub
+            mbCancel = True
+            GoTo EndAdding
         End Try
 
         ' 2. Get Doc_type for 'AR' Account Register
@@ -143,7 +150,8 @@ Partial Public Class MainForm
             MsgBox(myerror.Message)
             cn.Close()
             mbProcessing = False
-            Exit Sub
+            mbCancel = True
+            GoTo EndAdding
         End Try
 
         ' 3. Get next available Doc No for AR
@@ -265,6 +273,7 @@ Partial Public Class MainForm
                         MsgBox(myerror.Message)
                         cn.Close()
                         mbProcessing = False
+                        mbCancel = True
                         ' The count only tracks members actually inserted. It is taken back here
                         ' because this row's client insert failed.
                         lnCntNotFound = lnCntNotFound - 1
@@ -288,6 +297,7 @@ Partial Public Class MainForm
                             MsgBox(myerror.Message)
                             cn.Close()
                             mbProcessing = False
+                            mbCancel = True
                             ' GoTo leaves both the account loop and the row loop at once. Exit For
                             ' here would only end the inner loop and carry on with the next
                             ' member.
@@ -318,6 +328,7 @@ Partial Public Class MainForm
                             MsgBox(myerror.Message)
                             cn.Close()
                             mbProcessing = False
+                            mbCancel = True
                             GoTo EndAdding
                         End Try
                     End With
@@ -332,6 +343,7 @@ Partial Public Class MainForm
                             MsgBox(myerror.Message)
                             cn.Close()
                             mbProcessing = False
+                            mbCancel = True
                             GoTo EndAdding
                         End Try
                     End With

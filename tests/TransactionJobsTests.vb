@@ -294,6 +294,18 @@ Public Class TransactionJobsTests
               End Sub)
         Click(f.ImportExcelButton)
         Assert.Equal({"2 0001 2-01-001 0/100", "3 7777 0/0 NOT FOUND", "TOTAL 1-01-001 100/0"}, Step3(f))
+        ' The server out of reach: its error is shown, no success follows, and the buttons come back.
+        Dim sLogin = MySettings.Default.RunTimeConnectionString
+        MySettings.Default.RunTimeConnectionString = sLogin.Replace("server=" & TestDb.Server(), "server=" & TestDb.Server() & ";port=1")
+        Messages.Clear()
+        Try
+            Click(f.AddNewMembersButton)
+        Finally
+            MySettings.Default.RunTimeConnectionString = sLogin
+        End Try
+        Assert.StartsWith("Unable to connect", Messages(2))
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Adding New Members completed"))
+        RunUi(Sub() Assert.True(f.AddNewMembersButton.Enabled AndAlso f.CloseButton.Enabled AndAlso Not f.CancelButton.Visible AndAlso f.ImportDataGridView.DataSource Is f.ExcelDataBindingSource))
         Messages.Clear()
         Click(f.AddNewMembersButton)
         Assert.StartsWith("You have a Total of 1 New Member Codes", Messages(0))
