@@ -418,14 +418,14 @@ Partial Public Class MainForm
         lsBeneficiaryRelation = ""
         lbMarkRed = False
         liProject = SelProjectComboBox.SelectedValue
-        ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
 
         Try
+            ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
             ExcelWS = ExcelWB.Worksheets(WorksheetNameTextBox.Text)
             ExcelWS.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            ExcelApp.Application.ActiveWorkbook.Close(False)
+            If ExcelWB IsNot Nothing Then ExcelApp.Application.ActiveWorkbook.Close(False)
             ExcelApp.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False
@@ -1986,13 +1986,13 @@ Partial Public Class MainForm
         My.Application.DoEvents()
 
         ExcelApp = New excel.ApplicationClass
-        ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
             ExcelWS = ExcelWB.Worksheets(WorksheetNameTextBox.Text)
             ExcelWS.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            ExcelApp.Application.ActiveWorkbook.Close(False)
+            If ExcelWB IsNot Nothing Then ExcelApp.Application.ActiveWorkbook.Close(False)
             ExcelApp.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False
@@ -2150,13 +2150,13 @@ Partial Public Class MainForm
         My.Application.DoEvents()
 
         ExcelApp = New excel.ApplicationClass
-        ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            ExcelWB = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
             ExcelWS = ExcelWB.Worksheets(WorksheetNameTextBox.Text)
             ExcelWS.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            ExcelApp.Application.ActiveWorkbook.Close(False)
+            If ExcelWB IsNot Nothing Then ExcelApp.Application.ActiveWorkbook.Close(False)
             ExcelApp.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False

@@ -115,7 +115,7 @@ Partial Public Class MainForm
             cn.Close()
             mbProcessing = False
             mbCancel = True
-            GoTo ImportExit
+            GoTo ImportDone
         End Try
 
         'get id for DocType LA
@@ -128,7 +128,7 @@ Partial Public Class MainForm
             cn.Close()
             mbProcessing = False
             mbCancel = True
-            GoTo ImportExit
+            GoTo ImportDone
         End Try
 
         'cmd1 is to get Latest Document Number
@@ -167,8 +167,8 @@ Partial Public Class MainForm
         Dim Bk As Excel.Workbook
         Dim Sh As Excel.Worksheet
         Dim nProj As Integer = Me.SelProjectComboBox.SelectedValue
-        Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
             Sh = Bk.Worksheets(WorksheetNameTextBox.Text)
             Sh.Activate()
         Catch ex As Exception
@@ -483,11 +483,12 @@ SkipRec:
         Next iRow
 
 ImportExit:
+        cn.Close()
         Me.MembersCountLabel.Text = Format(nCntr, "N0")
         System.Windows.Forms.Application.DoEvents()
 
         ' The workbook is closed without saving, then Excel is quit.
-        oExcel.Application.ActiveWorkbook.Close(False)
+        If Bk IsNot Nothing Then oExcel.Application.ActiveWorkbook.Close(False)
         oExcel.Quit()
         oExcel = Nothing
 

@@ -282,16 +282,16 @@ Partial Public Class MainForm
         ' All member lookups are limited to the selected project's department ID.
         mnDeptID = CInt(SelProjectComboBox.SelectedValue)
 
-        xlWorkBook = xlApp.Workbooks.Open(ExcelFileTextBox.Text)
 
         'open worksheet in a workbook
         Try
+            xlWorkBook = xlApp.Workbooks.Open(ExcelFileTextBox.Text)
             xlWorkSheet = xlWorkBook.Worksheets(WorksheetNameTextBox.Text)
             xlWorkSheet.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
             ' As the G/L Beg. Balance import: Excel is closed and the buttons are given back.
-            xlWorkBook.Close(False)
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
             xlApp.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False

@@ -160,11 +160,10 @@ Partial Public Class MainForm
         lnProjectID = SelProjectComboBox.SelectedValue
 
         'Open the Excel Workbook
-        owb = objExcel.Workbooks.Open(ExcelFileTextBox.Text)
-
         'Set the Working Sheet
         'Try to open the specified Sheet Name
         Try
+            owb = objExcel.Workbooks.Open(ExcelFileTextBox.Text)
             ' Worksheets.Item by name throws when the sheet does not exist. The handler closes the
             ' workbook unsaved, quits Excel and restores the same UI state as the normal end of
             ' the import.
@@ -173,7 +172,7 @@ Partial Public Class MainForm
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & _
                    "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            owb.Close(False)
+            If owb IsNot Nothing Then owb.Close(False)
             objExcel.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False
@@ -633,15 +632,14 @@ GetNextRow:
         Dim owb As Excel.Workbook
         Dim wshname As Excel.Worksheet
 
-        owb = objExcel.Workbooks.Open(ExcelFileTextBox.Text)
-
         Try
+            owb = objExcel.Workbooks.Open(ExcelFileTextBox.Text)
             wshname = owb.Worksheets.Item(WorksheetNameTextBox.Text)
             wshname.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & _
                    "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            owb.Close(False)
+            If owb IsNot Nothing Then owb.Close(False)
             objExcel.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False

@@ -349,8 +349,8 @@ Partial Public Class MainForm
         ' The selected project scopes every lookup and is written on each amort row.
         intIDProject = SelProjectComboBox.SelectedValue
 
-        myWorkbook = myExcel.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            myWorkbook = myExcel.Workbooks.Open(ExcelFileTextBox.Text)
             myWorksheet = myWorkbook.Worksheets(WorksheetNameTextBox.Text)
             myWorksheet.Activate()
         Catch ex As Exception
@@ -917,7 +917,7 @@ ImportEnd:
         End Try
         End If
 
-        myExcel.Application.ActiveWorkbook.Close(False)
+        If myWorkbook IsNot Nothing Then myExcel.Application.ActiveWorkbook.Close(False)
         myExcel.Quit()
         myExcel = Nothing
         ProcStatusLabel.Text = "Import done!"

@@ -212,8 +212,8 @@ Partial Public Class MainForm
 
         ' This project id scopes every member, loan account and loan lookup in the loop.
         intIDProjectParam = SelProjectComboBox.SelectedValue
-        ExcelWkBk = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            ExcelWkBk = ExcelApp.Workbooks.Open(ExcelFileTextBox.Text)
             ExcelWkSht = ExcelWkBk.Worksheets(WorksheetNameTextBox.Text)
             ExcelWkSht.Activate()
         Catch exExcel As Exception
@@ -415,7 +415,7 @@ NextRow:
         Next
 ExitProcedure:
         'Exit procedure
-        ExcelApp.Application.ActiveWorkbook.Close(False)
+        If ExcelWkBk IsNot Nothing Then ExcelApp.Application.ActiveWorkbook.Close(False)
         ' The workbook is closed with False, so nothing written to it is saved. It is the active
         ' workbook because the chosen sheet was activated after opening.
         ExcelApp.Quit()
@@ -559,8 +559,8 @@ ExitProcedure:
         Dim oExcel As EXCEL.Application = New EXCEL.ApplicationClass
         Dim Bk As EXCEL.Workbook
         Dim Sh As EXCEL.Worksheet = Nothing
-        Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
             Sh = Bk.Worksheets(WorksheetNameTextBox.Text)
             Sh.Activate()
         Catch ex As Exception
@@ -820,7 +820,7 @@ NextLoanRow:
         Me.Doc_numTableAdapter1.Fill(Me.LoanDocNumDataSet.doc_num, nProj, nDocType, 0)
 
 ImportExit:
-        Bk.Close(False)
+        If Bk IsNot Nothing Then Bk.Close(False)
         oExcel.Quit()
         oExcel = Nothing
 
@@ -933,8 +933,8 @@ ImportExit:
         Dim oExcel As EXCEL.Application = New EXCEL.ApplicationClass
         Dim Bk As EXCEL.Workbook
         Dim Sh As EXCEL.Worksheet = Nothing
-        Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
         Try
+            Bk = oExcel.Workbooks.Open(ExcelFileTextBox.Text)
             Sh = Bk.Worksheets(WorksheetNameTextBox.Text)
             Sh.Activate()
         Catch ex As Exception
@@ -998,7 +998,7 @@ NextAcctRow:
         cn.Close()
 
 UpdateExit:
-        Bk.Close(False)
+        If Bk IsNot Nothing Then Bk.Close(False)
         oExcel.Quit()
         oExcel = Nothing
 

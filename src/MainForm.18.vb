@@ -326,9 +326,9 @@ FinishProcessing:
         Dim iLoopCount As Integer
         Dim iCount As Integer
 
-        objWB = objExcel.Workbooks.Open(Me.ExcelFileTextBox.Text)
 
         Try
+            objWB = objExcel.Workbooks.Open(Me.ExcelFileTextBox.Text)
             objWS = objWB.Worksheets(Me.WorksheetNameTextBox.Text)
 
             objWS.Activate()
@@ -440,13 +440,14 @@ FinishProcessing:
 
         Next
 ImportExit:
+        oConn.Close()
         Me.MembersCountLabel.Text = Format(iCount, "N0")
 
         My.Application.DoEvents()
 
         ' The workbook is closed without saving and Excel is quit, so the source file is never
         ' changed.
-        objExcel.Application.ActiveWorkbook.Close(SaveChanges:=False)
+        If objWB IsNot Nothing Then objExcel.Application.ActiveWorkbook.Close(SaveChanges:=False)
         objExcel.Quit()
         objExcel = Nothing
 
@@ -591,16 +592,16 @@ ImportExit:
         Dim iLoopCount As Integer
         Dim iCount, iNotFound As Integer
 
-        objWB = objExcel.Workbooks.Open(Me.ExcelFileTextBox.Text)
 
         Try
+            objWB = objExcel.Workbooks.Open(Me.ExcelFileTextBox.Text)
             objWS = objWB.Worksheets(Me.WorksheetNameTextBox.Text)
 
             objWS.Activate()
         Catch myerror As Exception
 
             MsgBox(myerror.Message & vbNewLine & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
-            objWB.Close(False)
+            If objWB IsNot Nothing Then objWB.Close(False)
             objExcel.Quit()
             Me.mbCancel = True
             GoTo FinishProcessing

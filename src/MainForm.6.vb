@@ -448,18 +448,19 @@ Partial Public Class MainForm
         nSelectedProjID = SelProjectComboBox.SelectedValue
 
         ' The path is used exactly as typed in the file box.
-        Dim wbXL As Excel.Workbook = appXL.Workbooks.Open(ExcelFileTextBox.Text)
+        Dim wbXL As Excel.Workbook
         Dim wsXL As Excel.Worksheet
 
         ' Select to get sheet
         Try
+            wbXL = appXL.Workbooks.Open(ExcelFileTextBox.Text)
             ' Worksheets.Item throws when no sheet has that name, which lands in the Catch below.
             wsXL = CType(wbXL.Worksheets.Item(WorksheetNameTextBox.Text), Excel.Worksheet)
             wsXL.Activate()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "Please check the Worksheet Name you entered.", MsgBoxStyle.Exclamation)
             ' As the G/L Beg. Balance import: Excel is closed and the buttons are given back.
-            wbXL.Close(False)
+            If wbXL IsNot Nothing Then wbXL.Close(False)
             appXL.Quit()
             AppProgressBar.Visible = False
             mbProcessing = False

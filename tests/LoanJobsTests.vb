@@ -166,19 +166,24 @@ Public Class LoanJobsTests
                      Row("SELECT CONCAT_WS(' ', (SELECT COUNT(*) FROM amort WHERE idloan = 2), amortization, principal, interest, maturity, diminishing, addon, deducted) FROM loan WHERE idloan = 2"))
     End Sub
 
-    ' Each import, given a sheet name the workbook lacks, reports it and gives the buttons back.
+    ' Each import, given a sheet name the workbook lacks, or a file that is no longer there,
+    ' reports it and gives the buttons back.
     <Fact>
-    Public Sub AWrongWorksheetNameLeavesTheButtonsEnabled()
+    Public Sub AWrongWorksheetNameOrAMissingFileLeavesTheButtonsEnabled()
         Dim f = Start(Workbook({"0001"}), 2)
         RunUi(Sub()
                   f.WorksheetNameTextBox.Text = "Sheet9"
                   f.LIBLoanAcctComboBox.SelectedIndex = 1
               End Sub)
-        For Each b In {f.LIBImportLoanIntBalancesButton, f.ImportByLoanIDButton, f.UpdateRetructuredLoansButton, f.ImportAmortExcelButton}
-            Messages.Clear()
-            Click(b)
-            Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
-            RunUi(Sub() Assert.True(f.CloseButton.Enabled AndAlso f.ImportExcelButton.Enabled AndAlso b.Enabled AndAlso Not f.CancelButton.Visible, b.Name))
+        For Each sFile In {"", "/nonexistent/book.xlsx"}
+            If sFile <> "" Then RunUi(Sub() f.ExcelFileTextBox.Text = sFile)
+            For Each b In {f.LIBImportLoanIntBalancesButton, f.ImportByLoanIDButton, f.UpdateRetructuredLoansButton, f.ImportAmortExcelButton}
+                Messages.Clear()
+                Click(b)
+                Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
+                Assert.Contains(sFile, Messages.Last())
+                RunUi(Sub() Assert.True(f.CloseButton.Enabled AndAlso f.ImportExcelButton.Enabled AndAlso b.Enabled AndAlso Not f.CancelButton.Visible, b.Name))
+            Next
         Next
     End Sub
 

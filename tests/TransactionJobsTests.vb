@@ -409,7 +409,7 @@ Public Class TransactionJobsTests
     End Sub
 
     <Fact>
-    Public Sub JobsRefuseMissingInputsAndGiveTheButtonsBackAfterAWrongSheetName()
+    Public Sub JobsRefuseMissingInputsAndGiveTheButtonsBackAfterAWrongSheetNameOrAMissingFile()
         Dim f = StartMainForm()
         Dim sPath = Book({"CODE", "NAME", "SAV"}, {"0001", "DELA CRUZ", 100})
         Click(f.ProcessSaveCitrusButton)
@@ -443,12 +443,17 @@ Public Class TransactionJobsTests
                   f.WorksheetNameTextBox.Text = "Sheet9"
                   Slot(f.SelCreditAcct1ComboBox, SAV, f.CreditAcctCol1TextBox, "C")
               End Sub)
-        For Each b In {f.ImportExcelButton, f.ImportSDExcelButton, f.ImportClientsInfoButton}
-            Messages.Clear()
-            Click(b)
-            Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
-            RunUi(Sub() Assert.True(f.ImportExcelButton.Enabled And f.ImportSDExcelButton.Enabled And f.ImportClientsInfoButton.Enabled And
-                                    f.ProcessSaveCitrusButton.Enabled And f.CloseButton.Enabled And Not f.CancelButton.Visible))
+        ' The same for a file that is no longer there.
+        For Each sFile In {"", "/nonexistent/book.xlsx"}
+            If sFile <> "" Then RunUi(Sub() f.ExcelFileTextBox.Text = sFile)
+            For Each b In {f.ImportExcelButton, f.ImportSDExcelButton, f.ImportClientsInfoButton}
+                Messages.Clear()
+                Click(b)
+                Assert.EndsWith("Please check the Worksheet Name you entered.", Messages.Last())
+                Assert.Contains(sFile, Messages.Last())
+                RunUi(Sub() Assert.True(f.ImportExcelButton.Enabled And f.ImportSDExcelButton.Enabled And f.ImportClientsInfoButton.Enabled And
+                                        f.ProcessSaveCitrusButton.Enabled And f.CloseButton.Enabled And Not f.CancelButton.Visible))
+            Next
         Next
         RunUi(Sub()
                   f.CloseButton.PerformClick()
