@@ -517,8 +517,11 @@ Partial Public Class MainForm
                         If SalDedAcctsDataGridView.Rows(mnCnt2).Cells(3).Value = "INTEREST" Then
                             mlIsInterestAcct = True
                             ' An interest line carries the loan account set in column 5, so it can
-                            ' be tied to that loan.
-                            mnLoanInterestAcctID = SalDedAcctsDataGridView.Rows(mnCnt2).Cells(5).Value
+                            ' be tied to that loan. With none set (the save only warns) it carries 0.
+                            mnLoanInterestAcctID = 0
+                            If Not IsDBNull(SalDedAcctsDataGridView.Rows(mnCnt2).Cells(5).Value) Then
+                                mnLoanInterestAcctID = SalDedAcctsDataGridView.Rows(mnCnt2).Cells(5).Value
+                            End If
                         Else
                             mlIsInterestAcct = False
                             mnLoanInterestAcctID = 0

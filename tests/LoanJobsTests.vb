@@ -210,6 +210,15 @@ Public Class LoanJobsTests
                   End Sub)
             Click(f.SaveSDAccountButton)
             Assert.Equal({"Changes Saved Successfully!", "Please select a Loan Account for the Interest Account!"}, Messages)
+            ' Imported before a loan account is picked, the interest line carries none (0).
+            RunUi(Sub()
+                      f.SelDocTypeComboBox.SelectedIndex = f.SelDocTypeComboBox.FindStringExact("JV - JOURNAL VOUCHER")
+                      f.SelDocNumComboBox.SelectedIndex = 0
+                  End Sub)
+            Messages.Clear()
+            Click(f.ImportSDExcelButton)
+            Assert.Equal("Import completed successfully!", Messages.Last())
+            RunUi(Sub() Assert.Equal(0, f.DataImportsDataSet.ExcelData(1).LoanAccountID))
             RunUi(Sub() Pick(g, 1, 6, "1-03-001"))
             Messages.Clear()
             RunUi(Sub() f.SaveSDAccountsToolStripMenuItem.PerformClick())
