@@ -245,6 +245,10 @@ MovetoNext:
 ' Reached after the loop, after a missing project, and after an insert failure. The controls below
 ' are restored in every case.
 EndImport:
+        ' The dBase connection (and with it its reader) and the MySQL connection are closed on
+        ' every path, as an error or a failed insert leaves them open.
+        If oleDBconnect IsNot Nothing Then oleDBconnect.Close()
+        ctdb.Close()
 
         My.Application.DoEvents()
 
