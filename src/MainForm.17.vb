@@ -12,6 +12,7 @@ Partial Public Class MainForm
         Dim cn As New MySqlConnection
         Dim trancmd, tranacctregcmd, trandetcmd, trandetaccountcmd, trandetloancmd As MySqlCommand
         Dim tranexpcmd, explanationcmd, trancollectorcmd, tranmodepayloancmd As MySqlCommand
+        Dim docnumcmd, docnumusedcmd As MySqlCommand
         Dim ts As Integer
 
         cn.ConnectionString = My.Settings.citrussldbConnectionString
@@ -106,6 +107,16 @@ Partial Public Class MainForm
         tranacctregcmd.Parameters.Add("@idusers", MySqlDbType.Int32)
         tranacctregcmd.Parameters.Add("@idmodepayment", MySqlDbType.Int32)
         tranacctregcmd.Parameters.Add("@date_created", MySqlDbType.DateTime)
+
+        '-- an unused document number of a type (AR or LA) for the project, and marking it used
+        trancmdtext = "SELECT iddoc_num FROM doc_num WHERE iddoc_type = (SELECT iddoc_type FROM doc_type WHERE doc_type = @doc_type) " & _
+                      "and idproject = @idproject and not used LIMIT 1"
+        docnumcmd = New MySqlCommand(trancmdtext, cn)
+        docnumcmd.Parameters.Add("@doc_type", MySqlDbType.VarChar)
+        docnumcmd.Parameters.Add("@idproject", MySqlDbType.Int32)
+        trancmdtext = "UPDATE doc_num SET used = 1 WHERE iddoc_num = @iddoc_num"
+        docnumusedcmd = New MySqlCommand(trancmdtext, cn)
+        docnumusedcmd.Parameters.Add("@iddoc_num", MySqlDbType.Int32)
 
         '-- 13 ---tran
         trancmdtext = "INSERT INTO tran (idproject, iddoc_num, idusers, iddoc_type, doc_date, cancelled, posted, date_created) " & _
@@ -501,6 +512,9 @@ dotrandet:
                     End If
 doaracct1:
                     Try
+                        docnumcmd.Parameters("@doc_type").Value = "AR"
+                        docnumcmd.Parameters("@idproject").Value = lng_idproject
+                        lngAcctDocNum = Convert.ToInt32(docnumcmd.ExecuteScalar())
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message)
                         cn.Close()
@@ -533,6 +547,8 @@ doaracct1:
                     End Try
 
                     Try
+                        docnumusedcmd.Parameters("@iddoc_num").Value = lngAcctDocNum
+                        docnumusedcmd.ExecuteNonQuery()
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message)
                         cn.Close()
@@ -593,6 +609,9 @@ linkaracct:
                         r = r + 1
 dolnacct1:
                         Try
+                            docnumcmd.Parameters("@doc_type").Value = "LA"
+                            docnumcmd.Parameters("@idproject").Value = lng_idproject
+                            lngAcctDocNum = Convert.ToInt32(docnumcmd.ExecuteScalar())
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message)
                             cn.Close()
@@ -627,6 +646,8 @@ dolnacct1:
                         End Try
 
                         Try
+                            docnumusedcmd.Parameters("@iddoc_num").Value = lngAcctDocNum
+                            docnumusedcmd.ExecuteNonQuery()
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message)
                             cn.Close()
