@@ -306,6 +306,13 @@ Public Class TransactionJobsTests
         Assert.StartsWith("Unable to connect", Messages(2))
         Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Adding New Members completed"))
         RunUi(Sub() Assert.True(f.AddNewMembersButton.Enabled AndAlso f.CloseButton.Enabled AndAlso Not f.CancelButton.Visible AndAlso f.ImportDataGridView.DataSource Is f.ExcelDataBindingSource))
+        ' The client insert refused: the error, and again no success.
+        TestDb.Exec("CREATE TRIGGER refuse BEFORE INSERT ON client FOR EACH ROW SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'refused'")
+        Messages.Clear()
+        Click(f.AddNewMembersButton)
+        TestDb.Exec("DROP TRIGGER refuse")
+        Assert.Equal("refused", Messages(2))
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("Adding New Members completed"))
         Messages.Clear()
         Click(f.AddNewMembersButton)
         Assert.StartsWith("You have a Total of 1 New Member Codes", Messages(0))
