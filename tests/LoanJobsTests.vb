@@ -226,10 +226,6 @@ Public Class LoanJobsTests
             Assert.Equal("7 SAVINGS C 0|5 INTEREST D 3", SDAccounts())
             ' A placeholder row, added and not filled, is left out of the import.
             Click(f.AddSDAccountButton)
-            RunUi(Sub()
-                      f.SelDocTypeComboBox.SelectedIndex = f.SelDocTypeComboBox.FindStringExact("JV - JOURNAL VOUCHER")
-                      f.SelDocNumComboBox.SelectedIndex = 0
-                  End Sub)
             Messages.Clear()
             Click(f.ImportSDExcelButton)
             Assert.Equal("Import completed successfully!", Messages.Last())
