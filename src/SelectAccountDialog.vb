@@ -84,7 +84,6 @@ Public Class SelectAccountDialog
     End Sub
 
     Private CN As New MySqlConnection
-    Private ConnStr As String
 
     Private Sub SelectAccountDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only an error containing "Unable to connect" offers a retry; any other error is shown and the

@@ -51,7 +51,6 @@ Public Class SelectMemberDialog
         Return sb.ToString
     End Function
     Dim CN As New MySqlConnection
-    Dim ConnStr As String
 
     Private Sub SelectMemberDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 Tryagain:
