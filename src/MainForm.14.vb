@@ -594,7 +594,7 @@ Partial Public Class MainForm
                     ' Reading back from the text boxes drops any time of day from the grant date
                     ' and rounds the loan amount to two decimals, e.g. 15000.456 is shown as
                     ' 15,000.46 and read back as 15000.46.
-                    dtDateGrantedLookup = CDate(DateGrantedTextBox.Text)
+                    dtDateGrantedLookup = Date.ParseExact(DateGrantedTextBox.Text, "MM/dd/yyyy", Nothing)
                     DateGrantedTextBox.Text = Format(dtDateGrantedLookup, "MM/dd/yyyy")
                     dblLoanAmount = CDbl(LoanAmtTextBox.Text)
 
@@ -802,9 +802,9 @@ Partial Public Class MainForm
                     cmdUpdLoan.Parameters("@interest").Value = 0
                 End If
                 ' These dates come from text boxes filled with the grid's formatted values, so
-                ' they must parse under the current culture.
-                cmdUpdLoan.Parameters("@first_paydate").Value = CDate(FirstPayDateTextBox.Text)
-                cmdUpdLoan.Parameters("@maturity").Value = CDate(MaturityDateTextBox.Text)
+                ' they are parsed in the grid's MM/dd/yyyy format.
+                cmdUpdLoan.Parameters("@first_paydate").Value = Date.ParseExact(FirstPayDateTextBox.Text, "MM/dd/yyyy", Nothing)
+                cmdUpdLoan.Parameters("@maturity").Value = Date.ParseExact(MaturityDateTextBox.Text, "MM/dd/yyyy", Nothing)
                 cmdUpdLoan.Parameters("@total_loan_amount").Value = dblLoanAmount
                 cmdUpdLoan.Parameters("@diminishing").Value = booDiminishing
                 cmdUpdLoan.Parameters("@addon").Value = booIncludesIntLoan
@@ -902,8 +902,8 @@ ImportEnd:
             cmdUpdLoan.Parameters("@principal").Value = dblPrincipalBeginAmt
             cmdUpdLoan.Parameters("@interest").Value = 0
         End If
-        cmdUpdLoan.Parameters("@first_paydate").Value = CDate(FirstPayDateTextBox.Text)
-        cmdUpdLoan.Parameters("@maturity").Value = CDate(MaturityDateTextBox.Text)
+        cmdUpdLoan.Parameters("@first_paydate").Value = Date.ParseExact(FirstPayDateTextBox.Text, "MM/dd/yyyy", Nothing)
+        cmdUpdLoan.Parameters("@maturity").Value = Date.ParseExact(MaturityDateTextBox.Text, "MM/dd/yyyy", Nothing)
         cmdUpdLoan.Parameters("@total_loan_amount").Value = dblLoanAmount
         cmdUpdLoan.Parameters("@diminishing").Value = booDiminishing
         cmdUpdLoan.Parameters("@addon").Value = booIncludesIntLoan

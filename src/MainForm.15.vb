@@ -171,7 +171,7 @@ Partial Public Class MainForm
                 Me.MaturityDateTextBox.Text = Format(.maturity, "MM/dd/yyyy")
                 Me.DiminishingCheckBox.Checked = .diminishing
 
-                dtDateGranted = CDate(Me.DateGrantedTextBox.Text)
+                dtDateGranted = Date.ParseExact(Me.DateGrantedTextBox.Text, "MM/dd/yyyy", Nothing)
                 Me.DateGrantedTextBox.Text = Format(dtDateGranted, "MM/dd/yyyy")
 
                 LeftOverOC = CDbl(Me.LoanAmtTextBox.Text)

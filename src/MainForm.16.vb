@@ -385,9 +385,9 @@ Partial Public Class MainForm
 
                 DiminishingCheckBox.Checked = rowLoanApp.diminishing
 
-                ' The granted date shown is parsed back from its MM/dd/yyyy text under the current
-                ' culture and then formatted again.
-                dtNow = CDate(DateGrantedTextBox.Text)
+                ' The granted date shown is parsed back from its MM/dd/yyyy text, in that same
+                ' format, and then formatted again.
+                dtNow = Date.ParseExact(DateGrantedTextBox.Text, "MM/dd/yyyy", Nothing)
                 DateGrantedTextBox.Text = Format(dtNow, "MM/dd/yyyy")
 
                 ' The update is keyed only by idloan and always writes 1. Running the same sheet

@@ -128,8 +128,15 @@ Public Class LoanJobsTests
         Click(f.SetLoanChargesTypeOnlyButton)
         Assert.Equal("Update of Loan Charges Type completed successfully!", Messages.Last())
         Assert.Equal("6", f.LoanTermTextBox.Text)
-        Assert.Equal("1 2 NULL", Row("SELECT CONCAT_WS(' ', a.idloan_charges_type, b.idloan_charges_type, IFNULL(c.idloan_charges_type, 'NULL')) FROM loan a, loan b, loan c WHERE a.idloan = 1 AND b.idloan = 2 AND c.idloan = 3"))
+        Dim sTypes = "SELECT CONCAT_WS(' ', a.idloan_charges_type, b.idloan_charges_type, IFNULL(c.idloan_charges_type, 'NULL')) FROM loan a, loan b, loan c WHERE a.idloan = 1 AND b.idloan = 2 AND c.idloan = 3"
+        Assert.Equal("1 2 NULL", Row(sTypes))
         Assert.Equal("2", f.TotalRecsLabel.Text)
+        ' Under a day-first culture, loan 1 (granted on the 15th) is given its type too.
+        TestDb.Exec("UPDATE loan SET idloan_charges_type = NULL")
+        Messages.Clear()
+        ClickUnder("en-GB", f.SetLoanChargesTypeOnlyButton)
+        Assert.Equal("Update of Loan Charges Type completed successfully!", Messages.Last())
+        Assert.Equal("1 2 NULL", Row(sTypes))
     End Sub
 
     <Fact>
@@ -145,6 +152,16 @@ Public Class LoanJobsTests
                       "Updating Restructured Loans completed successfully!"}, Messages)
         Assert.Equal("1 1 0", Row("SELECT GROUP_CONCAT(restructured ORDER BY idloan SEPARATOR ' ') FROM loan"))
         Assert.Equal("2", f.LoanAppRecsAddedLabel.Text)
+        ' Under a day-first culture, a loan granted on a day above 12 is found and marked too.
+        TestDb.Exec("UPDATE loan SET restructured = 0")
+        Dim sPath = Workbook({"0001", "1-03-001", "15/01/2024"})
+        RunUi(Sub()
+                  f.ExcelFileTextBox.Text = sPath : f.EndDataRowTextBox.Text = "2"
+              End Sub)
+        Messages.Clear()
+        ClickUnder("en-GB", f.UpdateRetructuredLoansButton)
+        Assert.Equal("Updating Restructured Loans completed successfully!", Messages.Last())
+        Assert.Equal("1 0 0", Row("SELECT GROUP_CONCAT(restructured ORDER BY idloan SEPARATOR ' ') FROM loan"))
     End Sub
 
     ' Loan 1 (12,000.00) paid 1,000 + 120 a month, a row of an unknown member, then loan 2
@@ -164,6 +181,17 @@ Public Class LoanJobsTests
                      Row("SELECT CONCAT_WS(' ', amortization, principal, interest, first_paydate, maturity, diminishing, addon, deducted) FROM loan WHERE idloan = 1"))
         Assert.Equal("3 500.00 0.00 0.00 2024-04-01 1 0 1",
                      Row("SELECT CONCAT_WS(' ', (SELECT COUNT(*) FROM amort WHERE idloan = 2), amortization, principal, interest, maturity, diminishing, addon, deducted) FROM loan WHERE idloan = 2"))
+        ' Under a day-first culture, loan 1 (granted on the 15th) is found and saved again.
+        TestDb.Exec("DELETE FROM amort WHERE idloan = 1")
+        Dim sPath = Workbook({"", "0001", "1-03-001", "15/02/2024", 1000, 120, "15/01/2024"})
+        RunUi(Sub()
+                  f.ExcelFileTextBox.Text = sPath : f.EndDataRowTextBox.Text = "2"
+              End Sub)
+        Messages.Clear()
+        ClickUnder("en-GB", f.ImportAmortExcelButton)
+        Assert.Equal({"Import Amortizations completed successfully!"}, Messages.Skip(1))
+        Assert.Equal("0 2024-01-15 0.00 12000.00|1 2024-02-15 1120.00 11000.00",
+                     Row("SELECT GROUP_CONCAT(CONCAT_WS(' ', pay_order, date_payment, amount, balance) ORDER BY pay_order SEPARATOR '|') FROM amort WHERE idloan = 1"))
     End Sub
 
     ' Each import, given a sheet name the workbook lacks, or a file that is no longer there,

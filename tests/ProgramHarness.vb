@@ -143,6 +143,19 @@ Public Module ProgramHarness
         RunUi(Sub() Press(button))
     End Sub
 
+    ''' <summary>Clicks a button as Click does, with the UI thread under the named culture meanwhile.</summary>
+    Public Sub ClickUnder(sCulture As String, button As Button)
+        RunUi(Sub()
+                  Dim ci = Thread.CurrentThread.CurrentCulture
+                  Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(sCulture)
+                  Try
+                      Press(button)
+                  Finally
+                      Thread.CurrentThread.CurrentCulture = ci
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>On the UI thread: brings the button's tab to the front, as a user must, and clicks it.</summary>
     Public Sub Press(button As Button)
         Dim c As Control = button
