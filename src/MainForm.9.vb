@@ -177,6 +177,7 @@ Partial Public Class MainForm
         ' 5. Insert new Member or Client
         Dim cmd_client As MySqlCommand
         Dim lnIDClient As Integer
+        Dim trMember As MySqlTransaction
 
         ' Both statements run on the same connection. ExecuteScalar therefore returns
         ' LAST_INSERT_ID, which is the new idclient the account rows below must reference.
@@ -257,6 +258,10 @@ Partial Public Class MainForm
 
                 '-----------------------------------------------------------------------------
 
+                ' A member's client row and its accounts are one transaction, committed after the
+                ' last account. Each error below closes cn first, which rolls it back.
+                trMember = cn.BeginTransaction()
+
                 ' 1. Insert new member code from the imported row
                 With cmd_client
                     .Parameters("@idproject").Value = lnSelProjID
@@ -264,10 +269,6 @@ Partial Public Class MainForm
                     .Parameters("@account_name").Value = excelrow.MemName
                     Try
                         lnIDClient = Convert.ToInt32(cmd_client.ExecuteScalar)
-
-                        ' The status changes to OK only after the client row exists. A later run
-                        ' will then not treat this row as NOT FOUND again.
-                        excelrow.Status = "OK"
 
                     Catch myerror As MySqlException
                         MsgBox(myerror.Message)
@@ -291,19 +292,28 @@ Partial Public Class MainForm
 
                         Try
                             ' If no unused number is left, ExecuteScalar returns Nothing and
-                            ' Convert.ToInt32 gives 0. That 0 is then passed on as iddoc_num.
+                            ' Convert.ToInt32 gives 0, which stops the adding below.
                             lnDoc_Num = Convert.ToInt32(cmd_doc_no.ExecuteScalar)
                         Catch myerror As MySqlException
                             MsgBox(myerror.Message)
                             cn.Close()
                             mbProcessing = False
                             mbCancel = True
+                            lnCntNotFound = lnCntNotFound - 1
                             ' GoTo leaves both the account loop and the row loop at once. Exit For
                             ' here would only end the inner loop and carry on with the next
                             ' member.
                             GoTo EndAdding
                         End Try
                     End With
+                    If lnDoc_Num = 0 Then
+                        MsgBox("Please Issue Document Numbers for Account Register!")
+                        cn.Close()
+                        mbProcessing = False
+                        mbCancel = True
+                        lnCntNotFound = lnCntNotFound - 1
+                        GoTo EndAdding
+                    End If
 
                     ' 3. Insert into account_register
                     With cmd_savings
@@ -329,6 +339,7 @@ Partial Public Class MainForm
                             cn.Close()
                             mbProcessing = False
                             mbCancel = True
+                            lnCntNotFound = lnCntNotFound - 1
                             GoTo EndAdding
                         End Try
                     End With
@@ -344,10 +355,16 @@ Partial Public Class MainForm
                             cn.Close()
                             mbProcessing = False
                             mbCancel = True
+                            lnCntNotFound = lnCntNotFound - 1
                             GoTo EndAdding
                         End Try
                     End With
                 Next
+
+                ' The status changes to OK only once the member and its accounts are in. A later
+                ' run will then not treat this row as NOT FOUND again.
+                trMember.Commit()
+                excelrow.Status = "OK"
             End If
             ' This advances Current for the next pass. It is reached for every row, whether or not
             ' the row was NOT FOUND.
