@@ -5,7 +5,7 @@
 -- UInt32 -> INT UNSIGNED, Integer -> INT, String(n) -> CHAR(n) where the adapters send a
 -- fixed-length string and VARCHAR(n) otherwise, Decimal -> DECIMAL.
 -- Keys the code reads back with LAST_INSERT_ID() are AUTO_INCREMENT (so are the other ids).
--- No foreign keys: the code writes 0 for an unmatched loan or member (comaker).
+-- No foreign keys: some jobs write 0 for an id they could not look up (a pay mode, say).
 -- No rows: the codes the program looks up by value are a site's data (see README.md).
 -- Safe to run again: it creates only what is missing.
 

@@ -165,7 +165,7 @@ Partial Public Class MainForm
 
                     Try
                         ' When no row matches, ExecuteScalar returns Nothing and Convert.ToInt32
-                        ' gives 0. The insert still runs with that 0.
+                        ' gives 0. A record with a 0 id is skipped, not inserted.
                         idloan = Convert.ToInt32(loancmd.ExecuteScalar)
                     Catch ex As MySqlException
                         idloan = 0
@@ -179,6 +179,7 @@ Partial Public Class MainForm
                         idclient = 0
                     End Try
 
+                    If idloan = 0 Or idclient = 0 Then GoTo MovetoNext
                     insertcmd.Parameters("@idloan").Value = idloan
                     insertcmd.Parameters("@idclient").Value = idclient
 
@@ -204,6 +205,7 @@ Partial Public Class MainForm
                         idclient = 0
                     End Try
 
+                    If idloan = 0 Or idclient = 0 Then GoTo MovetoNext
                     insertcmd.Parameters("@idloan").Value = idloan
                     insertcmd.Parameters("@idclient").Value = idclient
 
